@@ -1,0 +1,6 @@
+''' <summary>
+''' Declares no members and holds no data.
+''' </summary>
+Public Class ClsSalvaDati
+
+End Class

@@ -1,0 +1,1170 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmRettaEsercizio
+    Inherits System.Windows.Forms.Form
+
+    'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+    'Può essere modificata in Progettazione Windows Form.  
+    'Non modificarla mediante l'editor del codice.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.EtiEtichettaCollegata1 = New System.Windows.Forms.Label()
+        Me.EtiTemperatura1 = New System.Windows.Forms.Label()
+        Me.EtiCodicePunto1 = New System.Windows.Forms.Label()
+        Me.CmdScegliPunto1 = New System.Windows.Forms.Button()
+        Me.CmdCalcolaPunto1 = New System.Windows.Forms.Button()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.CmdTipolinea = New System.Windows.Forms.Button()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.CkPotenzaTotale = New System.Windows.Forms.CheckBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.EtiCodicePunto3 = New System.Windows.Forms.Label()
+        Me.EtiFattoreDiCarico = New System.Windows.Forms.Label()
+        Me.TxtFattoreDiCarico = New System.Windows.Forms.TextBox()
+        Me.GrpAmbiente = New System.Windows.Forms.GroupBox()
+        Me.CkBloccatoPunto1 = New System.Windows.Forms.CheckBox()
+        Me.EtiUR1 = New System.Windows.Forms.Label()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.EtiUM_ur1 = New System.Windows.Forms.Label()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.TxtEtichetta1 = New System.Windows.Forms.TextBox()
+        Me.EtiErroreDatiAmbiente = New System.Windows.Forms.Label()
+        Me.TTpRettaEsercizio = New System.Windows.Forms.ToolTip(Me.components)
+        Me.CmdScegliPunto2 = New System.Windows.Forms.Button()
+        Me.CkPunti = New System.Windows.Forms.CheckBox()
+        Me.EtiCodiceTrasformazione = New System.Windows.Forms.Label()
+        Me.CkTrasformazione = New System.Windows.Forms.CheckBox()
+        Me.GroupBox7 = New System.Windows.Forms.GroupBox()
+        Me.CmdNuovo = New System.Windows.Forms.Button()
+        Me.CmdSalva = New System.Windows.Forms.Button()
+        Me.CmdCollega = New System.Windows.Forms.Button()
+        Me.CmddatiProva = New System.Windows.Forms.Button()
+        Me.Cmdcalcola = New System.Windows.Forms.Button()
+        Me.CheckBox3 = New System.Windows.Forms.CheckBox()
+        Me.CmbDatiIngresso = New System.Windows.Forms.ComboBox()
+        Me.CmdChiudi = New System.Windows.Forms.Button()
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox()
+        Me.CheckBox4 = New System.Windows.Forms.CheckBox()
+        Me.EtiTipoTrasformazione = New System.Windows.Forms.Label()
+        Me.EtiNomeTrasformazione = New System.Windows.Forms.Label()
+        Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.EtiCodTrasf_TracciaBreve = New System.Windows.Forms.Label()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.TxtPortata2 = New System.Windows.Forms.TextBox()
+        Me.EtiEtichettaCollegata2 = New System.Windows.Forms.Label()
+        Me.EtiErroreDatiPunto2 = New System.Windows.Forms.Label()
+        Me.CkPortata2 = New System.Windows.Forms.CheckBox()
+        Me.EtiCodicePunto2 = New System.Windows.Forms.Label()
+        Me.EtiPortata2 = New System.Windows.Forms.Label()
+        Me.EtiUR2 = New System.Windows.Forms.Label()
+        Me.CmdCalcolaPunto2 = New System.Windows.Forms.Button()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.CmbUnitaMisuraAria = New System.Windows.Forms.ComboBox()
+        Me.EtiTemperatura2 = New System.Windows.Forms.Label()
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.Label33 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Eti_E1 = New System.Windows.Forms.Label()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.TxtEtichetta2 = New System.Windows.Forms.TextBox()
+        Me.GrpDatiVapore = New System.Windows.Forms.GroupBox()
+        Me.TxtPotenzaLatente = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TxtPotenzaSensibile = New System.Windows.Forms.TextBox()
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.EtiPotenzaLatente = New System.Windows.Forms.Label()
+        Me.TxtPotenzaTotale = New System.Windows.Forms.TextBox()
+        Me.EtiPotenzaSensibile = New System.Windows.Forms.Label()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Eti_E2 = New System.Windows.Forms.Label()
+        Me.CkPotenzaSensibile = New System.Windows.Forms.CheckBox()
+        Me.CkPotenzaLatente = New System.Windows.Forms.CheckBox()
+        Me.CkFattoreDiCarico = New System.Windows.Forms.CheckBox()
+        Me.EtiPotenzaTotale = New System.Windows.Forms.Label()
+        Me.TlpLavoro = New System.Windows.Forms.TableLayoutPanel()
+        Me.GrpAmbiente.SuspendLayout()
+        Me.GroupBox7.SuspendLayout()
+        Me.GroupBox6.SuspendLayout()
+        Me.FlowLayoutPanel1.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GrpDatiVapore.SuspendLayout()
+        Me.TlpLavoro.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'EtiEtichettaCollegata1
+        '
+        Me.EtiEtichettaCollegata1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.EtiEtichettaCollegata1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.EtiEtichettaCollegata1.Location = New System.Drawing.Point(170, 18)
+        Me.EtiEtichettaCollegata1.Name = "EtiEtichettaCollegata1"
+        Me.EtiEtichettaCollegata1.Size = New System.Drawing.Size(45, 22)
+        Me.EtiEtichettaCollegata1.TabIndex = 126
+        Me.EtiEtichettaCollegata1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.EtiEtichettaCollegata1.Visible = False
+        '
+        'EtiTemperatura1
+        '
+        Me.EtiTemperatura1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiTemperatura1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiTemperatura1.Location = New System.Drawing.Point(133, 42)
+        Me.EtiTemperatura1.Name = "EtiTemperatura1"
+        Me.EtiTemperatura1.Size = New System.Drawing.Size(53, 21)
+        Me.EtiTemperatura1.TabIndex = 124
+        Me.EtiTemperatura1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'EtiCodicePunto1
+        '
+        Me.EtiCodicePunto1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.EtiCodicePunto1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.EtiCodicePunto1.Location = New System.Drawing.Point(85, 17)
+        Me.EtiCodicePunto1.Name = "EtiCodicePunto1"
+        Me.EtiCodicePunto1.Size = New System.Drawing.Size(45, 22)
+        Me.EtiCodicePunto1.TabIndex = 95
+        Me.EtiCodicePunto1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'CmdScegliPunto1
+        '
+        Me.CmdScegliPunto1.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.CmdScegliPunto1.Location = New System.Drawing.Point(228, 35)
+        Me.CmdScegliPunto1.Name = "CmdScegliPunto1"
+        Me.CmdScegliPunto1.Size = New System.Drawing.Size(25, 28)
+        Me.CmdScegliPunto1.TabIndex = 122
+        Me.CmdScegliPunto1.TabStop = False
+        Me.CmdScegliPunto1.Text = "S"
+        Me.TTpRettaEsercizio.SetToolTip(Me.CmdScegliPunto1, "Scegli punto")
+        Me.CmdScegliPunto1.UseVisualStyleBackColor = False
+        Me.CmdScegliPunto1.Visible = False
+        '
+        'CmdCalcolaPunto1
+        '
+        Me.CmdCalcolaPunto1.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.CmdCalcolaPunto1.Location = New System.Drawing.Point(228, 8)
+        Me.CmdCalcolaPunto1.Name = "CmdCalcolaPunto1"
+        Me.CmdCalcolaPunto1.Size = New System.Drawing.Size(25, 28)
+        Me.CmdCalcolaPunto1.TabIndex = 5
+        Me.CmdCalcolaPunto1.TabStop = False
+        Me.CmdCalcolaPunto1.Text = "C"
+        Me.TTpRettaEsercizio.SetToolTip(Me.CmdCalcolaPunto1, "Sceglie, cambia, colore del punto")
+        Me.CmdCalcolaPunto1.UseVisualStyleBackColor = False
+        '
+        'Label22
+        '
+        Me.Label22.AutoSize = True
+        Me.Label22.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label22.Location = New System.Drawing.Point(18, 23)
+        Me.Label22.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(54, 15)
+        Me.Label22.TabIndex = 17
+        Me.Label22.Text = "&Etichetta"
+        Me.Label22.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label23
+        '
+        Me.Label23.AutoSize = True
+        Me.Label23.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label23.Location = New System.Drawing.Point(18, 45)
+        Me.Label23.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(98, 15)
+        Me.Label23.TabIndex = 13
+        Me.Label23.Text = "Temperatura  T1"
+        Me.Label23.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'CmdTipolinea
+        '
+        Me.CmdTipolinea.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.CmdTipolinea.Location = New System.Drawing.Point(226, 10)
+        Me.CmdTipolinea.Name = "CmdTipolinea"
+        Me.CmdTipolinea.Size = New System.Drawing.Size(25, 28)
+        Me.CmdTipolinea.TabIndex = 2
+        Me.CmdTipolinea.TabStop = False
+        Me.CmdTipolinea.Text = "C"
+        Me.CmdTipolinea.UseVisualStyleBackColor = False
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label6.Location = New System.Drawing.Point(18, 25)
+        Me.Label6.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(28, 13)
+        Me.Label6.TabIndex = 114
+        Me.Label6.Text = "Tipo"
+        '
+        'CkPotenzaTotale
+        '
+        Me.CkPotenzaTotale.AutoSize = True
+        Me.CkPotenzaTotale.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CkPotenzaTotale.Location = New System.Drawing.Point(4, 47)
+        Me.CkPotenzaTotale.Margin = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.CkPotenzaTotale.Name = "CkPotenzaTotale"
+        Me.CkPotenzaTotale.Size = New System.Drawing.Size(15, 14)
+        Me.CkPotenzaTotale.TabIndex = 111
+        Me.CkPotenzaTotale.UseVisualStyleBackColor = True
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(189, 47)
+        Me.Label2.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(30, 15)
+        Me.Label2.TabIndex = 110
+        Me.Label2.Text = "[kW]"
+        '
+        'EtiCodicePunto3
+        '
+        Me.EtiCodicePunto3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.EtiCodicePunto3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.EtiCodicePunto3.Location = New System.Drawing.Point(68, 20)
+        Me.EtiCodicePunto3.Name = "EtiCodicePunto3"
+        Me.EtiCodicePunto3.Size = New System.Drawing.Size(45, 22)
+        Me.EtiCodicePunto3.TabIndex = 97
+        Me.EtiCodicePunto3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.EtiCodicePunto3.Visible = False
+        '
+        'EtiFattoreDiCarico
+        '
+        Me.EtiFattoreDiCarico.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiFattoreDiCarico.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiFattoreDiCarico.Location = New System.Drawing.Point(219, 113)
+        Me.EtiFattoreDiCarico.Name = "EtiFattoreDiCarico"
+        Me.EtiFattoreDiCarico.Size = New System.Drawing.Size(53, 21)
+        Me.EtiFattoreDiCarico.TabIndex = 94
+        Me.EtiFattoreDiCarico.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtFattoreDiCarico
+        '
+        Me.TxtFattoreDiCarico.Location = New System.Drawing.Point(133, 113)
+        Me.TxtFattoreDiCarico.Margin = New System.Windows.Forms.Padding(5)
+        Me.TxtFattoreDiCarico.MaxLength = 5
+        Me.TxtFattoreDiCarico.Name = "TxtFattoreDiCarico"
+        Me.TxtFattoreDiCarico.Size = New System.Drawing.Size(53, 21)
+        Me.TxtFattoreDiCarico.TabIndex = 3
+        Me.TxtFattoreDiCarico.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.TxtFattoreDiCarico.Visible = False
+        '
+        'GrpAmbiente
+        '
+        Me.GrpAmbiente.BackColor = System.Drawing.SystemColors.Control
+        Me.GrpAmbiente.Controls.Add(Me.CkBloccatoPunto1)
+        Me.GrpAmbiente.Controls.Add(Me.EtiEtichettaCollegata1)
+        Me.GrpAmbiente.Controls.Add(Me.EtiUR1)
+        Me.GrpAmbiente.Controls.Add(Me.EtiTemperatura1)
+        Me.GrpAmbiente.Controls.Add(Me.EtiCodicePunto1)
+        Me.GrpAmbiente.Controls.Add(Me.CmdScegliPunto1)
+        Me.GrpAmbiente.Controls.Add(Me.CmdCalcolaPunto1)
+        Me.GrpAmbiente.Controls.Add(Me.Label22)
+        Me.GrpAmbiente.Controls.Add(Me.Label23)
+        Me.GrpAmbiente.Controls.Add(Me.Label25)
+        Me.GrpAmbiente.Controls.Add(Me.EtiUM_ur1)
+        Me.GrpAmbiente.Controls.Add(Me.Label26)
+        Me.GrpAmbiente.Controls.Add(Me.TxtEtichetta1)
+        Me.GrpAmbiente.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GrpAmbiente.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GrpAmbiente.Location = New System.Drawing.Point(5, 274)
+        Me.GrpAmbiente.Name = "GrpAmbiente"
+        Me.GrpAmbiente.Size = New System.Drawing.Size(255, 99)
+        Me.GrpAmbiente.TabIndex = 1
+        Me.GrpAmbiente.TabStop = False
+        Me.GrpAmbiente.Text = "Punto 1 - Dati Ambiente"
+        '
+        'CkBloccatoPunto1
+        '
+        Me.CkBloccatoPunto1.AutoSize = True
+        Me.CkBloccatoPunto1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CkBloccatoPunto1.Location = New System.Drawing.Point(3, 23)
+        Me.CkBloccatoPunto1.Name = "CkBloccatoPunto1"
+        Me.CkBloccatoPunto1.Size = New System.Drawing.Size(15, 14)
+        Me.CkBloccatoPunto1.TabIndex = 127
+        Me.CkBloccatoPunto1.TabStop = False
+        Me.CkBloccatoPunto1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.CkBloccatoPunto1.UseVisualStyleBackColor = True
+        '
+        'EtiUR1
+        '
+        Me.EtiUR1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiUR1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiUR1.Location = New System.Drawing.Point(133, 65)
+        Me.EtiUR1.Name = "EtiUR1"
+        Me.EtiUR1.Size = New System.Drawing.Size(53, 21)
+        Me.EtiUR1.TabIndex = 125
+        Me.EtiUR1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label25
+        '
+        Me.Label25.AutoSize = True
+        Me.Label25.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label25.Location = New System.Drawing.Point(18, 67)
+        Me.Label25.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(103, 15)
+        Me.Label25.TabIndex = 14
+        Me.Label25.Text = "Umid. Relat. UR1"
+        Me.Label25.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'EtiUM_ur1
+        '
+        Me.EtiUM_ur1.AutoSize = True
+        Me.EtiUM_ur1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EtiUM_ur1.Location = New System.Drawing.Point(192, 67)
+        Me.EtiUM_ur1.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.EtiUM_ur1.Name = "EtiUM_ur1"
+        Me.EtiUM_ur1.Size = New System.Drawing.Size(18, 15)
+        Me.EtiUM_ur1.TabIndex = 16
+        Me.EtiUM_ur1.Text = "%"
+        '
+        'Label26
+        '
+        Me.Label26.AutoSize = True
+        Me.Label26.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label26.Location = New System.Drawing.Point(192, 45)
+        Me.Label26.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(26, 15)
+        Me.Label26.TabIndex = 15
+        Me.Label26.Text = "[°C]"
+        '
+        'TxtEtichetta1
+        '
+        Me.TxtEtichetta1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.TxtEtichetta1.Location = New System.Drawing.Point(133, 19)
+        Me.TxtEtichetta1.Margin = New System.Windows.Forms.Padding(5)
+        Me.TxtEtichetta1.MaxLength = 3
+        Me.TxtEtichetta1.Name = "TxtEtichetta1"
+        Me.TxtEtichetta1.Size = New System.Drawing.Size(35, 21)
+        Me.TxtEtichetta1.TabIndex = 0
+        '
+        'EtiErroreDatiAmbiente
+        '
+        Me.EtiErroreDatiAmbiente.BackColor = System.Drawing.Color.Red
+        Me.EtiErroreDatiAmbiente.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.EtiErroreDatiAmbiente.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EtiErroreDatiAmbiente.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.EtiErroreDatiAmbiente.Location = New System.Drawing.Point(215, 67)
+        Me.EtiErroreDatiAmbiente.Name = "EtiErroreDatiAmbiente"
+        Me.EtiErroreDatiAmbiente.Size = New System.Drawing.Size(184, 46)
+        Me.EtiErroreDatiAmbiente.TabIndex = 111
+        Me.EtiErroreDatiAmbiente.Text = "Troppi valori selezionati" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Eliminare una selezione"
+        Me.EtiErroreDatiAmbiente.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.EtiErroreDatiAmbiente.Visible = False
+        '
+        'CmdScegliPunto2
+        '
+        Me.CmdScegliPunto2.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.CmdScegliPunto2.Location = New System.Drawing.Point(228, 34)
+        Me.CmdScegliPunto2.Name = "CmdScegliPunto2"
+        Me.CmdScegliPunto2.Size = New System.Drawing.Size(25, 28)
+        Me.CmdScegliPunto2.TabIndex = 127
+        Me.CmdScegliPunto2.TabStop = False
+        Me.CmdScegliPunto2.Text = "S"
+        Me.TTpRettaEsercizio.SetToolTip(Me.CmdScegliPunto2, "Scegli punto")
+        Me.CmdScegliPunto2.UseVisualStyleBackColor = False
+        Me.CmdScegliPunto2.Visible = False
+        '
+        'CkPunti
+        '
+        Me.CkPunti.AutoSize = True
+        Me.CkPunti.Checked = True
+        Me.CkPunti.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CkPunti.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CkPunti.Location = New System.Drawing.Point(149, 17)
+        Me.CkPunti.Name = "CkPunti"
+        Me.CkPunti.Size = New System.Drawing.Size(54, 19)
+        Me.CkPunti.TabIndex = 1
+        Me.CkPunti.Text = "Punti"
+        Me.CkPunti.UseVisualStyleBackColor = True
+        '
+        'EtiCodiceTrasformazione
+        '
+        Me.EtiCodiceTrasformazione.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.EtiCodiceTrasformazione.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.EtiCodiceTrasformazione.Location = New System.Drawing.Point(60, 14)
+        Me.EtiCodiceTrasformazione.Name = "EtiCodiceTrasformazione"
+        Me.EtiCodiceTrasformazione.Size = New System.Drawing.Size(55, 22)
+        Me.EtiCodiceTrasformazione.TabIndex = 99
+        Me.EtiCodiceTrasformazione.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.EtiCodiceTrasformazione.Visible = False
+        '
+        'CkTrasformazione
+        '
+        Me.CkTrasformazione.AutoSize = True
+        Me.CkTrasformazione.Checked = True
+        Me.CkTrasformazione.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CkTrasformazione.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CkTrasformazione.Location = New System.Drawing.Point(14, 17)
+        Me.CkTrasformazione.Name = "CkTrasformazione"
+        Me.CkTrasformazione.Size = New System.Drawing.Size(112, 19)
+        Me.CkTrasformazione.TabIndex = 0
+        Me.CkTrasformazione.Text = "Trasformazione"
+        Me.CkTrasformazione.UseVisualStyleBackColor = True
+        '
+        'GroupBox7
+        '
+        Me.GroupBox7.BackColor = System.Drawing.SystemColors.Control
+        Me.GroupBox7.Controls.Add(Me.CkPunti)
+        Me.GroupBox7.Controls.Add(Me.EtiCodiceTrasformazione)
+        Me.GroupBox7.Controls.Add(Me.CkTrasformazione)
+        Me.GroupBox7.Controls.Add(Me.CmdTipolinea)
+        Me.GroupBox7.Location = New System.Drawing.Point(5, 226)
+        Me.GroupBox7.Name = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(255, 40)
+        Me.GroupBox7.TabIndex = 42
+        Me.GroupBox7.TabStop = False
+        Me.GroupBox7.Text = "Grafici"
+        '
+        'CmdNuovo
+        '
+        Me.CmdNuovo.BackColor = System.Drawing.SystemColors.Control
+        Me.CmdNuovo.Cursor = System.Windows.Forms.Cursors.Arrow
+        Me.CmdNuovo.Dock = System.Windows.Forms.DockStyle.Top
+        Me.CmdNuovo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdNuovo.ForeColor = System.Drawing.Color.Black
+        Me.CmdNuovo.Location = New System.Drawing.Point(0, 2)
+        Me.CmdNuovo.Margin = New System.Windows.Forms.Padding(0, 2, 1, 1)
+        Me.CmdNuovo.Name = "CmdNuovo"
+        Me.CmdNuovo.Size = New System.Drawing.Size(84, 25)
+        Me.CmdNuovo.TabIndex = 0
+        Me.CmdNuovo.TabStop = False
+        Me.CmdNuovo.Text = "&Nuovo"
+        Me.CmdNuovo.UseVisualStyleBackColor = False
+        '
+        'CmdSalva
+        '
+        Me.CmdSalva.BackColor = System.Drawing.SystemColors.Control
+        Me.CmdSalva.Cursor = System.Windows.Forms.Cursors.Arrow
+        Me.CmdSalva.Enabled = False
+        Me.CmdSalva.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdSalva.ForeColor = System.Drawing.Color.Black
+        Me.CmdSalva.Location = New System.Drawing.Point(86, 2)
+        Me.CmdSalva.Margin = New System.Windows.Forms.Padding(1, 2, 0, 1)
+        Me.CmdSalva.Name = "CmdSalva"
+        Me.CmdSalva.Size = New System.Drawing.Size(84, 25)
+        Me.CmdSalva.TabIndex = 1
+        Me.CmdSalva.TabStop = False
+        Me.CmdSalva.Text = "&Salva"
+        Me.CmdSalva.UseVisualStyleBackColor = False
+        '
+        'CmdCollega
+        '
+        Me.CmdCollega.BackColor = System.Drawing.SystemColors.Control
+        Me.CmdCollega.Cursor = System.Windows.Forms.Cursors.Arrow
+        Me.CmdCollega.Dock = System.Windows.Forms.DockStyle.Top
+        Me.CmdCollega.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdCollega.ForeColor = System.Drawing.Color.Black
+        Me.CmdCollega.Location = New System.Drawing.Point(171, 2)
+        Me.CmdCollega.Margin = New System.Windows.Forms.Padding(1, 2, 0, 1)
+        Me.CmdCollega.Name = "CmdCollega"
+        Me.CmdCollega.Size = New System.Drawing.Size(84, 25)
+        Me.CmdCollega.TabIndex = 2
+        Me.CmdCollega.TabStop = False
+        Me.CmdCollega.Text = "&Collega"
+        Me.CmdCollega.UseVisualStyleBackColor = False
+        '
+        'CmddatiProva
+        '
+        Me.CmddatiProva.BackColor = System.Drawing.SystemColors.Control
+        Me.CmddatiProva.Cursor = System.Windows.Forms.Cursors.Arrow
+        Me.CmddatiProva.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmddatiProva.ForeColor = System.Drawing.Color.Black
+        Me.CmddatiProva.Location = New System.Drawing.Point(1, 30)
+        Me.CmddatiProva.Margin = New System.Windows.Forms.Padding(1, 2, 1, 1)
+        Me.CmddatiProva.Name = "CmddatiProva"
+        Me.CmddatiProva.Size = New System.Drawing.Size(84, 25)
+        Me.CmddatiProva.TabIndex = 3
+        Me.CmddatiProva.TabStop = False
+        Me.CmddatiProva.Text = "&Dati Prova"
+        Me.CmddatiProva.UseVisualStyleBackColor = False
+        '
+        'Cmdcalcola
+        '
+        Me.Cmdcalcola.BackColor = System.Drawing.SystemColors.Control
+        Me.Cmdcalcola.Cursor = System.Windows.Forms.Cursors.Arrow
+        Me.Cmdcalcola.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Cmdcalcola.ForeColor = System.Drawing.Color.Black
+        Me.Cmdcalcola.Location = New System.Drawing.Point(87, 30)
+        Me.Cmdcalcola.Margin = New System.Windows.Forms.Padding(1, 2, 1, 1)
+        Me.Cmdcalcola.Name = "Cmdcalcola"
+        Me.Cmdcalcola.Size = New System.Drawing.Size(84, 25)
+        Me.Cmdcalcola.TabIndex = 4
+        Me.Cmdcalcola.TabStop = False
+        Me.Cmdcalcola.Text = "&Calcola"
+        Me.Cmdcalcola.UseVisualStyleBackColor = False
+        '
+        'CheckBox3
+        '
+        Me.CheckBox3.AutoCheck = False
+        Me.CheckBox3.AutoSize = True
+        Me.CheckBox3.Checked = True
+        Me.CheckBox3.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox3.Location = New System.Drawing.Point(12, 20)
+        Me.CheckBox3.Name = "CheckBox3"
+        Me.CheckBox3.Size = New System.Drawing.Size(76, 19)
+        Me.CheckBox3.TabIndex = 1
+        Me.CheckBox3.Text = "Punto P1"
+        Me.CheckBox3.UseVisualStyleBackColor = True
+        '
+        'CmbDatiIngresso
+        '
+        Me.CmbDatiIngresso.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmbDatiIngresso.FormattingEnabled = True
+        Me.CmbDatiIngresso.Location = New System.Drawing.Point(4, 42)
+        Me.CmbDatiIngresso.Name = "CmbDatiIngresso"
+        Me.CmbDatiIngresso.Size = New System.Drawing.Size(245, 23)
+        Me.CmbDatiIngresso.TabIndex = 0
+        '
+        'CmdChiudi
+        '
+        Me.CmdChiudi.BackColor = System.Drawing.SystemColors.Control
+        Me.CmdChiudi.Cursor = System.Windows.Forms.Cursors.Arrow
+        Me.CmdChiudi.Dock = System.Windows.Forms.DockStyle.Top
+        Me.CmdChiudi.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdChiudi.ForeColor = System.Drawing.Color.Black
+        Me.CmdChiudi.Location = New System.Drawing.Point(173, 29)
+        Me.CmdChiudi.Margin = New System.Windows.Forms.Padding(1, 1, 0, 1)
+        Me.CmdChiudi.Name = "CmdChiudi"
+        Me.CmdChiudi.Size = New System.Drawing.Size(84, 25)
+        Me.CmdChiudi.TabIndex = 5
+        Me.CmdChiudi.TabStop = False
+        Me.CmdChiudi.Text = "&Chiudi"
+        Me.CmdChiudi.UseVisualStyleBackColor = False
+        '
+        'GroupBox6
+        '
+        Me.GroupBox6.BackColor = System.Drawing.SystemColors.Control
+        Me.GroupBox6.Controls.Add(Me.CheckBox4)
+        Me.GroupBox6.Controls.Add(Me.CheckBox3)
+        Me.GroupBox6.Controls.Add(Me.CmbDatiIngresso)
+        Me.GroupBox6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox6.Location = New System.Drawing.Point(5, 148)
+        Me.GroupBox6.Name = "GroupBox6"
+        Me.GroupBox6.Size = New System.Drawing.Size(255, 70)
+        Me.GroupBox6.TabIndex = 0
+        Me.GroupBox6.TabStop = False
+        Me.GroupBox6.Text = "&Dati da fornire"
+        '
+        'CheckBox4
+        '
+        Me.CheckBox4.AutoCheck = False
+        Me.CheckBox4.AutoSize = True
+        Me.CheckBox4.Checked = True
+        Me.CheckBox4.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox4.Location = New System.Drawing.Point(115, 20)
+        Me.CheckBox4.Name = "CheckBox4"
+        Me.CheckBox4.Size = New System.Drawing.Size(68, 19)
+        Me.CheckBox4.TabIndex = 2
+        Me.CheckBox4.Text = "Punto 2"
+        Me.CheckBox4.UseVisualStyleBackColor = True
+        Me.CheckBox4.Visible = False
+        '
+        'EtiTipoTrasformazione
+        '
+        Me.EtiTipoTrasformazione.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiTipoTrasformazione.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiTipoTrasformazione.Location = New System.Drawing.Point(116, 21)
+        Me.EtiTipoTrasformazione.Name = "EtiTipoTrasformazione"
+        Me.EtiTipoTrasformazione.Size = New System.Drawing.Size(70, 21)
+        Me.EtiTipoTrasformazione.TabIndex = 113
+        Me.EtiTipoTrasformazione.Text = "xxxxxxxxx"
+        Me.EtiTipoTrasformazione.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'EtiNomeTrasformazione
+        '
+        Me.EtiNomeTrasformazione.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiNomeTrasformazione.Dock = System.Windows.Forms.DockStyle.Top
+        Me.EtiNomeTrasformazione.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EtiNomeTrasformazione.Location = New System.Drawing.Point(5, 64)
+        Me.EtiNomeTrasformazione.Name = "EtiNomeTrasformazione"
+        Me.EtiNomeTrasformazione.Size = New System.Drawing.Size(255, 40)
+        Me.EtiNomeTrasformazione.TabIndex = 3
+        Me.EtiNomeTrasformazione.Text = "RETTA D'ESERCIZIO" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "U.T.A."
+        Me.EtiNomeTrasformazione.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'FlowLayoutPanel1
+        '
+        Me.FlowLayoutPanel1.Controls.Add(Me.CmdNuovo)
+        Me.FlowLayoutPanel1.Controls.Add(Me.CmdSalva)
+        Me.FlowLayoutPanel1.Controls.Add(Me.CmdCollega)
+        Me.FlowLayoutPanel1.Controls.Add(Me.CmddatiProva)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Cmdcalcola)
+        Me.FlowLayoutPanel1.Controls.Add(Me.CmdChiudi)
+        Me.FlowLayoutPanel1.Location = New System.Drawing.Point(3, 3)
+        Me.FlowLayoutPanel1.Margin = New System.Windows.Forms.Padding(1)
+        Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
+        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(257, 58)
+        Me.FlowLayoutPanel1.TabIndex = 41
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(189, 70)
+        Me.Label7.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(30, 15)
+        Me.Label7.TabIndex = 80
+        Me.Label7.Text = "[kW]"
+        '
+        'EtiCodTrasf_TracciaBreve
+        '
+        Me.EtiCodTrasf_TracciaBreve.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.EtiCodTrasf_TracciaBreve.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiCodTrasf_TracciaBreve.Dock = System.Windows.Forms.DockStyle.Top
+        Me.EtiCodTrasf_TracciaBreve.Location = New System.Drawing.Point(5, 106)
+        Me.EtiCodTrasf_TracciaBreve.Name = "EtiCodTrasf_TracciaBreve"
+        Me.EtiCodTrasf_TracciaBreve.Size = New System.Drawing.Size(255, 37)
+        Me.EtiCodTrasf_TracciaBreve.TabIndex = 82
+        Me.EtiCodTrasf_TracciaBreve.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.BackColor = System.Drawing.SystemColors.Control
+        Me.GroupBox2.Controls.Add(Me.TxtPortata2)
+        Me.GroupBox2.Controls.Add(Me.EtiEtichettaCollegata2)
+        Me.GroupBox2.Controls.Add(Me.EtiErroreDatiPunto2)
+        Me.GroupBox2.Controls.Add(Me.CkPortata2)
+        Me.GroupBox2.Controls.Add(Me.CmdScegliPunto2)
+        Me.GroupBox2.Controls.Add(Me.EtiCodicePunto2)
+        Me.GroupBox2.Controls.Add(Me.EtiPortata2)
+        Me.GroupBox2.Controls.Add(Me.EtiUR2)
+        Me.GroupBox2.Controls.Add(Me.CmdCalcolaPunto2)
+        Me.GroupBox2.Controls.Add(Me.Label17)
+        Me.GroupBox2.Controls.Add(Me.CmbUnitaMisuraAria)
+        Me.GroupBox2.Controls.Add(Me.EtiTemperatura2)
+        Me.GroupBox2.Controls.Add(Me.Label32)
+        Me.GroupBox2.Controls.Add(Me.Label33)
+        Me.GroupBox2.Controls.Add(Me.Label14)
+        Me.GroupBox2.Controls.Add(Me.Eti_E1)
+        Me.GroupBox2.Controls.Add(Me.Label27)
+        Me.GroupBox2.Controls.Add(Me.TxtEtichetta2)
+        Me.GroupBox2.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GroupBox2.Location = New System.Drawing.Point(5, 381)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(255, 115)
+        Me.GroupBox2.TabIndex = 2
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "Punto 2 - Dati Immissione"
+        '
+        'TxtPortata2
+        '
+        Me.TxtPortata2.Location = New System.Drawing.Point(133, 89)
+        Me.TxtPortata2.Margin = New System.Windows.Forms.Padding(5)
+        Me.TxtPortata2.MaxLength = 6
+        Me.TxtPortata2.Name = "TxtPortata2"
+        Me.TxtPortata2.Size = New System.Drawing.Size(53, 21)
+        Me.TxtPortata2.TabIndex = 4
+        Me.TxtPortata2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'EtiEtichettaCollegata2
+        '
+        Me.EtiEtichettaCollegata2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.EtiEtichettaCollegata2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.EtiEtichettaCollegata2.Location = New System.Drawing.Point(170, 18)
+        Me.EtiEtichettaCollegata2.Name = "EtiEtichettaCollegata2"
+        Me.EtiEtichettaCollegata2.Size = New System.Drawing.Size(45, 22)
+        Me.EtiEtichettaCollegata2.TabIndex = 128
+        Me.EtiEtichettaCollegata2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.EtiEtichettaCollegata2.Visible = False
+        '
+        'EtiErroreDatiPunto2
+        '
+        Me.EtiErroreDatiPunto2.BackColor = System.Drawing.Color.Red
+        Me.EtiErroreDatiPunto2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.EtiErroreDatiPunto2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EtiErroreDatiPunto2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.EtiErroreDatiPunto2.Location = New System.Drawing.Point(226, 42)
+        Me.EtiErroreDatiPunto2.Name = "EtiErroreDatiPunto2"
+        Me.EtiErroreDatiPunto2.Size = New System.Drawing.Size(184, 48)
+        Me.EtiErroreDatiPunto2.TabIndex = 112
+        Me.EtiErroreDatiPunto2.Text = "Troppi valori selezionati" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Eliminare una selezione"
+        Me.EtiErroreDatiPunto2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.EtiErroreDatiPunto2.Visible = False
+        '
+        'CkPortata2
+        '
+        Me.CkPortata2.AutoSize = True
+        Me.CkPortata2.Checked = True
+        Me.CkPortata2.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CkPortata2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CkPortata2.Location = New System.Drawing.Point(3, 92)
+        Me.CkPortata2.Name = "CkPortata2"
+        Me.CkPortata2.Size = New System.Drawing.Size(15, 14)
+        Me.CkPortata2.TabIndex = 111
+        Me.CkPortata2.UseVisualStyleBackColor = True
+        '
+        'EtiCodicePunto2
+        '
+        Me.EtiCodicePunto2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.EtiCodicePunto2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.EtiCodicePunto2.Location = New System.Drawing.Point(85, 19)
+        Me.EtiCodicePunto2.Name = "EtiCodicePunto2"
+        Me.EtiCodicePunto2.Size = New System.Drawing.Size(45, 22)
+        Me.EtiCodicePunto2.TabIndex = 96
+        Me.EtiCodicePunto2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'EtiPortata2
+        '
+        Me.EtiPortata2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiPortata2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiPortata2.Location = New System.Drawing.Point(204, 85)
+        Me.EtiPortata2.Name = "EtiPortata2"
+        Me.EtiPortata2.Size = New System.Drawing.Size(53, 21)
+        Me.EtiPortata2.TabIndex = 94
+        Me.EtiPortata2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'EtiUR2
+        '
+        Me.EtiUR2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiUR2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiUR2.Location = New System.Drawing.Point(133, 65)
+        Me.EtiUR2.Name = "EtiUR2"
+        Me.EtiUR2.Size = New System.Drawing.Size(53, 21)
+        Me.EtiUR2.TabIndex = 89
+        Me.EtiUR2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'CmdCalcolaPunto2
+        '
+        Me.CmdCalcolaPunto2.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.CmdCalcolaPunto2.Location = New System.Drawing.Point(228, 7)
+        Me.CmdCalcolaPunto2.Name = "CmdCalcolaPunto2"
+        Me.CmdCalcolaPunto2.Size = New System.Drawing.Size(25, 28)
+        Me.CmdCalcolaPunto2.TabIndex = 76
+        Me.CmdCalcolaPunto2.TabStop = False
+        Me.CmdCalcolaPunto2.Text = "C"
+        Me.CmdCalcolaPunto2.UseVisualStyleBackColor = False
+        '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label17.Location = New System.Drawing.Point(18, 92)
+        Me.Label17.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(73, 15)
+        Me.Label17.TabIndex = 20
+        Me.Label17.Text = "Portata  Aria"
+        Me.Label17.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'CmbUnitaMisuraAria
+        '
+        Me.CmbUnitaMisuraAria.FormattingEnabled = True
+        Me.CmbUnitaMisuraAria.Items.AddRange(New Object() {"Acqua", "Olio"})
+        Me.CmbUnitaMisuraAria.Location = New System.Drawing.Point(197, 88)
+        Me.CmbUnitaMisuraAria.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.CmbUnitaMisuraAria.Name = "CmbUnitaMisuraAria"
+        Me.CmbUnitaMisuraAria.Size = New System.Drawing.Size(58, 23)
+        Me.CmbUnitaMisuraAria.TabIndex = 5
+        Me.CmbUnitaMisuraAria.TabStop = False
+        '
+        'EtiTemperatura2
+        '
+        Me.EtiTemperatura2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiTemperatura2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiTemperatura2.Location = New System.Drawing.Point(133, 42)
+        Me.EtiTemperatura2.Name = "EtiTemperatura2"
+        Me.EtiTemperatura2.Size = New System.Drawing.Size(53, 21)
+        Me.EtiTemperatura2.TabIndex = 88
+        Me.EtiTemperatura2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label32
+        '
+        Me.Label32.AutoSize = True
+        Me.Label32.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label32.Location = New System.Drawing.Point(192, 68)
+        Me.Label32.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(18, 15)
+        Me.Label32.TabIndex = 26
+        Me.Label32.Text = "%"
+        '
+        'Label33
+        '
+        Me.Label33.AutoSize = True
+        Me.Label33.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label33.Location = New System.Drawing.Point(192, 45)
+        Me.Label33.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Size = New System.Drawing.Size(26, 15)
+        Me.Label33.TabIndex = 25
+        Me.Label33.Text = "[°C]"
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label14.Location = New System.Drawing.Point(18, 23)
+        Me.Label14.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(54, 15)
+        Me.Label14.TabIndex = 23
+        Me.Label14.Text = "&Etichetta"
+        '
+        'Eti_E1
+        '
+        Me.Eti_E1.AutoSize = True
+        Me.Eti_E1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Eti_E1.Location = New System.Drawing.Point(18, 45)
+        Me.Eti_E1.Margin = New System.Windows.Forms.Padding(0)
+        Me.Eti_E1.Name = "Eti_E1"
+        Me.Eti_E1.Size = New System.Drawing.Size(98, 15)
+        Me.Eti_E1.TabIndex = 21
+        Me.Eti_E1.Text = "Temperatura  T2"
+        '
+        'Label27
+        '
+        Me.Label27.AutoSize = True
+        Me.Label27.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label27.Location = New System.Drawing.Point(18, 68)
+        Me.Label27.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(103, 15)
+        Me.Label27.TabIndex = 22
+        Me.Label27.Text = "Umid. Relat. UR2"
+        '
+        'TxtEtichetta2
+        '
+        Me.TxtEtichetta2.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.TxtEtichetta2.Location = New System.Drawing.Point(133, 19)
+        Me.TxtEtichetta2.Margin = New System.Windows.Forms.Padding(5)
+        Me.TxtEtichetta2.MaxLength = 3
+        Me.TxtEtichetta2.Name = "TxtEtichetta2"
+        Me.TxtEtichetta2.Size = New System.Drawing.Size(35, 21)
+        Me.TxtEtichetta2.TabIndex = 0
+        '
+        'GrpDatiVapore
+        '
+        Me.GrpDatiVapore.BackColor = System.Drawing.SystemColors.Control
+        Me.GrpDatiVapore.Controls.Add(Me.TxtPotenzaLatente)
+        Me.GrpDatiVapore.Controls.Add(Me.Label6)
+        Me.GrpDatiVapore.Controls.Add(Me.EtiErroreDatiAmbiente)
+        Me.GrpDatiVapore.Controls.Add(Me.EtiTipoTrasformazione)
+        Me.GrpDatiVapore.Controls.Add(Me.CkPotenzaTotale)
+        Me.GrpDatiVapore.Controls.Add(Me.Label2)
+        Me.GrpDatiVapore.Controls.Add(Me.EtiCodicePunto3)
+        Me.GrpDatiVapore.Controls.Add(Me.EtiFattoreDiCarico)
+        Me.GrpDatiVapore.Controls.Add(Me.TxtFattoreDiCarico)
+        Me.GrpDatiVapore.Controls.Add(Me.Label7)
+        Me.GrpDatiVapore.Controls.Add(Me.Label1)
+        Me.GrpDatiVapore.Controls.Add(Me.TxtPotenzaSensibile)
+        Me.GrpDatiVapore.Controls.Add(Me.Label30)
+        Me.GrpDatiVapore.Controls.Add(Me.EtiPotenzaLatente)
+        Me.GrpDatiVapore.Controls.Add(Me.TxtPotenzaTotale)
+        Me.GrpDatiVapore.Controls.Add(Me.EtiPotenzaSensibile)
+        Me.GrpDatiVapore.Controls.Add(Me.Label29)
+        Me.GrpDatiVapore.Controls.Add(Me.Label10)
+        Me.GrpDatiVapore.Controls.Add(Me.Eti_E2)
+        Me.GrpDatiVapore.Controls.Add(Me.CkPotenzaSensibile)
+        Me.GrpDatiVapore.Controls.Add(Me.CkPotenzaLatente)
+        Me.GrpDatiVapore.Controls.Add(Me.CkFattoreDiCarico)
+        Me.GrpDatiVapore.Controls.Add(Me.EtiPotenzaTotale)
+        Me.GrpDatiVapore.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GrpDatiVapore.Location = New System.Drawing.Point(5, 504)
+        Me.GrpDatiVapore.Name = "GrpDatiVapore"
+        Me.GrpDatiVapore.Size = New System.Drawing.Size(255, 142)
+        Me.GrpDatiVapore.TabIndex = 3
+        Me.GrpDatiVapore.TabStop = False
+        Me.GrpDatiVapore.Text = "Dati Impianto"
+        '
+        'TxtPotenzaLatente
+        '
+        Me.TxtPotenzaLatente.Location = New System.Drawing.Point(133, 90)
+        Me.TxtPotenzaLatente.Margin = New System.Windows.Forms.Padding(5)
+        Me.TxtPotenzaLatente.MaxLength = 5
+        Me.TxtPotenzaLatente.Name = "TxtPotenzaLatente"
+        Me.TxtPotenzaLatente.Size = New System.Drawing.Size(53, 21)
+        Me.TxtPotenzaLatente.TabIndex = 2
+        Me.TxtPotenzaLatente.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.TxtPotenzaLatente.Visible = False
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(18, 116)
+        Me.Label1.Margin = New System.Windows.Forms.Padding(0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(112, 15)
+        Me.Label1.TabIndex = 54
+        Me.Label1.Text = "Fattore di Carico Fc"
+        '
+        'TxtPotenzaSensibile
+        '
+        Me.TxtPotenzaSensibile.Location = New System.Drawing.Point(133, 67)
+        Me.TxtPotenzaSensibile.Margin = New System.Windows.Forms.Padding(5)
+        Me.TxtPotenzaSensibile.MaxLength = 5
+        Me.TxtPotenzaSensibile.Name = "TxtPotenzaSensibile"
+        Me.TxtPotenzaSensibile.Size = New System.Drawing.Size(53, 21)
+        Me.TxtPotenzaSensibile.TabIndex = 1
+        Me.TxtPotenzaSensibile.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.TxtPotenzaSensibile.Visible = False
+        '
+        'Label30
+        '
+        Me.Label30.AutoSize = True
+        Me.Label30.Location = New System.Drawing.Point(18, 93)
+        Me.Label30.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(96, 15)
+        Me.Label30.TabIndex = 68
+        Me.Label30.Text = "Potenza Latente"
+        '
+        'EtiPotenzaLatente
+        '
+        Me.EtiPotenzaLatente.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiPotenzaLatente.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiPotenzaLatente.Location = New System.Drawing.Point(219, 90)
+        Me.EtiPotenzaLatente.Name = "EtiPotenzaLatente"
+        Me.EtiPotenzaLatente.Size = New System.Drawing.Size(53, 21)
+        Me.EtiPotenzaLatente.TabIndex = 73
+        Me.EtiPotenzaLatente.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtPotenzaTotale
+        '
+        Me.TxtPotenzaTotale.Location = New System.Drawing.Point(133, 44)
+        Me.TxtPotenzaTotale.Margin = New System.Windows.Forms.Padding(5)
+        Me.TxtPotenzaTotale.MaxLength = 5
+        Me.TxtPotenzaTotale.Name = "TxtPotenzaTotale"
+        Me.TxtPotenzaTotale.Size = New System.Drawing.Size(53, 21)
+        Me.TxtPotenzaTotale.TabIndex = 0
+        Me.TxtPotenzaTotale.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.TxtPotenzaTotale.Visible = False
+        '
+        'EtiPotenzaSensibile
+        '
+        Me.EtiPotenzaSensibile.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiPotenzaSensibile.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiPotenzaSensibile.Location = New System.Drawing.Point(219, 67)
+        Me.EtiPotenzaSensibile.Name = "EtiPotenzaSensibile"
+        Me.EtiPotenzaSensibile.Size = New System.Drawing.Size(53, 21)
+        Me.EtiPotenzaSensibile.TabIndex = 67
+        Me.EtiPotenzaSensibile.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label29
+        '
+        Me.Label29.AutoSize = True
+        Me.Label29.Location = New System.Drawing.Point(189, 93)
+        Me.Label29.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(30, 15)
+        Me.Label29.TabIndex = 69
+        Me.Label29.Text = "[kW]"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Location = New System.Drawing.Point(18, 70)
+        Me.Label10.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(106, 15)
+        Me.Label10.TabIndex = 74
+        Me.Label10.Text = "Potenza Sensibile"
+        '
+        'Eti_E2
+        '
+        Me.Eti_E2.AutoSize = True
+        Me.Eti_E2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Eti_E2.Location = New System.Drawing.Point(18, 48)
+        Me.Eti_E2.Margin = New System.Windows.Forms.Padding(0)
+        Me.Eti_E2.Name = "Eti_E2"
+        Me.Eti_E2.Size = New System.Drawing.Size(79, 13)
+        Me.Eti_E2.TabIndex = 54
+        Me.Eti_E2.Text = "Potenza Totale"
+        '
+        'CkPotenzaSensibile
+        '
+        Me.CkPotenzaSensibile.AutoSize = True
+        Me.CkPotenzaSensibile.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CkPotenzaSensibile.Location = New System.Drawing.Point(4, 70)
+        Me.CkPotenzaSensibile.Margin = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.CkPotenzaSensibile.Name = "CkPotenzaSensibile"
+        Me.CkPotenzaSensibile.Size = New System.Drawing.Size(15, 14)
+        Me.CkPotenzaSensibile.TabIndex = 108
+        Me.CkPotenzaSensibile.UseVisualStyleBackColor = True
+        '
+        'CkPotenzaLatente
+        '
+        Me.CkPotenzaLatente.AutoSize = True
+        Me.CkPotenzaLatente.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CkPotenzaLatente.Location = New System.Drawing.Point(3, 93)
+        Me.CkPotenzaLatente.Margin = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.CkPotenzaLatente.Name = "CkPotenzaLatente"
+        Me.CkPotenzaLatente.Size = New System.Drawing.Size(15, 14)
+        Me.CkPotenzaLatente.TabIndex = 105
+        Me.CkPotenzaLatente.UseVisualStyleBackColor = True
+        '
+        'CkFattoreDiCarico
+        '
+        Me.CkFattoreDiCarico.AutoSize = True
+        Me.CkFattoreDiCarico.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CkFattoreDiCarico.Location = New System.Drawing.Point(4, 116)
+        Me.CkFattoreDiCarico.Margin = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.CkFattoreDiCarico.Name = "CkFattoreDiCarico"
+        Me.CkFattoreDiCarico.Size = New System.Drawing.Size(15, 14)
+        Me.CkFattoreDiCarico.TabIndex = 107
+        Me.CkFattoreDiCarico.UseVisualStyleBackColor = True
+        '
+        'EtiPotenzaTotale
+        '
+        Me.EtiPotenzaTotale.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.EtiPotenzaTotale.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.EtiPotenzaTotale.Location = New System.Drawing.Point(215, 43)
+        Me.EtiPotenzaTotale.Name = "EtiPotenzaTotale"
+        Me.EtiPotenzaTotale.Size = New System.Drawing.Size(53, 21)
+        Me.EtiPotenzaTotale.TabIndex = 112
+        Me.EtiPotenzaTotale.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TlpLavoro
+        '
+        Me.TlpLavoro.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.TlpLavoro.CellBorderStyle = System.Windows.Forms.TableLayoutPanelCellBorderStyle.Inset
+        Me.TlpLavoro.ColumnCount = 1
+        Me.TlpLavoro.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TlpLavoro.Controls.Add(Me.EtiCodTrasf_TracciaBreve, 0, 2)
+        Me.TlpLavoro.Controls.Add(Me.GroupBox2, 0, 6)
+        Me.TlpLavoro.Controls.Add(Me.GrpDatiVapore, 0, 7)
+        Me.TlpLavoro.Controls.Add(Me.GrpAmbiente, 0, 5)
+        Me.TlpLavoro.Controls.Add(Me.EtiNomeTrasformazione, 0, 1)
+        Me.TlpLavoro.Controls.Add(Me.FlowLayoutPanel1, 0, 0)
+        Me.TlpLavoro.Controls.Add(Me.GroupBox6, 0, 3)
+        Me.TlpLavoro.Controls.Add(Me.GroupBox7, 0, 4)
+        Me.TlpLavoro.Dock = System.Windows.Forms.DockStyle.Left
+        Me.TlpLavoro.Location = New System.Drawing.Point(0, 0)
+        Me.TlpLavoro.Margin = New System.Windows.Forms.Padding(0)
+        Me.TlpLavoro.Name = "TlpLavoro"
+        Me.TlpLavoro.RowCount = 10
+        Me.TlpLavoro.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TlpLavoro.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TlpLavoro.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TlpLavoro.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TlpLavoro.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TlpLavoro.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TlpLavoro.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TlpLavoro.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TlpLavoro.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TlpLavoro.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TlpLavoro.Size = New System.Drawing.Size(265, 809)
+        Me.TlpLavoro.TabIndex = 43
+        '
+        'FrmRettaEsercizio
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(294, 809)
+        Me.Controls.Add(Me.TlpLavoro)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "FrmRettaEsercizio"
+        Me.Text = "FrmRettaEsercizio"
+        Me.GrpAmbiente.ResumeLayout(False)
+        Me.GrpAmbiente.PerformLayout()
+        Me.GroupBox7.ResumeLayout(False)
+        Me.GroupBox7.PerformLayout()
+        Me.GroupBox6.ResumeLayout(False)
+        Me.GroupBox6.PerformLayout()
+        Me.FlowLayoutPanel1.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        Me.GrpDatiVapore.ResumeLayout(False)
+        Me.GrpDatiVapore.PerformLayout()
+        Me.TlpLavoro.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents EtiEtichettaCollegata1 As System.Windows.Forms.Label
+    Friend WithEvents EtiTemperatura1 As System.Windows.Forms.Label
+    Friend WithEvents TTpRettaEsercizio As System.Windows.Forms.ToolTip
+    Friend WithEvents EtiCodicePunto1 As System.Windows.Forms.Label
+    Friend WithEvents CmdScegliPunto1 As System.Windows.Forms.Button
+    Friend WithEvents CmdCalcolaPunto1 As System.Windows.Forms.Button
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents CmdTipolinea As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents CkPotenzaTotale As System.Windows.Forms.CheckBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents EtiCodicePunto3 As System.Windows.Forms.Label
+    Friend WithEvents EtiFattoreDiCarico As System.Windows.Forms.Label
+    Friend WithEvents TxtFattoreDiCarico As System.Windows.Forms.TextBox
+    Friend WithEvents GrpAmbiente As System.Windows.Forms.GroupBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents EtiUM_ur1 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents TxtEtichetta1 As System.Windows.Forms.TextBox
+    Friend WithEvents EtiErroreDatiAmbiente As System.Windows.Forms.Label
+    Friend WithEvents CkPunti As System.Windows.Forms.CheckBox
+    Friend WithEvents EtiCodiceTrasformazione As System.Windows.Forms.Label
+    Friend WithEvents CkTrasformazione As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Private WithEvents CmdNuovo As System.Windows.Forms.Button
+    Private WithEvents CmdSalva As System.Windows.Forms.Button
+    Private WithEvents CmdCollega As System.Windows.Forms.Button
+    Private WithEvents CmddatiProva As System.Windows.Forms.Button
+    Private WithEvents Cmdcalcola As System.Windows.Forms.Button
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CmbDatiIngresso As System.Windows.Forms.ComboBox
+    Private WithEvents CmdChiudi As System.Windows.Forms.Button
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents EtiTipoTrasformazione As System.Windows.Forms.Label
+    Friend WithEvents EtiNomeTrasformazione As System.Windows.Forms.Label
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents EtiCodTrasf_TracciaBreve As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents CkPortata2 As System.Windows.Forms.CheckBox
+    Friend WithEvents EtiPortata2 As System.Windows.Forms.Label
+    Friend WithEvents EtiErroreDatiPunto2 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents CmbUnitaMisuraAria As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtPortata2 As System.Windows.Forms.TextBox
+    Friend WithEvents EtiCodicePunto2 As System.Windows.Forms.Label
+    Friend WithEvents EtiUR2 As System.Windows.Forms.Label
+    Friend WithEvents CmdCalcolaPunto2 As System.Windows.Forms.Button
+    Friend WithEvents EtiTemperatura2 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Eti_E1 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents TxtEtichetta2 As System.Windows.Forms.TextBox
+    Friend WithEvents GrpDatiVapore As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtPotenzaSensibile As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents EtiPotenzaLatente As System.Windows.Forms.Label
+    Friend WithEvents TxtPotenzaTotale As System.Windows.Forms.TextBox
+    Friend WithEvents EtiPotenzaSensibile As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents TxtPotenzaLatente As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Eti_E2 As System.Windows.Forms.Label
+    Friend WithEvents CkPotenzaSensibile As System.Windows.Forms.CheckBox
+    Friend WithEvents CkPotenzaLatente As System.Windows.Forms.CheckBox
+    Friend WithEvents CkFattoreDiCarico As System.Windows.Forms.CheckBox
+    Friend WithEvents EtiPotenzaTotale As System.Windows.Forms.Label
+    Friend WithEvents TlpLavoro As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents EtiUR1 As System.Windows.Forms.Label
+    Friend WithEvents CmdScegliPunto2 As System.Windows.Forms.Button
+    Friend WithEvents EtiEtichettaCollegata2 As System.Windows.Forms.Label
+    Friend WithEvents CkBloccatoPunto1 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmUmidifica_conAcquaLiquida
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GrpDatiAcqua As System.Windows.Forms.GroupBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents TxtTemperaturaAcquaReintegro As System.Windows.Forms.TextBox
+    Friend WithEvents TxtPortataAcquaIniettata As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtRendimentoUmidificazione As System.Windows.Forms.TextBox
+    Friend WithEvents EtiPortataAcquaReintegro As System.Windows.Forms.Label
+    Friend WithEvents EtiPotenzaAcquaIniettata As System.Windows.Forms.Label
+    Friend WithEvents EtiRendimentoUmidificazione As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents CmbUnitaMisuraAcqua As System.Windows.Forms.ComboBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents TxtPortataAcquaReintegro As System.Windows.Forms.TextBox
+    Private WithEvents Cmdcalcola As System.Windows.Forms.Button
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CmbDatiIngresso As System.Windows.Forms.ComboBox
+    Friend WithEvents GrpPunto1 As System.Windows.Forms.GroupBox
+    Friend WithEvents CmdCalcolaPunto1 As System.Windows.Forms.Button
+    Friend WithEvents TxtUR1 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTemperatura1 As System.Windows.Forms.TextBox
+    Friend WithEvents CmbUnitaMisuraAria As System.Windows.Forms.ComboBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents TxtPortata1 As System.Windows.Forms.TextBox
+    Friend WithEvents EtiUM_ur1 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents TxtEtichetta1 As System.Windows.Forms.TextBox
+    Friend WithEvents EtiNomeTRasformazione As System.Windows.Forms.Label
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Private WithEvents CmdNuovo As System.Windows.Forms.Button
+    Private WithEvents CmdSalva As System.Windows.Forms.Button
+    Private WithEvents CmdCollega As System.Windows.Forms.Button
+    Private WithEvents CmddatiProva As System.Windows.Forms.Button
+    Private WithEvents CmdChiudi As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents EtiUM_X2 As System.Windows.Forms.Label
+    Friend WithEvents CmdCalcolaPunto2 As System.Windows.Forms.Button
+    Friend WithEvents EtiTemperatura2 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents EtiTitolo2 As System.Windows.Forms.Label
+    Friend WithEvents GrpPunto2 As System.Windows.Forms.GroupBox
+    Friend WithEvents EtiUR2 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class FrmUmidifica_conIniezioneVapore
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents CmdChiudi As System.Windows.Forms.Button
+    Friend WithEvents CmdCalcolaPunto1 As System.Windows.Forms.Button
+    Friend WithEvents TxtUR1 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTemperatura1 As System.Windows.Forms.TextBox
+    Friend WithEvents CmbUnitaMisuraAria As System.Windows.Forms.ComboBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents TxtPortata1 As System.Windows.Forms.TextBox
+    Friend WithEvents EtiUM_ur1 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents EtiUM_P2 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Private WithEvents CmddatiProva As System.Windows.Forms.Button
+    Friend WithEvents CkPunti As System.Windows.Forms.CheckBox
+    Friend WithEvents CmdTipolinee As System.Windows.Forms.Button
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents CkTrasformazione As System.Windows.Forms.CheckBox
+    Friend WithEvents TlpLavoro As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents EtiTitolo2 As System.Windows.Forms.Label
+    Friend WithEvents EtiUR2 As System.Windows.Forms.Label
+    Friend WithEvents CmdCalcolaPunto2 As System.Windows.Forms.Button
+    Friend WithEvents EtiTemperatura2 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents TxtUR2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents TxtEtichetta2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTemperatura2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTitolo2 As System.Windows.Forms.TextBox
+    Friend WithEvents GrpDatiVapore As System.Windows.Forms.GroupBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents TxtTemperaturaVapore As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents EtiPortataVapore As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents CmbUnitaMisuraPortataVapore As System.Windows.Forms.ComboBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents TxtPortataVapore As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CmbDatiIngresso As System.Windows.Forms.ComboBox
+End Class

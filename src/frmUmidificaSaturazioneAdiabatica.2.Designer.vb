@@ -1,0 +1,51 @@
+Partial Class frmUmidificaSaturazioneAdiabatica
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TlpLavoro As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents EtiTracciaBreve As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents EtiCodicePunto2 As Label
+    Friend WithEvents EtiTitolo2 As Label
+    Friend WithEvents EtiUR2 As Label
+    Friend WithEvents CmdCalcolaPunto2 As Button
+    Friend WithEvents EtiTemperatura2 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents TxtUR2 As TextBox
+    Friend WithEvents EtiUM_P2 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents TxtEtichetta2 As TextBox
+    Friend WithEvents TxtTemperatura2 As TextBox
+    Friend WithEvents TxtTitolo2 As TextBox
+    Friend WithEvents GroupBox5 As GroupBox
+    Friend WithEvents EtiCodiceTrasformazione As Label
+    Friend WithEvents CkTrasformazione As CheckBox
+    Friend WithEvents CmdTipolinee As Button
+    Friend WithEvents GrpDatiAcqua As GroupBox
+    Friend WithEvents EtiCodicePunto3 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents TxtTemperaturaAcqua As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents TxtRendimentoUmidificazione As TextBox
+    Friend WithEvents EtiPortataAcqua As Label
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Label38 As Label
+    Friend WithEvents TxtPortataAcqua As TextBox
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents CmdCalcolaPunto1 As Button
+    Friend WithEvents EtiCodicePunto1 As Label
+    Friend WithEvents TxtUR1 As TextBox
+    Friend WithEvents TxtTemperatura1 As TextBox
+    Friend WithEvents CmbUnitaMisuraAria As ComboBox
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents TxtPortata1 As TextBox
+    Friend WithEvents EtiUM_ur1 As Label
+End Class

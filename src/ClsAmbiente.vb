@@ -395,7 +395,7 @@ Public Class ClsAmbiente
             'Calcolo punto
             If Not PuntoINT.CalcoloEffettuato Then
                 DatoErrore = "Errore. mancano i dati dell'ambiente interno"
-                AggiungiDatoErrore(DatoErrore)
+                AggiungiDatoErrore(DatoErrore, DatoErrore_Routine)
                 Return False
             End If
         Catch ex As Exception
@@ -415,7 +415,7 @@ Public Class ClsAmbiente
             ' sentinel.
             Case _PotSens <= ValoreErrato And _PotLat <= ValoreErrato
                 DatoErrore = "Errore: Necessario fornire almeno una delle due potenze   "
-                AggiungiDatoErrore(DatoErrore)
+                AggiungiDatoErrore(DatoErrore, DatoErrore_Routine)
                 Return False
         End Select
 
@@ -455,7 +455,7 @@ Public Class ClsAmbiente
         C_PortataRicambio.CodiceUM = _CodiceUM_PortataRicambio
         ' A supplied fresh-air flow is loaded in its own unit before the volume / air-change
         ' balance runs, so that balance can read its mass and volumetric values.
-        If _PortAriaRica > ValoreErrato Then C_PortataRicambio.Valore_Calcolato = _PortAriaRica
+        If _PortAriaRica > ValoreErrato Then C_PortataRicambio.Portata(True) = _PortAriaRica
 
         'Aggiorna VolAmb, NumRicambioAriaOra, PortAriaRica
         Call Aggiorna_VolAmb_NumRicambioAriaOra_PortAriaRica()
@@ -543,7 +543,7 @@ Public Class ClsAmbiente
                 ' value is then passed to C_PortataRicambio to express it in the room's chosen
                 ' unit.
                 Portata_Punto.CodiceUM = "mch"
-                Portata_Punto.Valore_Calcolato = Ris1
+                Portata_Punto.Portata(True) = Ris1
                 C_PortataRicambio.Valore_Massico = Portata_Punto.Massica_Unitaria
                 PortAriaRica = C_PortataRicambio.Valore_Calcolato
 
@@ -739,7 +739,7 @@ Public Class ClsAmbiente
         _PresAtm = _Punto1.PresAtm
         ' The first estimate is the saturation humidity ratio at the start temperature and the
         ' point's atmospheric pressure. Its enthalpy seeds the first pass of the loop.
-        TitoloIterCorr = (XTitoloDaTempURPressAtm_DaTab(0, URNew, _PresAtm, TempCalcolo))
+        TitoloIterCorr = (XtitoloT_Tab(0, URNew, _PresAtm, TempCalcolo))
         h_PuntoNew = EntalpiaAria(TempCalcolo, TitoloIterCorr)
 
         ' Fixed-point iteration on the humidity ratio of the saturated point: x_new = ((FT −

@@ -122,8 +122,8 @@ DatiNuovoLavoro:
                 With PuntoINT
                     .Etichetta(True) = "INT"
                     .EtichettaPredefinita = "PINT"
-                    .Stato_Trasf_Ext_int(True) = "PINT"
-                    PuntoEST.ColoreLinea = Color.Green.ToArgb
+                    .CodicePunto(True) = "PINT"
+                    .ColoreLinea = Color.Green.ToArgb
                     .Quota(True) = _Quota
                     .Portata.CodiceUM(True) = _CodiceUM_Portata
                 End With
@@ -133,10 +133,10 @@ DatiNuovoLavoro:
                 With PuntoEST
                     .Etichetta(True) = "EST"
                     .EtichettaPredefinita = "PEST"
-                    .Stato_Trasf_Ext_int(True) = "PEST"
+                    .CodicePunto(True) = "PEST"
                     .ColoreLinea = Color.Green.ToArgb
                     .Quota(True) = _Quota
-                    PuntoINT.Portata.CodiceUM(True) = _CodiceUM_Portata
+                    .Portata.CodiceUM(True) = _CodiceUM_Portata
                 End With
             End If
             ' Stored values are copied only when present, so missing ones keep the sentinel.

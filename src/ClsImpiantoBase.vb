@@ -102,7 +102,7 @@ Public Class ClsImpiantoBase
 
         If PuntoEST.CalcoloEffettuato = False Or PuntoINT.CalcoloEffettuato = False Then
             DatoErrore = "Errore. I punti interno ed esterno devono essere definiti"
-            AggiungiDatoErrore(DatoErrore)
+            AggiungiDatoErrore(DatoErrore, DatoErrore_Routine)
             Return (False)
         End If
 
@@ -110,13 +110,13 @@ Public Class ClsImpiantoBase
         ' Zero load passes this check; only the sentinel is rejected.
         If PotSens <= ValoreErrato Then
             DatoErrore = "Errore. Potenza sensibile non fronita"
-            AggiungiDatoErrore(DatoErrore)
+            AggiungiDatoErrore(DatoErrore, DatoErrore_Routine)
             Return (False)
         End If
 
         If PotLat <= ValoreErrato Then
             DatoErrore = "Errore. Potenza latente non fornita"
-            AggiungiDatoErrore(DatoErrore)
+            AggiungiDatoErrore(DatoErrore, DatoErrore_Routine)
             Return (False)
         End If
 
@@ -217,7 +217,7 @@ Public Class ClsImpiantoBase
 
                         C_RettaEsercizio.Punto1.Etichetta() = "NOMEM"
                         ' With mixing, the supply line starts at the mix point.
-                        C_RettaEsercizio.Punto1.CodicePuntoCollegato = C_Miscela.Punto3()
+                        C_RettaEsercizio.Punto1.CodicePuntoCollegato = C_Miscela.Punto3.CodicePunto
 
                     End If
                 Else
@@ -241,7 +241,7 @@ Public Class ClsImpiantoBase
             C_RettaEsercizio.Punto2.Etichetta() = "NOMEM"
 
             ' The supply line always ends at the supply point of the room line.
-            C_RettaEsercizio.Punto2.CodicePuntoCollegato = C_RettaAmbiente.Punto2()
+            C_RettaEsercizio.Punto2.CodicePuntoCollegato = C_RettaAmbiente.Punto2.CodicePunto
             C_RettaEsercizio.RicalcolaTrasformazione()
 
 

@@ -590,7 +590,7 @@ Public Class ClsLavoro
                 ' Non effettuo conversioni di portata.
                 Me.C_PortataRicambio.Volume_SpecificoFornito(True) = Me.C_RettaAmbiente.Punto2.m_v
                 Me.C_PortataRicambio.CodiceUM(True) = Me._CodiceUM_PortataRicambio
-                Me.C_PortataRicambio.Valore(True) = Me._PortAriaRica
+                Me.C_PortataRicambio.Portata(True) = Me._PortAriaRica
                 Me.C_PortataRicambio.CalcolaValoriPortata()
             End If
 
@@ -648,7 +648,7 @@ Public Class ClsLavoro
                 Me.NumRiciOra = _VolumeAria / Me._VolAmb
 
                 ' Aggiorna Retta Miscela
-                Me.C_Miscela.Ricircolo(True) = False
+                Me.C_Miscela.Ck_PortateInPercentuale(True) = False
                 ' Computes the mixing with Ricircolo off. The block further down recomputes it
                 ' with Ricircolo on whenever the share is above zero.
                 Me.C_Miscela.CalcolaTrasformazione()
@@ -665,7 +665,7 @@ Public Class ClsLavoro
                 ' Calcolo portate, Potenze e temperatura di emissione
 
                 Me.C_PortataRicambio.CodiceUM(False) = Me._CodiceUM_PortataRicambio
-                Me.C_PortataRicambio.Valore(False) = Me._PortAriaRica
+                Me.C_PortataRicambio.Portata(False) = Me._PortAriaRica
                 ' An unreadable fresh-air flow stops the run here, before the room line is
                 ' touched.
                 If Not Me.C_PortataRicambio.CalcolaValoriPortata Then
@@ -725,7 +725,7 @@ Public Class ClsLavoro
             ' The mixing takes the share as PortataP2 and the total supply flow as PortataPM. The
             ' operating line then starts from the mixed point; with no share it starts from the
             ' outside point.
-            Me.C_Miscela.Ricircolo(True) = True
+            Me.C_Miscela.Ck_PortateInPercentuale(True) = True
             Me.C_Miscela.PortataP2(True) = Me.PercRicaOra
             Me.C_Miscela.PortataPM(True) = CSng(Me.C_RettaAmbiente.Punto2.Portata.Valore_Calcolato)
             Me.C_Miscela.CalcolaTrasformazione()
@@ -842,9 +842,7 @@ Public Class ClsLavoro
 
     Private Function ControllaMemorizzazioneLavoro(ByVal Codice As String) As Boolean
         Dim Riga1, Riga2 As DataRow
-        ' Rows.Find needs a primary key on both tables. A code found in either one counts as
-        ' taken.
-        Riga1 = DsLavori.Lavori.Rows.Find(Codice)
+        ' Rows.Find needs a primary key on LavoroCor. A code found there counts as taken.
         Riga2 = DsCalcoli.LavoroCor.Rows.Find(Codice)
         If Not Riga1 Is Nothing Or Not Riga2 Is Nothing Then Return True
         Return False

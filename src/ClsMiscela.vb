@@ -284,23 +284,23 @@ Public Class ClsMiscela
                 ' Only the first matching case runs. This one: the outlet flow is the sum of the
                 ' inlets, e.g. 5000 + 1500 = 6500.
                 Punto3.Portata.Valore_Massico(True) = Punto1.Portata.Massica_Unitaria + Punto2.Portata.Massica_Unitaria
-                Punto3.AggiungePortata(Punto3.Portata())
+                Punto3.AggiungePortata(Punto3(True))
             ElseIf Punto3.Portata.Massica_Unitaria >= 0 And Punto2.Portata.Massica_Unitaria >= 0 Then
                 ' Outlet and stream 2 are known, so stream 1 is the remainder.
                 Punto1.Portata.Valore_Massico(True) = Punto3.Portata.Massica_Unitaria - Punto2.Portata.Massica_Unitaria
-                Punto1.AggiungePortata(Punto1.Portata())
+                Punto1.AggiungePortata(Punto1(True))
             ElseIf Punto3.Portata.Massica_Unitaria > 0 And Punto1.Portata.Massica_Unitaria >= 0 Then
                 ' Outlet and stream 1 are known, so stream 2 is the remainder.
                 Punto2.Portata.Valore_Massico(True) = Punto3.Portata.Massica_Unitaria - Punto1.Portata.Massica_Unitaria
-                Punto2.AggiungePortata(Punto2.Portata())
+                Punto2.AggiungePortata(Punto2(True))
                 'NUOVO 28-03-2012*****************************************************************************************************************
             ElseIf Punto1.Portata.Massica_Unitaria = ValoreErrato And Punto2.Portata.Massica_Unitaria = ValoreErrato Then
                 ' No inlet flow is known, so the outlet is split by the fractions, e.g. 6000 with
                 ' f1 = 0.25 gives 1500 and 4500.
                 Punto1.Portata.Valore_Massico(True) = Punto3.Portata.Massica_Unitaria * _Q1Perc
                 Punto2.Portata.Valore_Massico(True) = Punto3.Portata.Massica_Unitaria * _Q2Perc
-                Punto1.AggiungePortata(Punto1.Portata())
-                Punto2.AggiungePortata(Punto2.Portata())
+                Punto1.AggiungePortata(Punto1(True))
+                Punto2.AggiungePortata(Punto2(True))
             End If
 
             'Aggiornare punto sovrapposto

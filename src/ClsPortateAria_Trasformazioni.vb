@@ -26,9 +26,9 @@ Public Class ClsPortateAria_Trasformazioni
     ''' directly.
     ''' </summary>
     Public Sub New()
-        C_PortataRicircolo.set_CodiceUM(True, "kgs")
-        C_PortataRicambio.set_CodiceUM(True, "kgs")
-        C_PortataTotale.set_CodiceUM(True, "kgs")
+        C_PortataRicircolo.CodiceUM(True) = "kgs"
+        C_PortataRicambio.CodiceUM(True) = "kgs"
+        C_PortataTotale.CodiceUM(True) = "kgs"
     End Sub
 
     ''' <summary>
@@ -161,7 +161,7 @@ Public Class ClsPortateAria_Trasformazioni
     ''' state was not recognised.
     ''' </summary>
     Friend Function AggiornaPortata(ByVal _Punto As ClsPuntoDiagramma, ByVal _Tipo As String) As Boolean
-        Dim _CodicePunto As String = _Punto.Codice
+        Dim _CodicePunto As String = _Punto.CodicePunto
         Dim _Bloccato As String = _Punto.Bloccato(True)
         Dim _PortataInt As Integer = CInt(_Punto.Portata.Massica_Unitaria)
         If _Tipo = "TOT" Then
@@ -231,11 +231,11 @@ Public Class ClsPortateAria_Trasformazioni
     Friend Sub CaricaPortataInPunto(ByVal _Punto As ClsPuntoDiagramma, ByVal _Tipo As String)
         Select Case _Tipo
             Case "TOT"
-                If C_PortataTotale.CodicePunto <> _Punto.Codice And C_PortataTotale.Massica_Unitaria > ValoreErrato Then _Punto.Portata.Valore_Massico(True) = C_PortataTotale.Massica_Unitaria
+                If C_PortataTotale.CodicePunto <> _Punto.CodicePunto And C_PortataTotale.Massica_Unitaria > ValoreErrato Then _Punto.Portata.Valore_Massico(True) = C_PortataTotale.Massica_Unitaria
             Case "RICA"
-                If C_PortataRicambio.CodicePunto <> _Punto.Codice And C_PortataRicambio.Massica_Unitaria > ValoreErrato Then _Punto.Portata.Valore_Massico(True) = C_PortataRicambio.Massica_Unitaria
+                If C_PortataRicambio.CodicePunto <> _Punto.CodicePunto And C_PortataRicambio.Massica_Unitaria > ValoreErrato Then _Punto.Portata.Valore_Massico(True) = C_PortataRicambio.Massica_Unitaria
             Case "RICI"
-                If C_PortataRicircolo.CodicePunto <> _Punto.Codice And C_PortataRicircolo.Massica_Unitaria > ValoreErrato Then _Punto.Portata.Valore_Massico(True) = C_PortataRicircolo.Massica_Unitaria
+                If C_PortataRicircolo.CodicePunto <> _Punto.CodicePunto And C_PortataRicircolo.Massica_Unitaria > ValoreErrato Then _Punto.Portata.Valore_Massico(True) = C_PortataRicircolo.Massica_Unitaria
             Case Else
                 MsgBox("Errore: Codice TipoPOrtata errato", vbCritical, "ATTENZIONE - Collegamento punti portata")
         End Select

@@ -104,6 +104,14 @@ Public Class ClsPuntoDiagramma
             If EffettuaSalvataggio Then AggiornaPuntoIntabella(_CodicePunto, "CodicePunto")
         End Set
     End Property
+    Default Public Property Codice(ByVal EffettuaSalvataggio As Boolean) As String
+        Get
+            Return CodicePunto(EffettuaSalvataggio)
+        End Get
+        Set(ByVal value As String)
+            CodicePunto(EffettuaSalvataggio) = value
+        End Set
+    End Property
     Public Property CodiceTrasformazione(Optional ByVal EffettuaSalvataggio As Boolean = True) As String
         Get
             Return _CodiceTrasformazione

@@ -159,9 +159,9 @@ Public Class ClsRaffConDeumidificazione
         Punto2.CodiceUMP = Me.PortataCodiceUM
 
         If Punto1.Portata.Massica_Unitaria > ValoreErrato And Punto2.Portata.Massica_Unitaria = ValoreErrato Then
-            Punto2.Portata.Valore_Massico(True) = Punto1.Portata.Massica_Unitaria()
+            Punto2.Portata.Valore_Massico(True) = Punto1.Portata.Massica_Unitaria
         ElseIf Punto2.Portata.Massica_Unitaria > ValoreErrato And Punto1.Portata.Massica_Unitaria = ValoreErrato Then
-            Punto1.Portata.Valore_Massico(True) = Punto2.Portata.Massica_Unitaria()
+            Punto1.Portata.Valore_Massico(True) = Punto2.Portata.Massica_Unitaria
         ElseIf Not Punto1.Bloccato(True) And Me.PortataP1(True) > ValoreErrato Then
             Punto1.PortataP() = Me.PortataP1(True)
         ElseIf Punto1.Bloccato(True) And Punto1.Portata.Valore_Massico(True) = ValoreErrato Then

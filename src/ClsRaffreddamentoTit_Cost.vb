@@ -249,8 +249,8 @@ Public Class ClsRaffreddamentoTit_Cost
         End With
 
         ' Flows are attached only now, once they are final.
-        Punto1.AggiungePortata(Punto1.Portata(True))
-        Punto2.AggiungePortata(Punto2.Portata(True))
+        Punto1.AggiungePortata(Punto1(True))
+        Punto2.AggiungePortata(Punto2(True))
 
         DatoErrore = If(_DatoErrore Is Nothing, "", _DatoErrore)
 

@@ -159,7 +159,7 @@ Public Class ClsRettaAmbiente
             Punto2.CodiceUMP = PortataCodiceUM(False)
             AggiornaPortatePunti()
             ' The default property holds the total power; 364 reads it back as PotTot.
-            C_Dati_Potenze(False) = PotTot
+            C_Dati_Potenze.PotenzaTotale(False) = PotTot
             C_Dati_Potenze.PotenzaLatente(False) = PotenzaLat
             C_Dati_Potenze.PotenzaSensibile(False) = PotSens
             C_Dati_Potenze.FattoreTermico(True) = FattoreDiCarico
@@ -405,7 +405,7 @@ Public Class ClsRettaAmbiente
 
             ' valorizza le potenze errate 
             If C_Dati_Potenze.PotTot = ValoreErrato Then
-                C_Dati_Potenze(True) = Punto2.Portata.Massica_Unitaria * (Punto1.h - Punto2.h)
+                C_Dati_Potenze.PotenzaTotale(True) = Punto2.Portata.Massica_Unitaria * (Punto1.h - Punto2.h)
             End If
 
             ' With h = cpa·t + x(Hvs + cpv·t), this sensible power and the latent power below add

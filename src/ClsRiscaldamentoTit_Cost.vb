@@ -258,8 +258,8 @@ Public Class ClsRiscaldamentoTit_Cost
         Punto2.Portata.CalcolaValoriPortata()
 
 
-        Punto1.AggiungePortata(Punto1.Portata(True))
-        Punto2.AggiungePortata(Punto2.Portata(True))
+        Punto1.AggiungePortata(Punto1(True))
+        Punto2.AggiungePortata(Punto2(True))
 
         DatoErrore = If(_DatoErrore Is Nothing, "", _DatoErrore)
 

@@ -1244,7 +1244,7 @@ m³/h"}
             ' reaches the caller's handler. Slot 0 is never used.
             Coddi_pu(1) = RiC("CodicePuntoIn")
             Coddi_pu(2) = RiC("CodicePuntoFin")
-            Coddi_pu(3) = RiC("CodicePuntoFin")
+            Coddi_pu(3) = RiC("CodicePunto3")
 
             For Ind As Integer = 1 To 3
                 ' Rows.Find needs a primary key on TabellaPunti. When the code is absent, C1 is

@@ -650,12 +650,12 @@ Public Class ClsStampa_DatiGenerali
                 Y0 = N_POSI_Y(NumeroColCor)
                 PosiX = N_POSI_X(1)
                 Y0 = N_POSI_Y(NumeroColCor)
-                StampaDatoNUmerico(Dati_Stampa, "Temperatura", "Tbs:", CAV_ProgettoCor.ZonaCor.ti_EST(False), PosiX, Y0, 30, 10, 10, e, "°C", 10)
+                StampaDatoNUmerico(Dati_Stampa, "Temperatura", "Tbs:", CAV_ProgettoCor.ZonaCor.TemperaturaEsternaEstate(False), PosiX, Y0, 30, 10, 10, e, "°C", 10)
 
                 NumeroColCor = 8
                 Y0 = N_POSI_Y(NumeroColCor)
                 PosiX = N_POSI_X(1)
-                StampaDatoNUmerico(Dati_Stampa, "Umdidità Relativa", "UR:", CAV_ProgettoCor.ZonaCor.URi_EST(False), PosiX, Y0, 30, 10, 10, e, "%", 10)
+                StampaDatoNUmerico(Dati_Stampa, "Umdidità Relativa", "UR:", CAV_ProgettoCor.ZonaCor.UmiditaRelativaEsternaEstate(False), PosiX, Y0, 30, 10, 10, e, "%", 10)
             End With
 
         Catch ex As Exception

@@ -677,7 +677,7 @@ Public Class ClsUmidifica_conAcquaLiquida
             Dim _h As Single = _Punto1.h + (_x - _Punto1.x) * _CpA_Reint + _PortIniet / _PortA * (_CpA_Iniet - _CpA_Bacino)
             Punto2.AzzeraValoriCalcolati()
             Punto2.Entalpia(True) = _h
-            If _Punto2.CalcoloEffettuato() Then
+            If _Punto2.CalcoloEffettuato Then
                 Return True
             Else
                 Return False

@@ -57,7 +57,7 @@ Public Class ClsPortata_Punto
         End Set
     End Property
 
-    Public Property Valore_Fornito(Optional EffettuaRicalcolo As Boolean = True) As Single
+    Default Public Property Portata(ByVal EffettuaRicalcolo As Boolean) As Single
         Get
             Return _Valore_Fornito
         End Get

@@ -127,6 +127,8 @@ Partial Public Class DtsCalcoli
             MyBase.Columns.Add(Me.columnC_PuntoFin_Etich)
             Me.columnC_Punto3_Etich = New Global.System.Data.DataColumn("C_Punto3_Etich", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnC_Punto3_Etich)
+            Me.columnCk_PortateInPercentuale = New Global.System.Data.DataColumn("Ck_PortateInPercentuale", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCk_PortateInPercentuale)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnCodiceTrasformazione}, true))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint2", New Global.System.Data.DataColumn() {Me.columnPosizione}, false))
             Me.columnPosizione.AllowDBNull = false
@@ -202,6 +204,7 @@ Partial Public Class DtsCalcoli
             Me.columnC_PuntoFin_Etich.Caption = "C_PuntoFin_Etichetta"
             Me.columnC_Punto3_Etich.ReadOnly = true
             Me.columnC_Punto3_Etich.Caption = "C_PuntoFin_Etichetta"
+            Me.columnCk_PortateInPercentuale.DefaultValue = false
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -124,6 +124,8 @@ Partial Public Class DtsCalcoli
         
         Private columnC_Punto3_Etich As Global.System.Data.DataColumn
         
+        Private columnCk_PortateInPercentuale As Global.System.Data.DataColumn
+        
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
         Public Event TrasformazioneCorRowChanging As TrasformazioneCorRowChangeEventHandler
         
@@ -360,6 +362,7 @@ Partial Public Class DtsCalcoli
             Me.columnC_PuntoIn_Etich = MyBase.Columns("C_PuntoIn_Etich")
             Me.columnC_PuntoFin_Etich = MyBase.Columns("C_PuntoFin_Etich")
             Me.columnC_Punto3_Etich = MyBase.Columns("C_Punto3_Etich")
+            Me.columnCk_PortateInPercentuale = MyBase.Columns("Ck_PortateInPercentuale")
         End Sub
         
     End Class

@@ -83,6 +83,8 @@ Partial Public Class DtsProgettoCor
         
         Private columnPortAriaRicaMassica As Global.System.Data.DataColumn
         
+        Private columnPortAriaRicaVolumica As Global.System.Data.DataColumn
+        
         Private columnC_PotenzaTotale As Global.System.Data.DataColumn
         
         Private columnC_Quota As Global.System.Data.DataColumn
@@ -168,6 +170,8 @@ Partial Public Class DtsProgettoCor
             MyBase.Columns.Add(Me.columnPortAriaTotMassica)
             Me.columnPortAriaRicaMassica = New Global.System.Data.DataColumn("PortAriaRicaMassica", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPortAriaRicaMassica)
+            Me.columnPortAriaRicaVolumica = New Global.System.Data.DataColumn("PortAriaRicaVolumica", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPortAriaRicaVolumica)
             Me.columnC_PotenzaTotale = New Global.System.Data.DataColumn("C_PotenzaTotale", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnC_PotenzaTotale)
             Me.columnC_Quota = New Global.System.Data.DataColumn("C_Quota", GetType(String), Nothing, Global.System.Data.MappingType.Element)

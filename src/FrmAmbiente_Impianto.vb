@@ -223,7 +223,7 @@ Errore:
                 Ricalcola()
                 CmdNuovo.Enabled = False
 
-            Case Is = "CmdSceltaTrattamenti"
+            Case Is = "CmdTrasformazioni"
                 FrmTrattamentiLavoro_Scelta.ShowDialog()
 
         End Select
@@ -457,18 +457,18 @@ Errore:
     End Sub
 
     Private Sub CmdCalcolaPunto1_Click(sender As System.Object, e As System.EventArgs) Handles CmdCalcolaPunto1_Int.Click, CmdCalcolaPunto2_Est.Click
-        ' The -2000 starting values are overwritten only when ControllaMemorizzazionePunto returns
+        ' The -2000 starting values are overwritten only when LeggiDatiPuntoMemorizzato returns
         ' True. Otherwise the model keeps its current point.
         Dim Temperatura As Single = -2000
         Dim Umidita As Single = -2000
         Select Case sender.name
-            Case Is = "CmdCalcolaPunto1", Is = "TxtTemperatura1", Is = "TxtUR1"
-                If ControllaMemorizzazionePunto("PINT", Temperatura, Umidita) Then
+            Case Is = "CmdCalcolaPunto1_Int", Is = "TxtTemperatura1", Is = "TxtUR1"
+                If LeggiDatiPuntoMemorizzato("PINT", Temperatura, Umidita) Then
                     C_LavoroCor.TemperaturaPi(True) = Temperatura
                     C_LavoroCor.UmiditaRelativaPi(True) = Umidita
                 End If
-            Case Is = "CmdCalcolaPunto2", "TxtTemperatura2", "TxtUR2"
-                If ControllaMemorizzazionePunto("PEST", Temperatura, Umidita) Then
+            Case Is = "CmdCalcolaPunto2_Est", "TxtTemperatura2", "TxtUR2"
+                If LeggiDatiPuntoMemorizzato("PEST", Temperatura, Umidita) Then
                     C_LavoroCor.TemperaturaPe(True) = Temperatura
                     C_LavoroCor.UmiditaRelativaPe(True) = Umidita
                 End If

@@ -91,6 +91,8 @@ Public Class FrmDati
                 MdiInizio.ApreQuadro("MnuUmidifica_conAcquaLiquida", CodiceTrasformazione)
             Case "UMIV" ' Umidificazione a vapore
                 MdiInizio.ApreQuadro("MnuUmidifica_conIniezioneVapore", CodiceTrasformazione)
+            Case "URCo" ' Umidità Relativa Costante
+                MdiInizio.ApreQuadro("MnuUmiditaRelativaCostante", CodiceTrasformazione)
         End Select
 
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class FrmDatiAmbienti
             Select Case sender.name
                 Case "TxtDescrizione" : C_Ambiente.Descrizione = sender.text
                 ' Single.Parse uses the current culture's decimal separator.
-                Case "TxtTemperaturaI" : C_Ambiente.TemperaturaP() = Single.Parse(sender.Text)
+                Case "TxtTemperaturaI" : C_Ambiente.TemperaturaPi() = Single.Parse(sender.Text)
                 Case "TxtURI" : C_Ambiente.UmiditaRelativaPi() = Single.Parse(sender.Text)
                 Case "TxtTemperaturaImm" : C_Ambiente.TemperaturaPIm() = Single.Parse(sender.Text)
                 Case "TxtPotenzaSensibile" : C_Ambiente.PotenzaSensibileP() = Single.Parse(sender.Text)
@@ -249,7 +249,7 @@ Partial Public Class FrmDatiAmbienti
             EtiCodiceAmbiente.Text = C_Ambiente.CodiceAmbiente
             ' An empty description leaves the text already in the box.
             If C_Ambiente.Descrizione.Length > 0 Then TxtDescrizione.Text = C_Ambiente.Descrizione
-            If C_Ambiente.TemperaturaP > ValoreErr Then TxtTemperaturaI.Text = C_Ambiente.TemperaturaP.ToString.Trim Else TxtTemperaturaI.Text = ""
+            If C_Ambiente.TemperaturaPi > ValoreErr Then TxtTemperaturaI.Text = C_Ambiente.TemperaturaPi.ToString.Trim Else TxtTemperaturaI.Text = ""
             If C_Ambiente.UmiditaRelativaPi > ValoreErr Then TxtURI.Text = C_Ambiente.UmiditaRelativaPi.ToString.Trim Else TxtURI.Text = ""
             If C_Ambiente.PotenzaSensibileP > ValoreErr Then TxtPotenzaSensibile.Text = C_Ambiente.PotenzaSensibileP().ToString.Trim Else TxtPotenzaSensibile.Text = ""
             If C_Ambiente.PotenzaLatenteP > ValoreErr Then TxtPotenzaLatente.Text = C_Ambiente.PotenzaLatenteP().ToString.Trim Else TxtPotenzaLatente.Text = ""

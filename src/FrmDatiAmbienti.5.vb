@@ -216,7 +216,7 @@ Partial Public Class FrmDatiAmbienti
                 ' dati  proposti dati proposti 
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
                 ' dati caratteristici dell'ambiente modificare in base ai dati  proposti 
-                C_Ambiente.CostanteMetabolica(False) = 20
+                C_Ambiente.TemperaturaPi(False) = 20
                 C_Ambiente.UmiditaRelativaPi(True) = 50
                 C_Ambiente.TemperaturaPIm(False) = 15
                 C_Ambiente.SuperficieAmbiente(False) = 50
@@ -231,7 +231,7 @@ Partial Public Class FrmDatiAmbienti
                 C_Ambiente.Descrizione = "Sala 01"
 
                 ' dati  proposti 
-                C_Ambiente.CostanteMetabolica(False) = 24
+                C_Ambiente.TemperaturaPi(False) = 24
                 C_Ambiente.UmiditaRelativaPi(False) = 50
                 ' dati caratteristici dell'ambiente modificare in base ai dati  proposti 
 
@@ -248,7 +248,7 @@ Partial Public Class FrmDatiAmbienti
                 ' dati  proposti 
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
                 C_Ambiente.TemperaturaPIm(False) = 14
-                C_Ambiente.CostanteMetabolica(False) = 24
+                C_Ambiente.TemperaturaPi(False) = 24
                 C_Ambiente.UmiditaRelativaPi(True) = 50
                 C_Ambiente.PotenzaLatenteP(False) = 1.3
                 C_Ambiente.PotenzaSensibileP(False) = 3.2
@@ -262,7 +262,7 @@ Partial Public Class FrmDatiAmbienti
 
                 ' dati  proposti 
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
-                C_Ambiente.CostanteMetabolica(False) = 26
+                C_Ambiente.TemperaturaPi(False) = 26
                 C_Ambiente.UmiditaRelativaPi(True) = 50
                 C_Ambiente.SuperficieAmbiente(False) = 43
                 C_Ambiente.TemperaturaPIm(False) = 16
@@ -278,7 +278,7 @@ Partial Public Class FrmDatiAmbienti
                 ' dati  proposti         
 
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
-                C_Ambiente.CostanteMetabolica(False) = 24
+                C_Ambiente.TemperaturaPi(False) = 24
                 C_Ambiente.UmiditaRelativaPi(True) = 50
                 C_Ambiente.PotenzaLatenteP(False) = 4.5
                 C_Ambiente.PotenzaSensibileP(False) = 18.6
@@ -291,7 +291,7 @@ Partial Public Class FrmDatiAmbienti
 
                 ' dati  proposti 
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
-                C_Ambiente.CostanteMetabolica(False) = 25
+                C_Ambiente.TemperaturaPi(False) = 25
                 C_Ambiente.UmiditaRelativaPi(True) = 50
                 C_Ambiente.SuperficieAmbiente(False) = 20
                 C_Ambiente.PotenzaLatenteP(False) = 3.41

@@ -86,7 +86,8 @@ Problema:
         End If
     End Sub
 
-    Private Sub Tasto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Tasto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtQuota.KeyPress, TxtTemperaturaEsternaEstate.KeyPress, _
+    TxtTemperaturaEsternaInverno.KeyPress, TxtUREsternaEstate.KeyPress, TxtUREsternaInverno.KeyPress
         'Permette la digitazzione solo a valori corretti
         Dim Carattere As Short = Asc(e.KeyChar)
         Select Case sender.name
@@ -131,6 +132,19 @@ Problema:
         If sender.focused = False Then Exit Sub
         VbAvvioPsicrometrico.CAV_ProgettoCor.ZonaClimatica = CmbZonaClimatica.SelectedItem("Zona").ToString
 
+    End Sub
+
+    Private Sub CmdCalcolaPunto1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdCalcolaPunto1.Click
+        FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
+        FrmCalcoliValoriPunto.ShowDialog()
+
+        If FrmCalcoliValoriPunto.FlagScelto Then
+            VbAvvioPsicrometrico.CAV_ProgettoCor.TemperaturaEsternaEstate = FrmCalcoliValoriPunto.Temperatura
+            VbAvvioPsicrometrico.CAV_ProgettoCor.UREsternaEstate = FrmCalcoliValoriPunto.Umidita
+            AggiornaCaselleTesto()
+        End If
+
+        FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = False
     End Sub
 
 

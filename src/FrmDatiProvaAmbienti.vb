@@ -137,7 +137,7 @@ L0:     ShowError()
             EtiDescrizione.Text = C_Ambiente.Descrizione
 
             ' The default property of C_Ambiente is shown as the room temperature Ti.
-            AggiornaEtichetta(C_Ambiente(False), EtiTemperaturaI, -1000)
+            AggiornaEtichetta(C_Ambiente.TemperaturaPi(False), EtiTemperaturaI, -1000)
             AggiornaEtichetta(C_Ambiente.UmiditaRelativaPi(False), EtiURI, -1000)
             AggiornaEtichetta(C_Ambiente.PotenzaLatenteP(False), EtiPotenzaLatente, -1000)
             AggiornaEtichetta(C_Ambiente.PotenzaSensibileP(False), EtiPotenzaSensibile, -1000)
@@ -199,7 +199,7 @@ EsciFunzione:
         Select Case C_Ambiente.CK_Dati_Calcolo(False)
             Case "CkInverno"
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
-                C_Ambiente(False) = 20
+                C_Ambiente.TemperaturaPi(False) = 20
                 C_Ambiente.UmiditaRelativaPi(True) = 50
                 C_Ambiente.TemperaturaPIm(False) = 15
                 C_Ambiente.SuperficieAmbiente(False) = 50
@@ -211,7 +211,7 @@ EsciFunzione:
             Case "CKE_SALA_01"
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
                 C_Ambiente.Descrizione = "Sala 01"
-                C_Ambiente(False) = 24
+                C_Ambiente.TemperaturaPi(False) = 24
                 C_Ambiente.UmiditaRelativaPi(False) = 50
                 C_Ambiente.TemperaturaPIm(False) = 16
                 C_Ambiente.SuperficieAmbiente(False) = 43
@@ -223,7 +223,7 @@ EsciFunzione:
                 C_Ambiente.Descrizione = "Sala 02"
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
                 C_Ambiente.TemperaturaPIm(False) = 14
-                C_Ambiente(False) = 24
+                C_Ambiente.TemperaturaPi(False) = 24
                 C_Ambiente.UmiditaRelativaPi(True) = 50
                 C_Ambiente.PotenzaLatenteP(False) = 1.3
                 C_Ambiente.PotenzaSensibileP(False) = 3.2
@@ -233,7 +233,7 @@ EsciFunzione:
             Case "CKE_SALA_03"
                 C_Ambiente.Descrizione = "Sala 03"
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
-                C_Ambiente(False) = 26
+                C_Ambiente.TemperaturaPi(False) = 26
                 C_Ambiente.UmiditaRelativaPi(True) = 50
                 C_Ambiente.SuperficieAmbiente(False) = 43
                 C_Ambiente.TemperaturaPIm(False) = 16
@@ -244,7 +244,7 @@ EsciFunzione:
             Case "CKE_SALA_04"
                 C_Ambiente.Descrizione = "Sala 04"
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
-                C_Ambiente(False) = 24
+                C_Ambiente.TemperaturaPi(False) = 24
                 C_Ambiente.UmiditaRelativaPi(True) = 50
                 C_Ambiente.PotenzaLatenteP(False) = 4.5
                 C_Ambiente.PotenzaSensibileP(False) = 18.6
@@ -255,7 +255,7 @@ EsciFunzione:
             Case "CkEstateRf"
                 C_Ambiente.Descrizione = "Sala 05"
                 C_Ambiente.PortataRicambioAriaCodiceUM(False) = "mch"
-                C_Ambiente(False) = 25
+                C_Ambiente.TemperaturaPi(False) = 25
                 C_Ambiente.UmiditaRelativaPi(True) = 50
                 C_Ambiente.SuperficieAmbiente(False) = 20
                 C_Ambiente.PotenzaLatenteP(False) = 3.41

@@ -151,6 +151,19 @@ gesterr:
 
     End Sub
 
+    Private Sub CmdCalcolaPunto1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdCalcolaPunto1.Click
+        FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
+        FrmCalcoliValoriPunto.ShowDialog()
+
+        If FrmCalcoliValoriPunto.FlagScelto Then
+            C_ZonaCor.TemperaturaEsternaEstate = FrmCalcoliValoriPunto.Temperatura
+            C_ZonaCor.UmiditaRelativaEsternaEstate = FrmCalcoliValoriPunto.Umidita
+            Call AggiornaCaselleTesto()
+        End If
+
+        FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = False
+    End Sub
+
     Private Sub AssegnaValoreErratoCasellaTesto_ZONE(ByVal sender As Object, Optional ByVal EffettuaCalcolo As Boolean = True)
         Select Case sender.name
             Case "TxtDescrizione"

@@ -1,5 +1,7 @@
 Public Class FrmDati_Vari
 
+    Private Const _Valore_NonInizializzato As Integer = ValoreErratoP
+
     Private Sub FrmDati_Vari_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Labels fill only here and after a reset, so later changes elsewhere stay unseen while
         ' the window is open.

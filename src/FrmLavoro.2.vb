@@ -54,7 +54,7 @@ Partial Public Class FrmLavoro
     ' A separate DataView gives this combo its own currency position. Two combos bound to the same
     ' view on one form share it, and choosing a unit in one would change the other.
     Dim DvUnitaMisuraRicambio As DataView = New DataView
-    DvUnitaMisuraRicambio.Table = DsUnitaMisura.UnitaMisura
+    DvUnitaMisuraRicambio.Table = VbCreaTabelle.TabUnitaMisura
     DvUnitaMisuraRicambio.RowFilter = "CodiceGf like  'Po%'"
 
     CmbDatiIngresso.ValueMember = "Codice"
@@ -110,7 +110,7 @@ EH:
       VbGestisciArchivi.RimuoveLavoro("NUOVO")
 
       C_LavoroCor = New ClsLavoro("NUOVO")
-      CodiceLavoro = C_LavoroCor.CodLav(True)
+      CodiceLavoro = C_LavoroCor.CodiceLavoro(True)
       MdiInizio.BarraStato.Panels.Item("Codice_Lavoro").Text = Me.CodiceLavoro
       ' The constructor has already selected the combo items, so the new job starts with the units
       ' shown.
@@ -153,12 +153,12 @@ EH:
         End If
 
         Dim CodiceLavoroDaCancellare As String
-        CodiceLavoroDaCancellare = C_LavoroCor.CodLav(True)
+        CodiceLavoroDaCancellare = C_LavoroCor.CodiceLavoro(True)
 
         VbGestisciArchivi.CancellaLavoroDataSetCor(CodiceLavoroDaCancellare)
         C_LavoroCor = Nothing
         C_LavoroCor = New ClsLavoro("NUOVO")
-        CodiceLavoro = C_LavoroCor.CodLav(True)
+        CodiceLavoro = C_LavoroCor.CodiceLavoro(True)
         AggiornaCaselleTesto(True)
         Me.CmbDatiIngresso.SelectedIndex = 0
         Ricalcola()
@@ -195,7 +195,7 @@ EH:
           VbGestisciArchivi.RimuoveLavoro("NUOVO")
           C_LavoroCor = Nothing
           C_LavoroCor = New ClsLavoro("NUOVO")
-          CodiceLavoro = C_LavoroCor.CodLav(True)
+          CodiceLavoro = C_LavoroCor.CodiceLavoro(True)
         End If
 
         ' Runs for Yes, No and Cancel alike. Only Yes replaces the job.
@@ -275,9 +275,76 @@ EH:
     ' fills the boxes in code, TextChanged fires without focus and is ignored, so those values are
     ' not written back to the job.
     If sender.focused = False Then Exit Sub
-    Call AggiornaValore_CaselleTesto_Lavoro(sender, False)
+    Call AggiornaValore_CaselleTesto_Trasformazioni_Punto(sender, C_LavoroCor, False)
     Call Ricalcola()
   End Sub
+
+  '*************************
+  ' Il pulsante C riprende il punto interno (PINT) o esterno (PEST) memorizzato
+  Private Sub CmdCalcolaPunto1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.Click
+    ' The -2000 starting values are overwritten only when the point is stored.
+    Dim Temperatura As Single = -2000
+    Dim Umidita As Single = -2000
+    Select Case sender.name
+      Case "CmdCalcolaPunto1"
+        If LeggiDatiPuntoMemorizzato("PINT", Temperatura, Umidita) Then
+          C_LavoroCor.TemperaturaPi(True) = Temperatura
+          C_LavoroCor.UmiditaRelativaPi(True) = Umidita
+        End If
+      Case "CmdCalcolaPunto2"
+        If LeggiDatiPuntoMemorizzato("PEST", Temperatura, Umidita) Then
+          C_LavoroCor.TemperaturaPe(True) = Temperatura
+          C_LavoroCor.UmiditaRelativaPe(True) = Umidita
+        End If
+    End Select
+
+    AggiornaCaselleTesto()
+    Ricalcola()
+
+    FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = False
+  End Sub
+
+  '*************************
+  ' La etichetta prende il posto della casella nascosta
+  Private Sub CambiaVisibilità_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtNumeriRicircolo.VisibleChanged, TxtTemperaturaIm.VisibleChanged, TxtPercentualeRicambiOrario.VisibleChanged, TxtVolumeAmbiente.VisibleChanged, TxtPortataAria.VisibleChanged
+    Try
+      Select Case sender.name
+        Case "TxtPortataAria"
+          EtiPortataAria.Visible = Not sender.visible
+        Case "TxtTemperaturaIm"
+          EtiTemperaturaIm.Visible = Not sender.visible
+        Case "TxtVolumeAmbiente"
+          EtiVolumeAmbiente.Visible = Not sender.visible
+        Case "TxtPercentualeRicambiOrario"
+          EtiPercentualeRicambiOrario.Visible = Not sender.visible
+        Case "TxtNumeriRicircolo"
+          EtiNumeriRicircolo.Visible = Not sender.visible
+      End Select
+    Catch ex As Exception
+      ShowError()
+    End Try
+    Try
+      ' The hidden box's value goes back to ValoreErrato before its text is cleared.
+      If sender.visible = False Then
+        Select Case sender.name
+          Case "TxtTemperaturaIm"
+            C_LavoroCor.TemperaturaPIm(True) = C_LavoroCor.ValoreErrato
+          Case "TxtPortataAria"
+            C_LavoroCor.PortataAriaP(True) = C_LavoroCor.ValoreErrato
+          Case "TxtVolumeAmbiente"
+            C_LavoroCor.VolumeAmbiente(True) = C_LavoroCor.ValoreErrato
+          Case "TxtPercentualeRicambiOrario"
+            C_LavoroCor.PercentualeRicambiOrario(True) = C_LavoroCor.ValoreErrato
+          Case "TxtNumeriRicircolo"
+            C_LavoroCor.NumeriRicircolo(True) = C_LavoroCor.ValoreErrato
+        End Select
+        sender.text = ""
+      End If
+    Catch ex As Exception
+      ShowError()
+    End Try
+  End Sub
+
 
 
 End Class

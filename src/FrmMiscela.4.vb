@@ -41,12 +41,12 @@ Partial Public Class FrmMiscela
                     ' A point is linked only when it is locked and the stored flow has no point
                     ' yet (empty CodicePunto). Punto1 goes to the "RICA" flow and Punto2 to
                     ' "RICI"; flows that already carry a point are left as they are.
-                    AggiornaPuntoCollegato_Portata(CAV_PortateAria_Trasformazioni, "RICA", C_Miscela.Punto1.IA(True), C_Miscela.Punto1.Bloccato(True))
+                    AggiornaPuntoCollegato_Portata(CAV_PortateAria_Trasformazioni, "RICA", C_Miscela.Punto1.CodicePunto(True), C_Miscela.Punto1.Bloccato(True))
                     'Aggiorno la portata Ricambio
                     CAV_PortateAria_Trasformazioni.AggiornaPortata(C_Miscela.Punto1, "RICA")
                 End If
                 If C_Miscela.Punto2.Bloccato(True) And CAV_PortateAria_Trasformazioni.C_PortataRicircolo.CodicePunto = "" Then
-                    AggiornaPuntoCollegato_Portata(CAV_PortateAria_Trasformazioni, "RICI", C_Miscela.Punto2.IA(True), C_Miscela.Punto2.Bloccato(True))
+                    AggiornaPuntoCollegato_Portata(CAV_PortateAria_Trasformazioni, "RICI", C_Miscela.Punto2.CodicePunto(True), C_Miscela.Punto2.Bloccato(True))
                     'Aggiorno la portata Ricircolo
                     CAV_PortateAria_Trasformazioni.AggiornaPortata(C_Miscela.Punto2, "RICI")
                 End If
@@ -147,7 +147,7 @@ Partial Public Class FrmMiscela
             'Se ho il punto collegato di Portata totale in realazione alla portata Miscela
             '   ed è differente da quello selezioonato nel puntomisto 
             If CAV_PortateAria_Trasformazioni.Tot > -2000 _
-            And CAV_PortateAria_Trasformazioni.C_PortataTotale.CodicePunto <> C_Miscela.Punto3.IA(True) Then
+            And CAV_PortateAria_Trasformazioni.C_PortataTotale.CodicePunto <> C_Miscela.Punto3.CodicePunto(True) Then
                 'Punto M blocccato , Punto2 bloccato e portata 3 modificabile
                 C_Miscela.CK_PortataM_Bloccata = True
                 'Modificazione portate
@@ -459,6 +459,118 @@ Partial Public Class FrmMiscela
 
         Catch ex As Exception
             MostraErrore(ex, "Aggiorna grafici", "")
+        End Try
+    End Sub
+
+    Private Sub CkBloccato_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CkBloccatoPunto1.CheckedChanged, CkBloccatoPunto2.CheckedChanged
+        Select Case sender.name
+            Case "CkBloccatoPunto1"
+                TxtEtichetta1.Enabled = Not sender.Checked
+                TxtTemperatura1.Visible = Not sender.Checked
+                TxtUR1.Visible = Not sender.Checked
+                CkPortata1.Checked = False
+                CkPortata1.Enabled = Not sender.Checked
+            Case "CkBloccatoPunto2"
+                TxtEtichetta2.Enabled = Not sender.Checked
+                CkTemperatura2.Enabled = Not sender.Checked
+                CkUR2.Enabled = Not sender.Checked
+                TxtTemperatura2.Visible = Not sender.Checked
+                TxtUR2.Visible = Not sender.Checked
+        End Select
+        If CkBloccatoPunto1.Checked Or CkBloccatoPunto2.Checked Then
+            CmbDatiIngresso.Enabled = Not sender.Checked
+            CmdDatiProva.Enabled = Not sender.Checked
+        End If
+        If sender.focused = True Then
+            If sender.name = "CkBloccatoPunto1" Then
+                C_Miscela.Punto1.Bloccato(True) = sender.Checked
+            ElseIf sender.name = "CkBloccatoPunto2" Then
+                C_Miscela.Punto2.Bloccato(True) = sender.Checked
+            End If
+        End If
+        AggiornaCaselleTesto(True)
+        Ricalcola()
+    End Sub
+
+    Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkPortata1.CheckStateChanged, CkPortata2.CheckStateChanged, _
+        CkPortataM.CheckedChanged, CkTemperatura2.CheckedChanged, CkTemperaturaM.CheckedChanged, CkUR2.CheckedChanged, CkURM.CheckedChanged
+        Select Case sender.name
+            Case "CkPortata1"
+                TxtPortata1.Visible = sender.checked
+            Case "CkPortata2"
+                TxtPortata2.Visible = sender.checked
+            Case "CkPortataM"
+                TxtPortataM.Visible = sender.checked
+            Case "CkTemperatura2"
+                TxtTemperatura2.Visible = sender.checked
+            Case "CkTemperaturaM"
+                TxtTemperaturaM.Visible = sender.checked
+            Case "CkUR2"
+                TxtUR2.Visible = sender.checked
+            Case "CkURM"
+                TxtURM.Visible = sender.checked
+        End Select
+        If sender.focused = False Then Exit Sub
+        Ricalcola()
+    End Sub
+
+    Private Sub Ck_PortateInPercentuale_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ck_PortateInPercentuale.CheckedChanged
+        'Portate dei punti 1 e 2 in percentuale della portata miscela
+        C_Miscela.Ck_PortateInPercentuale(True) = Ck_PortateInPercentuale.Checked
+        If Ck_PortateInPercentuale.Checked Then
+            EtiUM_P1.Text = "%"
+        Else
+            AggiornaUNitaMisuraInC_MIscela()
+        End If
+        AggiornaCaselleTesto(True)
+        Ricalcola()
+    End Sub
+
+    Private Sub Ck_PortateInPercentuale_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ck_PortateInPercentuale.EnabledChanged
+        If sender.Enabled = False Then
+            sender.Checked = False
+        End If
+    End Sub
+
+    Private Sub EtiEtichettaCollegata_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EtiEtichettaCollegata1.TextChanged, EtiEtichettaCollegata2.TextChanged
+        If sender.text = "" Then
+            sender.visible = False
+        Else
+            sender.visible = True
+        End If
+    End Sub
+
+    Private Sub CambiaVisibilità_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Handles TxtPortata1.VisibleChanged, TxtTemperatura1.VisibleChanged, TxtUR1.VisibleChanged, _
+        TxtPortata2.VisibleChanged, TxtTemperatura2.VisibleChanged, TxtUR2.VisibleChanged, _
+        TxtPortataM.VisibleChanged, TxtTemperaturaM.VisibleChanged, TxtURM.VisibleChanged
+        Select Case sender.name
+            Case "TxtPortata1"
+                EtiPortata1.Visible = Not (sender.visible)
+            Case "TxtTemperatura1"
+                EtiTemperatura1.Visible = Not (sender.visible)
+            Case "TxtUR1"
+                EtiUR1.Visible = Not (sender.visible)
+            Case "TxtPortata2"
+                EtiPortata2.Visible = Not (sender.visible)
+            Case "TxtTemperatura2"
+                EtiTemperatura2.Visible = Not (sender.visible)
+            Case "TxtUR2"
+                EtiUR2.Visible = Not (sender.visible)
+            Case "TxtPortataM"
+                EtiPortataM.Visible = Not (sender.visible)
+            Case "TxtTemperaturaM"
+                EtiTemperaturaM.Visible = Not (sender.visible)
+            Case "TxtURM"
+                EtiURM.Visible = Not (sender.visible)
+        End Select
+        Try
+            If sender.visible = False Then
+                AssegnaValoreErratoCasellaTesto_Punto(sender, C_Miscela, False)
+                sender.text = ""
+            End If
+        Catch ex As Exception
+            ShowError()
         End Try
     End Sub
 

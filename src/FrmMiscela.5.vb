@@ -47,6 +47,28 @@ Partial Public Class FrmMiscela
         Return True
     End Function
 
+    Private Function Ricalcola() As Boolean
+        'Ricalcola la trasformazione
+        Try
+            CmdSalva.Enabled = False
+            EtiMsg("", 0, MdiInizio)
+            AzzeraEtichette()
+            If C_Miscela.RicalcolaTrasformazione() = False Then
+                EtiMsg(C_Miscela.DatoErrore, 0, MdiInizio)
+                Return False
+            End If
+        Catch ex As Exception
+            MostraErrore(ex, "Ricalcola Trasformazione", "")
+            Return False
+        Finally
+            AggiornaEtichetteFormCor()
+            FrmGrafico.Grafico.Refresh()
+            CmdSalva.Enabled = True
+        End Try
+        TabDatiErrori.Clear()
+        Return True
+    End Function
+
 
     ''' <summary>
     ''' A value is shown only when it is strictly above ValoreErrato. Anything equal to or below it

@@ -139,6 +139,23 @@ Public Class FrmPuntiAmbienti
         CalcolaValori()
 
     End Sub
+    Private Sub NUQuota_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NUQuota.ValueChanged
+        Dim QuotaDiagramma As Integer = Convert.ToInt32(NUQuota.Value)
+        EtiPressAtm.Text = PressioneAtmosferica(QuotaDiagramma, 2).ToString("N0")
+
+        If QuotaDiagramma = DatiLimitiDiagramma.Quota Then
+            CkLineeGrafico.Enabled = True
+            CkGraficoEtichetta.Enabled = True
+        Else
+            CkLineeGrafico.Checked = False
+            CkGraficoEtichetta.Checked = False
+            CkLineeGrafico.Enabled = False
+            CkGraficoEtichetta.Enabled = False
+        End If
+        If sender.ContainsFocus = False Then Exit Sub
+
+        CalcolaValori()
+    End Sub
 
     ''' <summary>
     ''' One handler serves buttons and check boxes and dispatches on Name. Renaming any of these

@@ -275,7 +275,7 @@ L0:
         End Select
     End Sub
 
-    Private Sub CmbDatiIngresso_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbDatiIngresso_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDatiIngresso.SelectedIndexChanged
         Call EtiMsg("Codice trovato  " & C_RettaEsercizio.CK_Dati_Calcolo(True), 0, MdiInizio)
 
         C_RettaEsercizio.CK_Dati_Calcolo(False) = sender.SelectedItem("Codice").ToString
@@ -295,10 +295,10 @@ L0:
     Private Sub Controllo_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEtichetta1.Enter, CmbDatiIngresso.Enter, CmbUnitaMisuraAria.Enter
         sender.backcolor = Color.LightYellow
     End Sub
-    Private Sub Controllo_Lascia(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Controllo_Lascia(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEtichetta1.Leave, CmbDatiIngresso.Leave, CmbUnitaMisuraAria.Leave
         sender.backcolor = Color.White
     End Sub
-    Private Sub Tasto_Down(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Tasto_Down(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtEtichetta1.KeyDown, TxtEtichetta2.KeyDown, TxtPortata2.KeyDown, TxtFattoreDiCarico.KeyDown, TxtPotenzaSensibile.KeyDown, TxtPotenzaLatente.KeyDown, TxtPotenzaTotale.KeyDown
         Dim Name As String = sender.name
         Select Case e.KeyValue
             Case Keys.Enter
@@ -341,13 +341,13 @@ L0:
 
 #Region "Abak"
 
-    Private Sub CmbUnitaMisura_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbUnitaMisura_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbUnitaMisuraAria.SelectedIndexChanged
         If sender.focused = False Then
             Exit Sub
         Else
             Select Case sender.name
                 Case "CmbUnitaMisuraAria"
-                    C_RettaEsercizio.Punto2.CodiceUMP = CmbUnitaMisuraAria.SelectedItem("CodiceUM").ToString
+                    C_RettaEsercizio.PortataCodiceUM(True) = CmbUnitaMisuraAria.SelectedItem("CodiceUM").ToString
             End Select
             Call AggiornaEtichetteFormCor()
         End If
@@ -357,7 +357,7 @@ L0:
 
 #Region "CAMBIA VALORE TESTO"
 
-    Private Sub Valore_Cambiato(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Valore_Cambiato(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtEtichetta1.TextChanged, TxtEtichetta2.TextChanged, TxtPortata2.TextChanged, TxtFattoreDiCarico.TextChanged, TxtPotenzaSensibile.TextChanged, TxtPotenzaLatente.TextChanged, TxtPotenzaTotale.TextChanged
         If sender.focused = False Then Exit Sub
 
         Call AggiornaValore_CaselleTesto_Trasformazioni_Punto(sender, C_RettaEsercizio, True)
@@ -438,7 +438,7 @@ L0:
 
 #Region "DISEGNA PUNTI E DISEGNA LINEE"
 
-    Private Sub CkTrasformazione_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CkTrasformazione_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkTrasformazione.CheckedChanged, CkPunti.CheckedChanged
         If sender.focused = False Then
             Exit Sub
         Else

@@ -523,7 +523,7 @@ L0:
     End Sub
 
     Private Sub CkRiscaldamento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CkRiscaldamento.Click, CkRaffreddamento.Click
-        C_RiscRaffTit_Cost(True) = Me.CkRiscaldamento.Checked
+        C_RiscRaffTit_Cost.Ck_Riscaldamento(True) = Me.CkRiscaldamento.Checked
 
         If C_RiscRaffTit_Cost.CalcoloEffettuato = False Then
             AggiungiDatoErrore(C_RiscRaffTit_Cost.DatoErrore, "Cambio Tipo")
@@ -850,7 +850,7 @@ L0:
                     C_RiscRaffTit_Cost.PortataP1(False) = 9000
                 End If
                 C_RiscRaffTit_Cost.PotenzaTotaleP(False) = 20.0!
-                C_RiscRaffTit_Cost(True) = CkRiscaldamento.Checked
+                C_RiscRaffTit_Cost.Ck_Riscaldamento(True) = CkRiscaldamento.Checked
 
             Case "CkUR2_Pot"
                 If Not CkBloccatoPunto1.Checked Then

@@ -1,6 +1,9 @@
 Partial Class FrmTabelleDati
     Inherits System.Windows.Forms.Form
 
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
+
     'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
     'Può essere modificata in Progettazione Windows Form.  
     'Non modificarla nell'editor del codice.

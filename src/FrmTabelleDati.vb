@@ -36,7 +36,7 @@ Partial Public Class FrmTabelleDati
     ''' This holds the tables read from DatiCalcolo.xml in CreaDataSet. It is the only source of the
     ''' entries in LstTabelleDsSalvaDati and of the tables they select.
     ''' </summary>
-    Private DsSalvadati As DtsSalvaDati
+    Private DsSalvadati As New DtsCalcoli
 
     '*************************************************************************************************************************************************
     Private Sub FrmTabelleDati_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)

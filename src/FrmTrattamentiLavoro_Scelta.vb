@@ -71,8 +71,6 @@ Public Class FrmTrattamentiLavoro_Scelta
         OpzUmidificazione_Acqua_Liquida.Tag = "UMAL"
         OpzUmidicazione_Iniezione_Vapore.Tag = "UMIV"
         OpzUmdifica_Saturazione_Adiabatica.Tag = "UMSA"
-        ' This button is not in the CheckedChanged handler list, so checking it never sets
-        ' _CodiceCor.
         OpzUmidità_relativa_costante.Tag = "URCo"
         CmbUM_PortataRicambioAria_Zona.ValueMember = "CodiceUM"
         CmbUM_PortataRicambioAria_Zona.DisplayMember = "NomeUM"
@@ -191,7 +189,7 @@ L0:
         End Select
     End Sub
 
-    Private Sub OpzMiscela_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpzMiscela.CheckedChanged, OpzRaffreddamento_TitoloCostante.CheckedChanged, OpzRiscaldamento_TitoloCostante.CheckedChanged, OpzRaffreddamento_Deumidificazione.CheckedChanged, OpzUmdifica_Saturazione_Adiabatica.CheckedChanged, OpzUmidificazione_Acqua_Liquida.CheckedChanged, OpzUmidicazione_Iniezione_Vapore.CheckedChanged
+    Private Sub OpzMiscela_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpzMiscela.CheckedChanged, OpzRaffreddamento_TitoloCostante.CheckedChanged, OpzRiscaldamento_TitoloCostante.CheckedChanged, OpzRaffreddamento_Deumidificazione.CheckedChanged, OpzUmdifica_Saturazione_Adiabatica.CheckedChanged, OpzUmidificazione_Acqua_Liquida.CheckedChanged, OpzUmidicazione_Iniezione_Vapore.CheckedChanged, OpzUmidità_relativa_costante.CheckedChanged
         ' Checking a button unchecks the previous one, which runs this handler with Checked False
         ' and clears _CodiceCor. The selection survives only because the newly checked button's
         ' event runs after that.

@@ -55,7 +55,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
                 ' change comes from code. Only a user selection recalculates.
                 C_Umidifica.Punto1.CodiceUMP = CmbUnitaMisuraAria.SelectedItem("CodiceUM").ToString
             Case "CmbUnitaMisuraAcqua"
-                C_Umidifica.C_UM_Acqua = CmbUnitaMisuraAcqua.SelectedItem("CodiceUM").ToString
+                C_Umidifica.PortataAcqua_CodiceUMP(False) = CmbUnitaMisuraAcqua.SelectedItem("CodiceUM").ToString
         End Select
         If sender.focused = False Then Exit Sub
         Ricalcola()
@@ -111,7 +111,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
         ' CkCaselleTesto_CheckedChanged.
         If sender.Enabled = False Then sender.Checked = False
     End Sub
-    Private Sub CkPunto2_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CkPunto2_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CkPunto2.CheckStateChanged
         ' Indeterminate disables every input for point 2 and the whole water group.
         If CkPunto2.CheckState = CheckState.Indeterminate Then
             TxtTemperatura2.Enabled = False : TxtTitolo2.Enabled = False : TxtUR2.Enabled = False : GrpDatiAcqua.Enabled = False
@@ -218,7 +218,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
         Try
             Me.UseWaitCursor = True
             C_Umidifica.RicalcolaTrasformazione()
-            If C_Umidifica.CalcoloEffettuato = False Then EtiMsg(C_Umidifica.DatoErrore, , MdiInizio) : Return False Else EtiMsg(, , MdiInizio)
+            If C_Umidifica.CalcoloEffettuato = False Then EtiMsg(C_Umidifica.DatoErrore, 0, MdiInizio) : Return False Else EtiMsg("", 0, MdiInizio)
         Catch ex As Exception
             MostraErrore(ex, "Ricalcola Trasformazione") : Return False
         Finally

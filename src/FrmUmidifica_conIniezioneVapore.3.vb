@@ -311,7 +311,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
                 C_Umidifica.Punto1.CodiceUMP = CmbUnitaMisuraAria.SelectedItem("CodiceUM").ToString
 
             Case "CmbUnitaMisuraPortataVapore"
-                C_Umidifica.Portata(True) = CmbUnitaMisuraPortataVapore.SelectedItem("CodiceUM").ToString
+                C_Umidifica.PortataCodiceUMVapore(True) = CmbUnitaMisuraPortataVapore.SelectedItem("CodiceUM").ToString
 
         End Select
 

@@ -186,7 +186,7 @@ CmdCalcolaPunto2.MouseClick, TxtTemperatura2.MouseDoubleClick, TxtUR2.MouseDoubl
 
     End Sub
 
-    Private Sub CmdTipolinee_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdTipolinee.Click
+    Private Sub CmdTipolinee_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdTipolinee.Click, CmdTipolinea.Click
         FrmScegliLinea.ShowDialog()
         ' Errors while applying the line style are ignored, so the previous colour and thickness
         ' stay in place.
@@ -424,7 +424,7 @@ CmdCalcolaPunto2.MouseClick, TxtTemperatura2.MouseDoubleClick, TxtUR2.MouseDoubl
 
         End Try
         Try
-            CmbUnitaMisuraPortataVapore.SelectedValue = C_Umidifica.CodiceUMPVAP
+            CmbUnitaMisuraPortataVapore.SelectedValue = C_Umidifica.PortataCodiceUMVapore
 
         Catch ex As Exception
             Call mostraerrore(ex, "Etichette parzialmente aggiornate", "")

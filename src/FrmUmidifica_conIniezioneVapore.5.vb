@@ -147,7 +147,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
     Call VBFunzioniGenerali.EtiMsg("", 0, MdiInizio)
     Me.C_Umidifica.Punto1.Etichetta(True) = "A"
     Me.C_Umidifica.Punto2.Etichetta(True) = "B"
-    Me.C_Umidifica.UmpPortataAria(False) = "kgh"
+    Me.C_Umidifica.PortataCodiceUM(False) = "kgh"
 
     Select Case Me.C_Umidifica.CK_Dati_Calcolo(True)
       Case "CkP2_PrA"

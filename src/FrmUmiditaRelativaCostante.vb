@@ -385,7 +385,7 @@ problema:
     End Sub
 
 
-    Private Sub CmdCalcolaValori_Punto_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmdCalcolaValori_Punto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.Click
         ' The reset button of the point calculator is enabled only while it is opened from here.
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
 
@@ -401,7 +401,7 @@ problema:
                 Case Is = "CmdCalcolaPunto2", "TxtTemperatura2", "TxtUR2"
 
                     Select Case C_UmiditaRelativaCostante.CK_Dati_Calcolo(True)
-                        Case Is = "CkT2_PB_PT"
+                        Case Is = "CkT2_PA"
                             TxtTemperatura2.Text = FrmCalcoliValoriPunto.Temperatura
 
                         Case Is = "CkP2_Por"

@@ -165,7 +165,7 @@ Partial Public Class MdiInizio
     ''' <summary>
     ''' Lets other forms start the same page-setup and preview flow as the toolbar button.
     ''' </summary>
-    Friend Sub Stampa(ByVal sender As Object, ByVal e As System.EventArgs)
+    Friend Sub Stampa(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuStampaDiagrama.Click
         Call CmdStampa_Click(sender, e)
     End Sub
     Private Sub CmdStampa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdStampa.Click
@@ -212,6 +212,7 @@ Partial Public Class MdiInizio
         Catch ex As Exception
             MostraErrore(ex, "Stampa", "")
         End Try
+        RemoveHandler StampaDocumento.PrintPage, AddressOf StampaDocumento_StampaPagina
 
     End Sub
     ''' <summary>
@@ -229,7 +230,6 @@ Partial Public Class MdiInizio
 
             Grafici.StampaGrafico(G12, "S", StampaDocumento)
 
-            G12.Dispose()
         Catch ex As Exception
 
         End Try

@@ -43,6 +43,8 @@ Partial Class MdiInizio
         Dim DataGridViewCellStyle34 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MdiInizio))
         Me.StampaDocumento = New System.Drawing.Printing.PrintDocument()
+        Me.StampaDialogoBase = New System.Windows.Forms.PrintDialog()
+        Me.PgsPaginaCampione = New System.Windows.Forms.PageSetupDialog()
         Me.Data = New System.Windows.Forms.StatusBarPanel()
         Me.Tmin = New System.Windows.Forms.StatusBarPanel()
         Me.Stato = New System.Windows.Forms.StatusBarPanel()
@@ -55,6 +57,7 @@ Partial Class MdiInizio
         Me.Codice_Progetto = New System.Windows.Forms.StatusBarPanel()
         Me.Codice_Zona = New System.Windows.Forms.StatusBarPanel()
         Me.Codice_Trasformazione = New System.Windows.Forms.StatusBarPanel()
+        Me.Codice_Lavoro = New System.Windows.Forms.StatusBarPanel()
         Me.MenuMDI = New System.Windows.Forms.MenuStrip()
         Me.MnuProgetto = New System.Windows.Forms.ToolStripMenuItem()
         Me.MnuNuovoProgetto = New System.Windows.Forms.ToolStripMenuItem()
@@ -196,6 +199,7 @@ Partial Class MdiInizio
         CType(Me.Codice_Progetto, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Codice_Zona, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Codice_Trasformazione, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Codice_Lavoro, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MenuMDI.SuspendLayout()
         Me.PnlInizio.SuspendLayout()
         Me.TlpTabella.SuspendLayout()
@@ -213,6 +217,10 @@ Partial Class MdiInizio
         'StampaDocumento
         '
         Me.StampaDocumento.OriginAtMargins = True
+        '
+        'StampaDialogoBase
+        '
+        Me.StampaDialogoBase.UseEXDialog = True
         '
         'Data
         '
@@ -241,7 +249,7 @@ Partial Class MdiInizio
         Me.BarraStato.Location = New System.Drawing.Point(0, 856)
         Me.BarraStato.Margin = New System.Windows.Forms.Padding(4)
         Me.BarraStato.Name = "BarraStato"
-        Me.BarraStato.Panels.AddRange(New System.Windows.Forms.StatusBarPanel() {Me.Stato, Me.Tipo, Me.Quota, Me.Tmin, Me.Tmax, Me.Xmin, Me.Xmax, Me.Data, Me.Codice_Progetto, Me.Codice_Zona, Me.Codice_Trasformazione})
+        Me.BarraStato.Panels.AddRange(New System.Windows.Forms.StatusBarPanel() {Me.Stato, Me.Tipo, Me.Quota, Me.Tmin, Me.Tmax, Me.Xmin, Me.Xmax, Me.Data, Me.Codice_Progetto, Me.Codice_Zona, Me.Codice_Trasformazione, Me.Codice_Lavoro})
         Me.BarraStato.ShowPanels = True
         Me.BarraStato.Size = New System.Drawing.Size(1284, 25)
         Me.BarraStato.TabIndex = 9
@@ -302,6 +310,12 @@ Partial Class MdiInizio
         Me.Codice_Trasformazione.Name = "Codice_Trasformazione"
         Me.Codice_Trasformazione.Text = "+++++++"
         Me.Codice_Trasformazione.ToolTipText = "Codice TRasformazione corrente"
+        '
+        'Codice_Lavoro
+        '
+        Me.Codice_Lavoro.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Codice_Lavoro.Name = "Codice_Lavoro"
+        Me.Codice_Lavoro.ToolTipText = "Codice Lavoro corrente"
         '
         'MenuMDI
         '
@@ -1562,6 +1576,7 @@ Partial Class MdiInizio
         CType(Me.Codice_Progetto, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Codice_Zona, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Codice_Trasformazione, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Codice_Lavoro, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MenuMDI.ResumeLayout(False)
         Me.MenuMDI.PerformLayout()
         Me.PnlInizio.ResumeLayout(False)

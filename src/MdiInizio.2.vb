@@ -136,6 +136,7 @@ Partial Public Class MdiInizio
                 MsgBox("Routine non presente", MsgBoxStyle.Critical, "Attenzione")
 
             ElseIf sender_name = "MnuStampante" Then
+                StampaDialogoBase.Document = DocumentoCampione
                 StampaDialogoBase.ShowDialog()
 
             ElseIf sender_name = "MnuImpostaPagina" Then

@@ -31,20 +31,26 @@ Partial Public Class MdiInizio
                         FrmMiscela.Show()
                     End If
                 Case "MnuRiscTitoloCost"
-                    If Not VerificaTrasformazioneAperta("FrmRiscaldamentoTit_Cost") Then
+                    If Not VerificaTrasformazioneAperta("FrmRiscRaffTit_cost") Then
 
-                        FrmRiscaldamentoTit_Cost.MdiParent = Me
-                        TlpTrasformazioni.Controls.Add(FrmRiscaldamentoTit_Cost, 0, 0)
+                        FrmRiscRaffTit_cost.MdiParent = Me
+                        TlpTrasformazioni.Controls.Add(FrmRiscRaffTit_cost, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "RiscRaffTitoloCost"
-                        FrmRiscaldamentoTit_Cost.Show()
+                        FrmRiscRaffTit_cost.Show()
+                        ' Heating or cooling is the user's choice only with Potenza, Portata; the
+                        ' other modes derive it from the end point.
+                        FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedValue = "CkPot_Port"
+                        FrmRiscRaffTit_cost.CkRiscaldamento.PerformClick()
                     End If
                 Case "MnuRaffTitoloCost"
-                    If Not VerificaTrasformazioneAperta("FrmRaffreddamentoTit_Cost") Then
+                    If Not VerificaTrasformazioneAperta("FrmRiscRaffTit_cost") Then
 
-                        FrmRaffreddamentoTit_Cost.MdiParent = Me
-                        TlpTrasformazioni.Controls.Add(FrmRaffreddamentoTit_Cost, 0, 0)
+                        FrmRiscRaffTit_cost.MdiParent = Me
+                        TlpTrasformazioni.Controls.Add(FrmRiscRaffTit_cost, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "RiscRaffTitoloCost"
-                        FrmRaffreddamentoTit_Cost.Show()
+                        FrmRiscRaffTit_cost.Show()
+                        FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedValue = "CkPot_Port"
+                        FrmRiscRaffTit_cost.CkRaffreddamento.PerformClick()
                     End If
                 Case "MnuLavoro", "MnuAmbienteImpianto"
                     If Not VerificaTrasformazioneAperta("MnuLavoro") Then
@@ -185,12 +191,6 @@ Partial Public Class MdiInizio
             TlpTrasformazioni.Controls.Remove(FrmRettaEsercizio)
             FrmRettaEsercizio.Hide()
 
-        ElseIf TlpTrasformazioni.Controls.Contains(FrmRaffreddamentoTit_Cost) And nomeForm <> "FrmRaffreddamentoTit_Cost" Then
-            TlpTrasformazioni.Controls.Remove(FrmRaffreddamentoTit_Cost)
-            FrmRaffreddamentoTit_Cost.Hide()
-        ElseIf TlpTrasformazioni.Controls.Contains(FrmRiscaldamentoTit_Cost) And nomeForm <> "FrmRiscaldamentoTit_Cost" Then
-            TlpTrasformazioni.Controls.Remove(FrmRiscaldamentoTit_Cost)
-            FrmRiscaldamentoTit_Cost.Hide()
         Else
             MsgBox("Errore: Quadro non presente", MsgBoxStyle.Critical, "Attenzione")
             Return True

@@ -188,7 +188,8 @@ Partial Public Class MdiInizio
 
     Private Sub CmdTabellaTrasformazioni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         CmdTabellaTrasformazioni.Click, _
-        CmdTabellaPunti.Click
+        CmdTabellaPunti.Click, _
+        MnuTabellaValoriPunto.Click
 
 
         ' The buttons are told apart by their Name through late binding, so renaming either button
@@ -217,9 +218,10 @@ Partial Public Class MdiInizio
 
                 End If
 
-            Case "CmdTabellaPunti"
+            Case "CmdTabellaPunti", "MnuTabellaValoriPunto"
 
                 TlpTrasformazioniCor.Visible = False
+                CmdTabellaPunti.Enabled = True
 
                 If TlpTabella.Visible = True Then
 
@@ -380,6 +382,7 @@ Partial Public Class MdiInizio
             VBFunzioniGenerali.MostraErrore(ex, "Stampa", "")
 
         End Try
+        RemoveHandler StampaDocumento.PrintPage, AddressOf DocumentoStampa_StampaGriglia
 
 
     End Sub

@@ -26,6 +26,7 @@ Partial Class MdiInizio
     Friend WithEvents MnuNuovoProgetto As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MnuSalvaProgetto As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Codice_Zona As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents Codice_Lavoro As System.Windows.Forms.StatusBarPanel
     Friend WithEvents Codice_Progetto As System.Windows.Forms.StatusBarPanel
     Friend WithEvents TlpTabella As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents GrdPuntiTrattamentoCor As System.Windows.Forms.DataGridView

@@ -58,7 +58,7 @@ Module VBFunzioniGenerali
 
     End Sub
 
-    Friend Sub MsgBar(ByRef rsMsg As String, ByRef rPauseFlag As Short)
+    Friend Sub MsgBar(ByRef rsMsg As String, Optional ByRef rPauseFlag As Short = 0)
         If Len(rsMsg) = 0 Then
             MdiInizio.BarraStato.Panels(0).Text = "Pronto"
         Else
@@ -102,7 +102,7 @@ Module VBFunzioniGenerali
             End If
         End If
     End Sub
-    Public Sub MostraErrore(ByVal ex As Exception, ByVal Posizione As String, Optional ByVal NomeFunzione As String = "")
+    Public Sub MostraErrore(ByVal ex As Exception, Optional ByVal Posizione As String = "", Optional ByVal NomeFunzione As String = "")
         Dim NomeFunzion As String = ""
         If Posizione = "" Then
             NomeFunzion = "Errore Generico "
@@ -437,7 +437,7 @@ Module VBFunzioniGenerali
         If _Flag Then
             Dim clsT As New ClsTrasformazioneComplessa
             clsT.CodiceTrasformazione = _TrasformazioneCor.CodiceTrasformazione
-            clsT.Span = _Flag
+            clsT.DisegnaTrasf_Comp(False) = _Flag
             clsT.PuntoIn = _TrasformazioneCor.Punto1
             clsT.PuntoFin = _TrasformazioneCor.Punto2
             clsT.CalcolaTrasformazione()

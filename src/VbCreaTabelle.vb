@@ -173,6 +173,27 @@ Module VbCreaTabelle
             MostraErrore(ex, "Creazione tabella", "")
         End Try
     End Sub
+    ''' <summary>
+    ''' Points printed under the transformations, one row per point code. Reset first, because it
+    ''' runs on every print.
+    ''' </summary>
+    Friend Sub CreaTabellaPuntiStampa(ByVal _Tabella As DataTable)
+        Try
+            _Tabella.Reset()
+            Inserisci_Colonna(_Tabella, "CodicePunto", "System.String", "Codice Punto", -1)
+            Inserisci_Colonna(_Tabella, "EtichettaStampa", "System.String", "Etichetta", -1)
+            Inserisci_Colonna(_Tabella, "t_bs", "System.Single", "Temperatura", -1)
+            Inserisci_Colonna(_Tabella, "UR100", "System.Single", "Umidità Relativa", -1)
+            Inserisci_Colonna(_Tabella, "x_1000", "System.Single", "Titolo", -1)
+            Inserisci_Colonna(_Tabella, "h", "System.Single", "Entalpia", -1)
+            Inserisci_Colonna(_Tabella, "v_s", "System.Single", "Volume Specifico", -1)
+            Inserisci_Colonna(_Tabella, "Q_mkgh", "System.Single", "Portata Massica", -1)
+            Inserisci_Colonna(_Tabella, "Q_vm3h", "System.Single", "Portata Volumica", -1)
+            _Tabella.PrimaryKey = New DataColumn() {_Tabella.Columns("CodicePunto")}
+        Catch ex As Exception
+            MostraErrore(ex, "Crea Tabella Punti Stampa", "CreaTabelle")
+        End Try
+    End Sub
     Friend Sub CreaTabellaCategoriaEdifici()
         Try
             With TabCategoriaEdifici

@@ -814,7 +814,7 @@ Module VbDisegnaGrafici
             AggiornaDatiLimiti = False
             Exit Function
         End If
-        With VbAvvioPsicrometrico.QUALATRA_Tabelle_Valori_UR_H
+        With VbAvvioPsicrometrico.CAV_Tabelle_Valori_UR_H
             ' Prende tutti i parametri che servono per creare le tabelle a partire da UR= 0 ed energia = 0
             .TemperaturaMax = CInt(Riga(0)("TMax"))
             .TemperaturaMin = CInt(Riga(0)("TMin"))

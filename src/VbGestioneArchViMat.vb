@@ -113,7 +113,7 @@ Module VbGestioneArchviMat
             Dim TemperaturaSingle As Single = -30
             Dim deltaT As Single = 0.1
             Do
-                Dim PressioneAria As Single = Round(PressioneSaturazione_Tab(TemperaturaSingle, VbStrutture.TipoRiscaldamento.Completo, True), 3)
+                Dim PressioneAria As Single = Round(PressioneSaturazione_Tab(TemperaturaSingle, 5, True), 3)
 
                 rigaDS = DsMat.PressioneSaturazione.NewRow
                 rigaDS.Item("pressione") = PressioneAria

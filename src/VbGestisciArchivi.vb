@@ -850,6 +850,23 @@ Module VbGestisciArchivi
 
     End Sub
 
+    Friend Sub SalvaLavoro(ByRef _CodiceLavoro As String, ByVal ClasseLavoroCorrente As ClsLavoro)
+        Dim CodiceNuovo As String = _CodiceLavoro
+        If _CodiceLavoro = "NUOVO" Then
+            If ClasseLavoroCorrente.CreaCodiceLavoro(CodiceNuovo) = False Then
+                MsgBox("Codice Lavoro Non creato", MsgBoxStyle.Critical, "Attenzione")
+                Exit Sub
+            End If
+        End If
+
+        Dim CodiceLavoroPrecedente As String = ClasseLavoroCorrente.CodiceLavoro
+
+        ClasseLavoroCorrente.CambiaCodiceLavoro(CodiceLavoroPrecedente, _CodiceLavoro)
+
+        MdiInizio.BarraStato.Panels("Codice_Lavoro").Text = CodiceLavoroPrecedente
+
+    End Sub
+
 #End Region
 
 #End Region

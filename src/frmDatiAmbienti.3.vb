@@ -167,6 +167,14 @@ ERR_InizializzaBinding:
             CmdNuovo.Enabled = False
             TxtDescrizione.Focus()
 
+        ElseIf SenderChiave = "CmdAnnulla" Then
+            Dim C As String = C_Ambiente.CodiceAmbiente
+            C_Ambiente = Nothing
+            C_Ambiente = New ClsAmbiente(CAV_ProgettoCor.CodiceProgetto, _
+                                         CAV_ProgettoCor.ZonaCor.CodiceZona, _
+                                         C)
+            AggiornaCaselleTesto(True)
+            Ricalcola()
         End If
 
     End Sub

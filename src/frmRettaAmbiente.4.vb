@@ -74,6 +74,38 @@ Partial Public Class frmRettaAmbiente
 
     End Sub
 
+    Private Sub CmdCalcolaValori_Punto_Click(sender As Object, e As System.EventArgs) Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.Click
+
+        FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
+        FrmCalcoliValoriPunto.ShowDialog()
+
+        If FrmCalcoliValoriPunto.FlagScelto Then
+            Select Case sender.name
+                Case Is = "CmdCalcolaPunto1"
+                    C_RettaAmbiente.TemperaturaP1(False) = FrmCalcoliValoriPunto.Temperatura
+                    C_RettaAmbiente.UmiditaRelativaP1(False) = FrmCalcoliValoriPunto.Umidita
+
+                Case Is = "CmdCalcolaPunto2"
+                    Select Case C_RettaAmbiente.CK_Dati_Calcolo(True)
+                        Case Is = "CkP2_PrA", "CkP2_Pt"
+                            C_RettaAmbiente.TemperaturaP2(False) = FrmCalcoliValoriPunto.Temperatura
+                            C_RettaAmbiente.UmiditaRelativaP2(False) = FrmCalcoliValoriPunto.Umidita
+                        Case Is = "CkT2_PrA_PtT", "CkT2_PtL_PtS"
+                            C_RettaAmbiente.TemperaturaP2(False) = FrmCalcoliValoriPunto.Temperatura
+                        Case Is = "CkU2_PtL_PtS"
+                            C_RettaAmbiente.UmiditaRelativaP2(False) = FrmCalcoliValoriPunto.Umidita
+                    End Select
+            End Select
+        End If
+
+        FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = False
+
+        AggiornaCaselleTesto()
+
+        Ricalcola()
+
+    End Sub
+
 
     ''' <summary>
     ''' Fills the read-only result labels from the class. Any exception is reported and leaves the

@@ -156,7 +156,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                 C_Umidifica.UmiditaRelativaP1(True) = 30
                 C_Umidifica.PortataP1(False) = 900
                 C_Umidifica.PortataCodiceUM(False) = "lis"
-                C_Umidifica.RendimentoUmidificazionePerc(True) = 70
+                C_Umidifica.RendimentoUmificazione(True) = 70
             Case Else
                 C_Umidifica.TemperaturaP1(False) = 28
                 C_Umidifica.UmiditaRelativaP1(False) = 50

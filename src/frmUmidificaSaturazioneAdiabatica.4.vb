@@ -198,8 +198,8 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
             Else
                 TxtTemperaturaAcqua.Text = ""
             End If
-            If C_Umidifica.Rendimento() > ValoreErr Then
-                TxtRendimentoUmidificazione.Text = C_Umidifica.Rendimento.ToString.Trim
+            If C_Umidifica.RendimentoUmificazione() > ValoreErr Then
+                TxtRendimentoUmidificazione.Text = C_Umidifica.RendimentoUmificazione.ToString.Trim
             Else
                 TxtRendimentoUmidificazione.Text = ""
             End If
@@ -334,7 +334,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
     ''' Which point gets the dialog values depends on the sender's name. Senders not listed change
     ''' nothing, but the boxes are still refreshed and the process recalculated.
     ''' </summary>
-    Private Sub CmdCalcolaPunto1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCalcolaPunto1.Click
+    Private Sub CmdCalcolaPunto1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.Click
 
         With FrmCalcoliValoriPunto
             .CmdAzzeraPunti.Enabled = True
@@ -362,6 +362,25 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
         Call AggiornaCaselleTesto()
         Call Ricalcola()
 
+    End Sub
+
+    Private Sub CmdTipolinee_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdTipolinee.Click
+        FrmScegliLinea.ColoreLinea = C_Umidifica.ColoreLinea(True)
+        FrmScegliLinea.Spessorelinea = C_Umidifica.SpessoreLinea
+        FrmScegliLinea.ColorePunto = C_Umidifica.ColorePunto(True)
+        FrmScegliLinea.ShowDialog()
+
+        Try
+            If FrmScegliLinea.SceltaEffettuata = True Then
+                C_Umidifica.ColoreLinea(True) = FrmScegliLinea.ColoreLinea
+                C_Umidifica.SpessoreLinea = FrmScegliLinea.Spessorelinea
+                C_Umidifica.ColorePunto(True) = FrmScegliLinea.ColorePunto
+
+                FrmGrafico.Grafico.Refresh()
+            End If
+        Catch ex As Exception
+            MostraErrore(ex, "Cambia Tipo Linea", "")
+        End Try
     End Sub
 
     Private Sub CmdScegliPunto2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -1,0 +1,31 @@
+''' <summary>
+''' Print preview with one more toolbar button: it lets the user choose the printer and prints the
+''' document there. The toolbar is a ToolStrip in .NET and a ToolBar in Mono.
+''' </summary>
+Public Class ClsPrintPreviewDialogSelectPrinter
+    Inherits PrintPreviewDialog
+
+    Private TastoStampante As New ToolBarButton("Stampante...")
+
+    Public Sub New()
+        MyBase.New()
+        For Each Controllo As Control In Me.Controls
+            If TypeOf Controllo Is ToolStrip Then
+                CType(Controllo, ToolStrip).Items.Add("Stampante...", Nothing, AddressOf ScegliStampante)
+            ElseIf TypeOf Controllo Is ToolBar Then
+                CType(Controllo, ToolBar).Buttons.Add(TastoStampante)
+                AddHandler CType(Controllo, ToolBar).ButtonClick, AddressOf ScegliStampante
+            End If
+        Next
+    End Sub
+
+    Private Sub ScegliStampante(ByVal sender As Object, ByVal e As EventArgs)
+        ' The ToolBar reports every button here; only this one is handled.
+        If TypeOf e Is ToolBarButtonClickEventArgs AndAlso CType(e, ToolBarButtonClickEventArgs).Button IsNot TastoStampante Then Exit Sub
+        Dim DlgStampante As New PrintDialog
+        DlgStampante.Document = Me.Document
+        If DlgStampante.ShowDialog() = DialogResult.OK Then
+            Me.Document.Print()
+        End If
+    End Sub
+End Class

@@ -22,10 +22,20 @@ Public Class ClsPrintPreviewDialogSelectPrinter
     Private Sub ScegliStampante(ByVal sender As Object, ByVal e As EventArgs)
         ' The ToolBar reports every button here; only this one is handled.
         If TypeOf e Is ToolBarButtonClickEventArgs AndAlso CType(e, ToolBarButtonClickEventArgs).Button IsNot TastoStampante Then Exit Sub
-        Dim DlgStampante As New PrintDialog
-        DlgStampante.Document = Me.Document
-        If DlgStampante.ShowDialog() = DialogResult.OK Then
-            Me.Document.Print()
-        End If
+        ' Mono's preview leaves its own controller on the document, so the page would go back to
+        ' the preview: the printer gets a standard one, and the preview's is put back afterwards.
+        Dim ControllerAnteprima As Printing.PrintController = Me.Document.PrintController
+        Try
+            Dim DlgStampante As New PrintDialog
+            DlgStampante.Document = Me.Document
+            Me.Document.PrintController = New Printing.StandardPrintController
+            If DlgStampante.ShowDialog() = DialogResult.OK Then
+                Me.Document.Print()
+            End If
+        Catch ex As Exception
+            MostraErrore(ex, "Stampa", "Anteprima")
+        Finally
+            Me.Document.PrintController = ControllerAnteprima
+        End Try
     End Sub
 End Class

@@ -27,7 +27,7 @@ Public Class FrmPuntiAmbienti
         Dim T_PintDB, UR_PintDB As Single
         T_PintDB = ValoreErrato
         UR_PintDB = ValoreErrato
-        If ControllaMemorizzazionePunto("PINT", CInt(T_PintDB), CInt(UR_PintDB)) Then
+        If LeggiDatiPuntoMemorizzato("PINT", T_PintDB, UR_PintDB) Then
             PuntoCorINT(True) = "PINT"
             PuntoCorINT.Etichetta(True) = "INT"
             PuntoCorINT.Temperatura(False) = T_PintDB
@@ -43,10 +43,10 @@ Public Class FrmPuntiAmbienti
         ' ****************  fine memorizzazione PUNTO INT
 
         ' ****************  inizio memorizzazione PUNTO EST
-        Dim T_PestDB, UR_PestDB As Integer
+        Dim T_PestDB, UR_PestDB As Single
         T_PestDB = ValoreErrato
         UR_PestDB = ValoreErrato
-        If ControllaMemorizzazionePunto("PEST", T_PestDB, UR_PestDB) Then
+        If LeggiDatiPuntoMemorizzato("PEST", T_PestDB, UR_PestDB) Then
             PuntoCorEST(True) = "PEST"
             PuntoCorEST.Etichetta(True) = "EST"
             PuntoCorEST.Temperatura(False) = T_PestDB

@@ -571,6 +571,34 @@ L0:
         Call Ricalcola()
         FrmGrafico.Grafico.Refresh()
     End Sub
+
+    Private Sub CmdCalcolaValori_Punto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.Click
+        FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
+        FrmCalcoliValoriPunto.ShowDialog()
+
+        If FrmCalcoliValoriPunto.FlagScelto Then
+            Select Case sender.name
+                Case "CmdCalcolaPunto1"
+                    C_RettaEsercizio.TemperaturaP1(False) = FrmCalcoliValoriPunto.Temperatura
+                    C_RettaEsercizio.UmiditaRelativaP1(False) = FrmCalcoliValoriPunto.Umidita
+                Case "CmdCalcolaPunto2"
+                    Select Case C_RettaEsercizio.CK_Dati_Calcolo(True)
+                        Case "CkP2_PrA", "CkP2_Pt"
+                            C_RettaEsercizio.TemperaturaP2(False) = FrmCalcoliValoriPunto.Temperatura
+                            C_RettaEsercizio.UmiditaRelativaP2(False) = FrmCalcoliValoriPunto.Umidita
+                        Case "CkT2_PtL_PtS", "CkT2_PrA_PtT"
+                            C_RettaEsercizio.TemperaturaP2(False) = FrmCalcoliValoriPunto.Temperatura
+                        Case "CkU2_PtL_PtS"
+                            C_RettaEsercizio.UmiditaRelativaP2(False) = FrmCalcoliValoriPunto.Umidita
+                    End Select
+            End Select
+        End If
+
+        FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = False
+
+        Call AggiornaCaselleTesto(True)
+        Call Ricalcola()
+    End Sub
 #End Region
 
 #Region "PROCEDURE GENERALI"

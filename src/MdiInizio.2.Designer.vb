@@ -1543,7 +1543,7 @@ Partial Class MdiInizio
         'MdiInizio
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.AutoSize = True
+        Me.AutoSize = False
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(1284, 881)
         Me.Controls.Add(Me.GrdDatiAmbienti)

@@ -1,13 +1,24 @@
 Public Class AvvioTest
+    ''' <summary>
+    ''' After the splash, Main loads the tables, computes the saturation limits and opens MdiInizio
+    ''' with FrmGrafico, which draws the diagram of the type in use, and FrmDati beside it.
+    ''' </summary>
     <Fact>
-    Public Sub AvvioApreMdiInizioConIlDiagramma()
+    Public Sub AvvioApreMdiInizioConIlDiagrammaDisegnato()
         AvviaProgramma()
-        For i = 1 To 50 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-        For Each c As Control In Programma.Forms.MdiInizio.Controls : Console.WriteLine(c.GetType.Name & " " & c.Name & " " & c.Bounds.ToString & " " & c.Dock.ToString & " vis=" & c.Visible) : Next
-        Programma.Forms.MdiInizio.PerformLayout()
-        Dim G = Programma.Forms.FrmGrafico
-        Console.WriteLine("mdi=" & Programma.Forms.MdiInizio.Bounds.ToString & Programma.Forms.MdiInizio.Visible)
-        Console.WriteLine("Grafico visible=" & G.Visible & " bounds=" & G.Bounds.ToString & " grafico=" & G.Grafico.Bounds.ToString & " ws=" & G.WindowState.ToString & " parent=" & If(G.Parent Is Nothing, "-", G.Parent.GetType.Name & G.Parent.Bounds.ToString))
-        Assert.True(G.Visible)
+        Assert.True(X_Sat_Max > X_Sat_Min AndAlso X_Sat_Min > 0)
+        Assert.True(Programma.Forms.FrmDati.Visible)
+        Dim Grafico = Programma.Forms.FrmGrafico.Grafico
+        Assert.True(Grafico.Width > 500 AndAlso Grafico.Height > 400)
+        Using Immagine As New Bitmap(Grafico.Width, Grafico.Height)
+            Grafico.DrawToBitmap(Immagine, New Rectangle(0, 0, Grafico.Width, Grafico.Height))
+            Dim Disegnati As Integer = 0
+            For x As Integer = 0 To Immagine.Width - 1 Step 4
+                For y As Integer = 0 To Immagine.Height - 1 Step 4
+                    If Immagine.GetPixel(x, y).ToArgb <> Grafico.BackColor.ToArgb Then Disegnati += 1
+                Next
+            Next
+            Assert.True(Disegnati > Immagine.Width * Immagine.Height / 16 / 10, "diagramma non disegnato: " & Disegnati)
+        End Using
     End Sub
 End Class

@@ -39,7 +39,7 @@ Partial Public Class MdiInizio
                         FrmRiscRaffTit_cost.Show()
                         ' Heating or cooling is the user's choice only with Potenza, Portata; the
                         ' other modes derive it from the end point.
-                        FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedValue = "CkPot_Port"
+                        FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedIndex = FrmRiscRaffTit_cost.CmbDatiIngresso.FindStringExact("Potenza, Portata")
                         FrmRiscRaffTit_cost.CkRiscaldamento.PerformClick()
                     End If
                 Case "MnuRaffTitoloCost"
@@ -49,7 +49,7 @@ Partial Public Class MdiInizio
                         TlpTrasformazioni.Controls.Add(FrmRiscRaffTit_cost, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "RiscRaffTitoloCost"
                         FrmRiscRaffTit_cost.Show()
-                        FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedValue = "CkPot_Port"
+                        FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedIndex = FrmRiscRaffTit_cost.CmbDatiIngresso.FindStringExact("Potenza, Portata")
                         FrmRiscRaffTit_cost.CkRaffreddamento.PerformClick()
                     End If
                 Case "MnuLavoro", "MnuAmbienteImpianto"

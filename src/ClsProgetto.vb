@@ -414,16 +414,16 @@ Public Class ClsProgetto
         End Try
 
         If DsProgettoCor.Tables("Zone").Rows.Count = 0 Then
-            Return False
+            Return True
         End If
         If CodiceZonaCorrente = "" Then
-            Return False
+            Return True
         End If
         Dim aRowZona As DataRow = DsProgettoCor.Tables("Zone").Rows.Find(CodiceZonaCorrente)
         CAV_ProgettoCor.CodiceZonaCorrente = CodiceZonaCorrente
         CAV_ProgettoCor.ZonaCor.LeggeZonaCorrente(CodiceZonaCorrente)
 
-        Return False
+        Return True
 
 
     End Function

@@ -34,6 +34,7 @@ Problema:
             AggiornaCaselleTesto()
         Else
             CaricaDatiProva()
+            AggiornaCaselleTesto()
         End If
     End Sub
 

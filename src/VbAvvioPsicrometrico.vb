@@ -928,7 +928,7 @@ Module VbAvvioPsicrometrico
 
     Private Function LeggDati_ProgettoCor_XML() As Boolean
         Try
-            If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DatiProgettoCor.xml") Then
+            If My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiProgettoCor.XML")) Then
                 DsProgettoCor.ReadXml("DatiProgettoCor.XML")
                 Return True
             End If
@@ -969,8 +969,8 @@ Module VbAvvioPsicrometrico
 
     Friend Sub Cancella_DatiProgettoCor_XML()
         Try
-            If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DatiProgettoCor.xml") Then
-                My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\DatiProgettoCor.xml")
+            If My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiProgettoCor.XML")) Then
+                My.Computer.FileSystem.DeleteFile(IO.Path.Combine(Application.StartupPath, "DatiProgettoCor.XML"))
             End If
         Catch ex As Exception
             MostraErrore(ex, "Elimina DatiProgettoCor.xml", "")

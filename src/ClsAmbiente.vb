@@ -422,7 +422,7 @@ Public Class ClsAmbiente
         'Calcolo potenze
         C_Potenze = New ClsDatiPotenze
         C_Potenze.PotenzaSensibile = _PotSens
-        C_Potenze.PotenzaLatente = _PotLat
+        C_Potenze.PotenzaLatente(True) = _PotLat
 
         'Controllo errori calcolo potenze
         If Not C_Potenze.CalcoloEffettuato Then

@@ -329,7 +329,7 @@ Public Class ClsZona
             If _te_EST > ValoreErrato Then
                 Row("TemperaturaEstiva") = _te_EST
             Else
-                Row("TemperaturaEstiva") = Nothing
+                Row("TemperaturaEstiva") = DBNull.Value
             End If
             ' Unset readings other than the summer temperature leave the row's previous value
             ' unchanged.

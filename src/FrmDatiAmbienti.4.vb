@@ -86,7 +86,7 @@ Partial Public Class FrmDatiAmbienti
         Try
             ' A hidden text box resets its value to ValoreErrato with EffettuaCalcolo False, so
             ' nothing is recalculated here. The value is assigned before the text is cleared.
-            If sender.visible = False Then
+            If sender.visible = False And C_Ambiente IsNot Nothing Then
                 Call AssegnaValoreErratoCasellaTesto_Lavoro(sender, False)
                 sender.text = ""
             End If

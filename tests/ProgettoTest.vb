@@ -1,0 +1,196 @@
+Imports DiagrammaPsicrometrico.VbAvvioPsicrometrico
+
+''' <summary>
+''' Progetto corrente (DsProgettoCor): dati progetto, zone, ambienti; liste dei tipi di trattamento (DsSupporto).
+''' </summary>
+Public Class ProgettoTest
+
+    ''' <summary>Runs the action and closes any message box it opens, returning their captions
+    ''' (a dialog would otherwise block the run).</summary>
+    Private Shared Function Messaggi(ByVal Azione As Action) As List(Of String)
+        Dim Visti As New List(Of String)
+        Dim T As New Timer With {.Interval = 200}
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If F.GetType.Name.Contains("MessageBox") Then Visti.Add(F.Text) : F.Close()
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            Azione()
+        Finally
+            T.Stop() : T.Dispose()
+        End Try
+        Return Visti
+    End Function
+
+    ''' <summary>Types into a box as the user does: the forms write only what a focused box gets.</summary>
+    Private Shared Sub Digita(ByVal Casella As Control, ByVal Testo As String)
+        Casella.FindForm.Activate()
+        Casella.Focus() : Application.DoEvents()
+        Casella.Text = Testo : Application.DoEvents()
+    End Sub
+
+    Private Shared Function Bottone(ByVal F As Form, ByVal Nome As String) As Button
+        Return CType(F.Controls.Find(Nome, True)(0), Button)
+    End Function
+
+    ''' <summary>A new, empty current project, as Nuovo Progetto leaves it (DsCalcoli untouched).</summary>
+    Private Shared Sub ProgettoNuovo()
+        DsProgettoCor.Clear()
+        CAV_ProgettoCor = New ClsProgetto("")
+        CAV_ProgettoCor.ZonaCor.TabTrasformazione_Multipla = DsProgettoCor.TabTrasformazione_Multipla
+    End Sub
+
+    <Fact>
+    Public Sub DatiProgettoMemorizzatiERilettiDaDatiProgettoCorXml()
+        AvviaProgramma()
+        Dim Visto As String = ""
+        Dim Msg = Messaggi(Sub()
+                               ProgettoNuovo()
+                               Dim F = Programma.Forms.FrmDatiProgetto
+                               F.Show() : Application.DoEvents()
+                               Digita(F.TxtDescrizione, "Progetto prova 4")
+                               Digita(F.TxtPogettista, "Ing. Verdi")
+                               Digita(F.TxtQuota, "120")
+                               Visto = F.TxtCommittente.Text
+                               F.CmdMemorizza.PerformClick()
+                               F.Close()
+                               ' Restart: the file is read back as at start, then the form reads the project.
+                               DsProgettoCor.Clear()
+                               CAV_ProgettoCor = New ClsProgetto("")
+                               DsProgettoCor.ReadXml("DatiProgettoCor.XML")
+                               CAV_ProgettoCor.LeggeProgettoCorrente()
+                           End Sub)
+        Dim G = Programma.Forms.FrmDatiProgetto
+        G.Show() : Application.DoEvents()
+        Try
+            Assert.Empty(Msg)
+            Assert.Equal("Progetto prova 4", G.TxtDescrizione.Text)
+            Assert.Equal("Ing. Verdi", G.TxtPogettista.Text)
+            Assert.Equal("120", G.TxtQuota.Text)
+            ' What the new project's form showed is what was stored (its sample data included).
+            Assert.Equal(Visto, G.TxtCommittente.Text)
+        Finally
+            G.Close()
+            IO.File.Delete("DatiProgettoCor.XML")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ZonaEAmbienteMemorizzatiETrovatiPerChiave()
+        AvviaProgramma()
+        Dim CodiceZona As String = "", CodiceAmbiente As String = ""
+        Dim Msg = Messaggi(Sub()
+                               ProgettoNuovo()
+                               CAV_ProgettoCor.MemorizzaProgettoCorrente()
+                               Dim FZ = Programma.Forms.FrmDatiZone
+                               FZ.Show() : Application.DoEvents()
+                               Bottone(FZ, "CmdNuovo").PerformClick()
+                               CodiceZona = FZ.EtiCodiceZona.Text
+                               Digita(FZ.TxtDescrizione, "Zona prova 4")
+                               FZ.CmdMemorizza.PerformClick()
+                               Bottone(FZ, "CmdScegli").PerformClick()
+                               Dim FA = Programma.Forms.FrmDatiAmbienti
+                               FA.Show() : Application.DoEvents()
+                               Digita(FA.TxtDescrizione, "Sala prova 4")
+                               Digita(FA.TxtTemperaturaI, "26")
+                               Digita(FA.TxtURI, "50")
+                               Digita(FA.TxtPotenzaSensibile, "5")
+                               Digita(FA.TxtPotenzaLatente, "2")
+                               FA.CmdSalva.PerformClick()
+                               CodiceAmbiente = FA.EtiCodiceAmbiente.Text
+                               FA.Close()
+                           End Sub)
+        Assert.Empty(Msg)
+        Dim Zona As DataRow = DsProgettoCor.Zone.Rows.Find(CodiceZona)
+        Assert.Equal("Zona prova 4", Zona("Descrizione"))
+        Assert.Equal(CodiceZona, CAV_ProgettoCor.CodiceZonaCorrente)
+        Assert.Matches("^A\d{3}$", CodiceAmbiente)
+        Dim Ambiente As DataRow = DsProgettoCor.Ambienti.Rows.Find(New Object() {CodiceAmbiente, CodiceZona})
+        Assert.Equal("Sala prova 4", Ambiente("Descrizione"))
+        ' Total load = sensible + latent, thermal factor = sensible / total.
+        Assert.Equal(7.0, CDbl(Ambiente("PotTot")), 2)
+        Assert.Equal(5.0 / 7.0, CDbl(Ambiente("FatTer")), 3)
+        Dim Griglia = Programma.Forms.MdiInizio.GrdDatiAmbienti
+        Assert.Contains(Griglia.Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells("Descrizione").Value) = "Sala prova 4")
+    End Sub
+
+    <Fact>
+    Public Sub ListeTipiTrattamentoCaricate()
+        AvviaProgramma()
+        Dim F = Programma.Forms.FrmScegliTrattamento
+        F.Show() : Application.DoEvents()
+        Try
+            Assert.Equal(4, F.GrdTipoTrasf_Multipla.Rows.Count)
+            ' The form opens on the last type, TMU04, and lists only its treatments.
+            Assert.Equal("TMU04", F.EtiCodiceTipoTrasf_Multipla.Text)
+            Assert.Equal({"Miscela", "Riscaldamento", "Umificazione con vapore"},
+                         F.GrdTrasformazione.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(0).Value)).ToArray())
+            Assert.Equal(10, DsSupporto.TipoTrasformazione.Rows.Count)
+            Assert.Equal("Raffreddamento con Deumidificazione", DsSupporto.TipoTrasformazione.Rows.Find("RADE")("Descrizione"))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Zone rules: an unset summer temperature is stored as null (new and existing rows) and
+    ''' reads back as unset; codes are the first free Z001...</summary>
+    <Fact>
+    Public Sub ZonaSenzaTemperaturaEstivaMemorizzataNulla()
+        AvviaProgramma()
+        Dim Msg = Messaggi(Sub()
+                               ProgettoNuovo()
+                               Dim Z As New ClsZona(CAV_ProgettoCor.CodiceProgetto, "NUOVA")
+                               Assert.Equal("Z001", Z.CodiceZona)
+                               Z.TemperaturaEsternaEstate = Z.ValoreErrato
+                               Assert.True(Z.MemorizzaZonaCorrente())
+                               Dim R As DataRow = DsProgettoCor.Zone.Rows.Find("Z001")
+                               Assert.True(R.IsNull("TemperaturaEstiva"))
+                               Assert.Equal(2.0F, CSng(R("TemperaturaInverno")))
+                               Z.TemperaturaEsternaEstate = 30
+                               Z.MemorizzaZonaCorrente()
+                               Assert.Equal(30.0F, CSng(R("TemperaturaEstiva")))
+                               Z.TemperaturaEsternaEstate = Z.ValoreErrato
+                               Assert.True(Z.MemorizzaZonaCorrente())
+                               Assert.True(R.IsNull("TemperaturaEstiva"))
+                               Dim Letta As New ClsZona("", "Z001")
+                               Assert.Equal(Letta.ValoreErrato, Letta.TemperaturaEsternaEstate)
+                               Assert.Equal("Z002", New ClsZona("", "NUOVA").CodiceZona)
+                           End Sub)
+        Assert.Empty(Msg)
+    End Sub
+
+    ''' <summary>Room rules: the same room code in two zones are two rows, each found by (room, zone);
+    ''' the loads give total and thermal factor, stored and read back.</summary>
+    <Fact>
+    Public Sub AmbientiDistintiPerZonaECalcoloPotenze()
+        AvviaProgramma()
+        Dim Msg = Messaggi(Sub()
+                               ProgettoNuovo()
+                               For Each Zona In {"Z001", "Z002"}
+                                   Dim A As New ClsAmbiente(CAV_ProgettoCor.CodiceProgetto, Zona, "NUOVO")
+                                   A.Descrizione = "Sala " & Zona
+                                   A.TemperaturaPi = 24 : A.UmiditaRelativaPi = 50
+                                   A.PotenzaSensibileP = If(Zona = "Z001", 3, 6)
+                                   A.PotenzaLatenteP(True) = 1
+                                   Assert.True(A.CalcoloEffettuato)
+                                   A.SalvaAmbiente()
+                                   Assert.Equal("A001", A.CodiceAmbiente)
+                               Next
+                               Dim R1 As DataRow = DsProgettoCor.Ambienti.Rows.Find(New Object() {"A001", "Z001"})
+                               Dim R2 As DataRow = DsProgettoCor.Ambienti.Rows.Find(New Object() {"A001", "Z002"})
+                               Assert.Equal("Sala Z001", R1("Descrizione"))
+                               Assert.Equal(4.0F, CSng(R1("PotTot")))
+                               Assert.Equal(0.75, CDbl(R1("FatTer")), 3)
+                               Assert.Equal("Sala Z002", R2("Descrizione"))
+                               Assert.Equal(7.0F, CSng(R2("PotTot")))
+                               Assert.Equal(2, DsProgettoCor.Ambienti.Rows.Count)
+                               Dim Letto As New ClsAmbiente("", "Z002", "A001")
+                               Assert.Equal(6.0F, Letto.PotenzaSensibileP)
+                               Assert.True(Letto.CalcoloEffettuato)
+                           End Sub)
+        Assert.Empty(Msg)
+    End Sub
+
+End Class

@@ -122,8 +122,8 @@ Partial Public Class MdiInizio
                         ' Checking that the file exists first means a file that is already gone is
                         ' not an error. Other failures, such as a locked file, are reported here
                         ' and do not reach the outer Catch.
-                        If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DatiDiagramma.xml") Then
-                            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\DatiDiagramma.xml")
+                        If My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiDiagramma.xml")) Then
+                            My.Computer.FileSystem.DeleteFile(IO.Path.Combine(Application.StartupPath, "DatiDiagramma.xml"))
                         End If
                     Catch ex As Exception
                         MostraErrore(ex, "Elimina " & "DatiDiagramma.xml", "")

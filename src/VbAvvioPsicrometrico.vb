@@ -906,8 +906,8 @@ Module VbAvvioPsicrometrico
     ''' the tables just built. Always returns True.
     ''' </summary>
     Private Function SalvaDati_DsMat_XML() As Boolean
-        If Not My.Computer.FileSystem.FileExists(Application.StartupPath & "\DatiDiagramma.xml") Then
-            Dim NomeFile = "DatiDiagramma.XML"
+        If Not My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiDiagramma.xml")) Then
+            Dim NomeFile = "DatiDiagramma.xml"
             DsMat.WriteXml(NomeFile)
         End If
         Return True
@@ -915,7 +915,7 @@ Module VbAvvioPsicrometrico
 
     Private Function Legge_DsMat_XML() As Boolean
         Try
-            If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DatiDiagramma.xml") Then
+            If My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiDiagramma.xml")) Then
                 DsMat.ReadXml("DatiDiagramma.xml")
                 Return True
             End If

@@ -116,6 +116,7 @@ Err_Bindings:
     Private Sub BtnNuovo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNuovo.Click
         ' Defaults for a new row; "1,5" uses a comma as decimal separator.
         BdnTipoDiagramma.AddNew()
+        BdnTipoDiagramma.MoveLast()
         TxtCodice.Enabled = True
 
         TxtCodice.Text = "99"
@@ -168,6 +169,7 @@ Err_Bindings:
             ' EndEdit must come before the Select on TipoDiagramma below, because a row started
             ' with AddNew is not in the table until it is committed, and the lookup would find
             ' nothing.
+            Me.ValidateChildren()
             BdnTipoDiagramma.EndEdit()
             GrdTipoDiagramma.Refresh()
 

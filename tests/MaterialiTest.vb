@@ -1,0 +1,202 @@
+Imports DiagrammaPsicrometrico.VbAvvioPsicrometrico
+Imports DiagrammaPsicrometrico.VbStrutture
+
+''' <summary>
+''' DtsMateriali (DsMat): diagram types and property tables, through the start's loading and the forms
+''' that use them.
+''' </summary>
+Public Class MaterialiTest
+
+    Private ReadOnly TabellePunti() As String = {"DatiPunti_Temperatura", "DatiPunti_Titolo", "DatiPunti_UR",
+                                                 "DatiPunti_Entalpia", "DatiPunti_VolumeSpecifico", "DatiPunti_TBU"}
+
+    Private Shared Function Pulsante(ByVal F As Form, ByVal Nome As String) As Button
+        Return CType(F.Controls.Find(Nome, True)(0), Button)
+    End Function
+
+    ' Saturation pressure (Magnus, Pa), independent of the program's tables.
+    Private Shared Function PressioneSat(ByVal T As Double) As Double
+        Return 611.2 * Math.Exp(17.62 * T / (243.12 + T))
+    End Function
+
+    <Fact>
+    Public Sub CaricamentoRiempieTabellePuntiDelDiagrammaInUso()
+        AvviaProgramma()
+        Dim Filtro As String = "CodiceDiagramma = '" & CodiceDiagramma & "'"
+        For Each Nome In TabellePunti
+            Assert.True(DsMat.Tables(Nome).Select(Filtro).Length > 0, Nome & " vuota per " & CodiceDiagramma)
+        Next
+        ' Tipo "06" at 100 m: 100 Pa less per 8 m. Tipo "02" (0..50 °C by 1 °C): one isotherm per step,
+        ' and the 100 % curve at 20 °C.
+        Assert.Equal(101325.0F - 1250.0F, CSng(DsMat.TipoDiagramma.Select("CodiceDiagramma = '06'")(0)("Press_Atmosferica")))
+        Assert.Equal(51, DsMat.DatiPunti_Temperatura.Select("CodiceDiagramma = '02'").Length)
+        Dim Sat As DataRow = DsMat.DatiPunti_UR.Select("CodiceDiagramma = '02' AND UR = 1 AND Temperatura = 20")(0)
+        Dim X As Double = 0.622 * PressioneSat(20) / (101325 - PressioneSat(20))
+        Assert.InRange(CDbl(Sat("Titolo")), X * 0.98, X * 1.02)
+        Assert.InRange(CDbl(Sat("Entalpia")), 1.006 * 20 + X * (2501 + 1.86 * 20) - 1, 1.006 * 20 + X * (2501 + 1.86 * 20) + 1)
+    End Sub
+
+    <Fact>
+    Public Sub DsMatScrittoInXmlSiRileggeUguale()
+        AvviaProgramma()
+        Dim NomeFile As String = IO.Path.GetFullPath("DatiDiagramma_MaterialiTest.xml")
+        Try
+            DsMat.WriteXml(NomeFile)
+            Dim Letto As New DtsMateriali
+            Letto.ReadXml(NomeFile)
+            For Each Tabella As DataTable In Letto.Tables
+                Dim Originale As DataTable = DsMat.Tables(Tabella.TableName)
+                Assert.Equal(Originale.Rows.Count, Tabella.Rows.Count)
+                For i = 0 To Tabella.Rows.Count - 1
+                    Assert.Equal(Originale.Rows(i).ItemArray, Tabella.Rows(i).ItemArray)
+                Next
+            Next
+            Assert.True(DsMat.TipoDiagramma.Rows.Count > 0 AndAlso DsMat.DatiPunti_UR.Rows.Count > 0)
+            ' DatiVaporSaturo, added by Main at run time, is not read back: Main adds it again on the next start.
+            Assert.Null(Letto.Tables("DatiVaporSaturo"))
+        Finally
+            IO.File.Delete(NomeFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ScegliereUnAltroDiagrammaCambiaLimiti()
+        AvviaProgramma()
+        Dim Prima As String = CodiceDiagramma
+        Dim Barra = Programma.Forms.MdiInizio.BarraStato
+        Try
+            ' Grafico (CmdDiagramma) -> FrmScegliDiagramma: all types listed, Scegli loads the chosen one.
+            Dim F = Programma.Forms.FrmScegliDiagramma
+            F.Show()
+            Assert.Equal(DsMat.TipoDiagramma.Rows.Count, F.LstTipoDiagramma.Items.Count)
+            F.LstTipoDiagramma.SelectedValue = "03"
+            Pulsante(F, "CmdScegli").PerformClick()
+            F.Close()
+            Assert.Equal("03", CodiceDiagramma)
+            Assert.Equal(10, DatiLimitiDiagramma.Tmin)
+            Assert.Equal(120, DatiLimitiDiagramma.Tmax)
+            Assert.Equal("Tmax=120", Barra.Panels("Tmax").Text)
+            ' The list in FrmDati (left panel) does the same on selection.
+            Programma.Forms.FrmDati.LstTipoDiagramma.SelectedValue = "01"
+            Assert.Equal("01", CodiceDiagramma)
+            Assert.Equal(-40, DatiLimitiDiagramma.Tmin)
+            Assert.Equal("Bassa Temperatura", Barra.Panels("Tipo").Text)
+        Finally
+            Programma.Forms.FrmDati.LstTipoDiagramma.SelectedValue = Prima
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CreaDiagrammaAggiungeUnTipoCheSiPuoScegliere()
+        AvviaProgramma()
+        Dim Prima As String = CodiceDiagramma
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        ' The form writes its step values with a decimal comma ("0,005"): the program's own locale,
+        ' in which DsMat's filters ("Temperatura <= '20,5'") also read a comma.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+        DsMat.Locale = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Dim F = Programma.Forms.FrmDatiDiagrammi
+            F.Show()
+            Pulsante(F, "BtnNuovo").PerformClick()
+            F.TxtCodice.Text = "97"
+            F.TxtTipo.Text = "Prova MaterialiTest"
+            F.TxtTMin.Text = "-10"
+            F.TxtTMax.Text = "40"
+            F.TxtXmax.Text = "20"
+            Pulsante(F, "CmdCrea").PerformClick()
+            F.Close()
+
+            Dim Righe = DsMat.TipoDiagramma.Select("CodiceDiagramma = '97'")
+            Assert.Single(Righe)
+            Assert.Equal("Prova MaterialiTest", Righe(0)("Tipo"))
+            Assert.Equal(-10.0F, Righe(0)("TemperaturaMin"))
+            Assert.Equal(40.0F, Righe(0)("TemperaturaMax"))
+            ' Steps from CalcolaIntervalli for 50 °C and 20 g/kg of range.
+            Assert.Equal(0.005F, Righe(0)("DV"))
+            Assert.Equal(1.0F, Righe(0)("DX"))
+            ' The other rows are untouched.
+            Assert.Equal("Bassa Temperatura", DsMat.TipoDiagramma.Select("CodiceDiagramma = '01'")(0)("Tipo"))
+            ' CalcolaValoriRiga computes the five curve tables (not DatiPunti_TBU, which Ricalcola adds).
+            For Each Nome In TabellePunti.Take(5)
+                Assert.True(DsMat.Tables(Nome).Select("CodiceDiagramma = '97'").Length > 0, Nome)
+            Next
+            Assert.Equal(51, DsMat.DatiPunti_Temperatura.Select("CodiceDiagramma = '97'").Length)
+
+            ' The new type is listed and can be chosen.
+            Dim S = Programma.Forms.FrmScegliDiagramma
+            S.Show()
+            S.LstTipoDiagramma.SelectedValue = "97"
+            Pulsante(S, "CmdScegli").PerformClick()
+            S.Close()
+            Assert.Equal("97", CodiceDiagramma)
+            Assert.Equal(40, DatiLimitiDiagramma.Tmax)
+            Assert.Equal(-10, DatiLimitiDiagramma.Tmin)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+            DsMat.Locale = Cultura
+            For Each Nome In TabellePunti.Concat({"TipoDiagramma"})
+                For Each R As DataRow In DsMat.Tables(Nome).Select("CodiceDiagramma = '97'")
+                    R.Delete()
+                Next
+            Next
+            DsMat.AcceptChanges()
+            Programma.Forms.FrmDati.LstTipoDiagramma.SelectedValue = Prima
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub QuadriPressioniSaturazioneEDatiVaporSaturoMostranoLeTabelle()
+        AvviaProgramma()
+        Dim P = Programma.Forms.FrmTabellaPresSat
+        P.Show()
+        Try
+            Assert.Equal(DsMat.PvSatFornita.Rows.Count, P.GrdPvsFornita.RowCount)
+            Assert.Equal(-60.0F, P.GrdPvsFornita.Rows(0).Cells("Temperatura").Value)
+            P.TxtTemperatura.Text = "20"
+            Assert.InRange(Double.Parse(P.EtiPressione.Text), PressioneSat(20) * 0.99, PressioneSat(20) * 1.01)
+            P.TxtPressione.Text = "2339"
+            Assert.InRange(Double.Parse(P.EtiTemperatura.Text), 19.8, 20.2)
+        Finally
+            P.Close()
+        End Try
+
+        Dim V = Programma.Forms.FrmDatiVaporSaturo
+        V.Show()
+        Try
+            Assert.Equal(140, V.GrdDatiVaporSaturo.RowCount)
+            ' 21 °C first; latent heat h_vs = h_s - h_i, about 2501 - 2.36 t kJ/kg.
+            Dim Riga = V.GrdDatiVaporSaturo.Rows(0)
+            Assert.Equal(21.0F, Riga.Cells("Temperatura").Value)
+            Assert.InRange(CDbl(Riga.Cells("h_vs").Value), 2501 - 2.36 * 21 - 3, 2501 - 2.36 * 21 + 3)
+        Finally
+            V.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MenuRicalcolaEAzzeraDatiMat()
+        AvviaProgramma()
+        Dim Mdi = Programma.Forms.MdiInizio
+        ' Ricalcola rebuilds the point tables of every type: a half-damaged table comes back whole.
+        Dim Filtro As String = "CodiceDiagramma = '02'"
+        Dim Prima = TabellePunti.Select(Function(N) DsMat.Tables(N).Select(Filtro).Length).ToArray()
+        For Each R As DataRow In DsMat.DatiPunti_UR.Select(Filtro & " AND UR = 0.5")
+            R.Delete()
+        Next
+        DsMat.AcceptChanges()
+        Mdi.MnuRicalcolaDatiMat.PerformClick()
+        Assert.Equal(Prima, TabellePunti.Select(Function(N) DsMat.Tables(N).Select(Filtro).Length).ToArray())
+
+        ' Azzera Dati Mat XML deletes the saved DatiDiagramma.xml, so the next start writes it again.
+        Dim NomeFile As String = IO.Path.Combine(Application.StartupPath, "DatiDiagramma.xml")
+        IO.File.WriteAllText(NomeFile, "")
+        Try
+            Mdi.MnuAzzeraDatiMat.PerformClick()
+            Assert.False(IO.File.Exists(NomeFile))
+        Finally
+            IO.File.Delete(NomeFile)
+        End Try
+    End Sub
+
+End Class

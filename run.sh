@@ -28,7 +28,7 @@ case "${1:-test}" in
     runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
     cd tests/bin/Debug/net48
     set +e
-    xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" Tests.dll -noshadow -parallel none -xml results.xml
+    timeout 2400 xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" Tests.dll -noshadow -parallel none -xml results.xml
     rc=$?
     set -e
     python3 - <<'PY'

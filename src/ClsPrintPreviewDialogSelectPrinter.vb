@@ -13,10 +13,19 @@ Public Class ClsPrintPreviewDialogSelectPrinter
             If TypeOf Controllo Is ToolStrip Then
                 CType(Controllo, ToolStrip).Items.Add("Stampante...", Nothing, AddressOf ScegliStampante)
             ElseIf TypeOf Controllo Is ToolBar Then
-                CType(Controllo, ToolBar).Buttons.Add(TastoStampante)
+                ' Mono's Print button only writes "do print here", and a button added after it lies
+                ' under Mono's Close button: the Print button does this one's job.
+                TastoStampante = CType(Controllo, ToolBar).Buttons(0)
                 AddHandler CType(Controllo, ToolBar).ButtonClick, AddressOf ScegliStampante
             End If
         Next
+    End Sub
+
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        ' Mono's preview leaves its controller on the document, and the next preview of the same
+        ' document draws into the old one (a blank page): each preview starts from a standard one.
+        Me.Document.PrintController = New Printing.StandardPrintController
+        MyBase.OnLoad(e)
     End Sub
 
     Private Sub ScegliStampante(ByVal sender As Object, ByVal e As EventArgs)

@@ -57,6 +57,8 @@ Public Class ClsStampaTrasformazioni : Inherits ClsStampa_DatiGenerali
             Else
                 Stampa_Documento.Print()
             End If
+            ' The report shares DocumentoCampione's page settings, which are portrait outside it.
+            DocumentoCampione.DefaultPageSettings.Landscape = False
         Catch ex As Exception
             ' Any exception while setting up or printing returns False without a message.
             Return False
@@ -373,8 +375,8 @@ Public Class ClsStampaTrasformazioni : Inherits ClsStampa_DatiGenerali
     '***************************************************************************
     Private Sub StampaTrasformazioneCor_StampaPagina(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         ' These Static counters work the same way as in the treatment-points handler. IndiceCor is
-        ' shared by every table printed on the first page, because each body routine advances it
-        ' ByRef.
+        ' shared by the tables printed on the first page after the mixing one, because each body
+        ' routine advances it ByRef.
         Static NumPagCor As Integer = 1
         Static IndiceCor As Integer = 0
         Try
@@ -419,11 +421,12 @@ Public Class ClsStampaTrasformazioni : Inherits ClsStampa_DatiGenerali
 
                     Dim TabMesc As DataTable = vista1.ToTable
                     Dim PosiyMesc As Integer = 0
+                    Dim IndiceMesc As Integer = 0
                     If TabMesc.Rows.Count > 0 Then
                         ' PosiyMesc receives the y just below the last mixing row. The 20 is an x
                         ' offset that goes through TrasformainCentPollici rather than being
                         ' centred.
-                        StampaTrasformazioneCor_Corpo_Mescolamanto(TabMesc, IndiceCor, YIN, YFIN, e, PosiyMesc, 20)
+                        StampaTrasformazioneCor_Corpo_Mescolamanto(TabMesc, IndiceMesc, YIN, YFIN, e, PosiyMesc, 20)
                         ' The next table starts one Altezza9 below the mixing table. Without this
                         ' it would be drawn over the mixing rows.
                         YIN = PosiyMesc + 1 * Altezza9

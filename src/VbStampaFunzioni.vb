@@ -209,7 +209,7 @@ Module VbStampaFunzioni
 
             'vertic.
 
-            Dim X As Integer = Tab(Riga).pp + MargineSx
+            Dim X As Integer = MargineSx + Riga * ClmnW
             Dim y As Integer = MargineSu
             Dim PuntoIni As New Point(X, y)
             Dim PuntoFin As New Point(X, y + AltezzaStampa)

@@ -1,0 +1,221 @@
+Imports System.Drawing.Printing
+
+''' <summary>
+''' The print jobs of the main window, rendered through the program's own PrintPage handlers into a
+''' preview controller, and the diagram saved as an image by Salva Immagine.
+''' </summary>
+Public Class StampaTest
+
+    Private Shared Function Pagine(ByVal Documento As PrintDocument) As PreviewPageInfo()
+        Dim Anteprima As New PreviewPrintController
+        Documento.PrintController = Anteprima
+        Documento.Print()
+        Return Anteprima.GetPreviewPageInfo()
+    End Function
+
+    ''' <summary>
+    ''' Stampa (the diagram) and Stampe > Foglio Millimetrato print one page each on MdiInizio's
+    ''' document; the grid stays inside its frame, also after a report (which is landscape).
+    ''' </summary>
+    <Fact>
+    Public Sub DiagrammaEFoglioMillimetrato()
+        AvviaProgramma()
+        Dim M = Programma.Forms.MdiInizio
+        Dim Documento As PrintDocument = M.StampaDocumento
+
+        AddHandler Documento.PrintPage, AddressOf M.StampaDocumento_StampaPagina
+        Dim Diagramma = Pagine(Documento)
+        RemoveHandler Documento.PrintPage, AddressOf M.StampaDocumento_StampaPagina
+        Assert.Equal(1, Diagramma.Length)
+        Assert.True(Colorati(Diagramma(0).Image) > 2000, "diagramma non disegnato")
+
+        Stampa_PuntiTrattamentoCorInAnteprima(DsCalcoli.PuntiTrattamentoCor.Clone)
+        AddHandler Documento.PrintPage, AddressOf M.DocumentoStampa_StampaGriglia
+        Dim Foglio = Pagine(Documento)
+        RemoveHandler Documento.PrintPage, AddressOf M.DocumentoStampa_StampaGriglia
+        Assert.Equal(1, Foglio.Length)
+        Dim Immagine = Foglio(0).Image
+        Dim Bordo As Integer = FoglioStampa.MargineSinistro + FoglioStampa.BaseAreaStampa
+        Assert.True(Bordo < Immagine.Width, "griglia piu' larga della pagina")
+        Assert.True(Colorati(Immagine, New Rectangle(0, 0, Bordo, Immagine.Height)) > 10000, "griglia non disegnata")
+        Assert.Equal(0, Colorati(Immagine, New Rectangle(Bordo + 3, 0, Immagine.Width - Bordo - 3, Immagine.Height)))
+    End Sub
+
+    ''' <summary>
+    ''' Stampe > Punti Trattamento Cor (also Punti In Memoria's Stampa): one page for a few points,
+    ''' more pages for many. Stampe > Trasformazioni: the table page (transformations and their
+    ''' points) and the diagram page. Both leave the sample page portrait.
+    ''' </summary>
+    <Fact>
+    Public Sub ReportPuntiETrasformazioni()
+        AvviaProgramma()
+        Dim Punti As DataTable = DsCalcoli.PuntiTrattamentoCor.Clone
+        For i = 1 To 3 : AggiungePunto(Punti, "Q90" & i) : Next
+        Dim Pochi = Stampa_PuntiTrattamentoCorInAnteprima(Punti)
+        Assert.Equal(1, Pochi.Length)
+        Assert.True(Colorati(Pochi(0).Image) > 3000)
+        Assert.False(DocumentoCampione.DefaultPageSettings.Landscape)
+        For i = 10 To 60 : AggiungePunto(Punti, "Q9" & i) : Next
+        Dim Molti = Stampa_PuntiTrattamentoCorInAnteprima(Punti)
+        Assert.True(Molti.Length > 1, "una pagina per 54 punti")
+        Assert.All(Molti, Sub(Pagina) Assert.True(Colorati(Pagina.Image) > 3000))
+
+        Dim Trasformazioni = DsCalcoli.TrasformazioneCor
+        Try
+            For i = 1 To 6 : AggiungePunto(DsCalcoli.PuntiTrattamentoCor, "Q9T" & i) : Next
+            AggiungeTrasformazione("Q9TM", "MISC", "Q9T1", "Q9T2", "Q9T3")
+            AggiungeTrasformazione("Q9TR", "RITC", "Q9T3", "Q9T4", "Q9T5")
+            Dim Stampa As New ClsStampaTrasformazioni
+            Stampa.FlagStampaDiretta = True
+            Stampa.TabellaPunti = DsCalcoli.PuntiTrattamentoCor
+            Stampa.TabellaDati = New DataView(Trasformazioni, "CodiceTrasformazione LIKE 'Q9T*'", "", DataViewRowState.CurrentRows).ToTable
+            Dim Anteprima As New PreviewPrintController
+            Stampa.Stampa_Documento.PrintController = Anteprima
+            Stampa.Nometabella = "TrasformazioneCor"
+            Dim Pagine = Anteprima.GetPreviewPageInfo()
+            Assert.True(Stampa.StampaEffettuata)
+            Assert.Equal(2, Pagine.Length)
+            Assert.True(Colorati(Pagine(0).Image) > 5000, "tabella non disegnata")
+            Assert.True(Colorati(Pagine(1).Image) > 20000, "diagramma non disegnato")
+            Assert.False(DocumentoCampione.DefaultPageSettings.Landscape)
+        Finally
+            For Each Codice In {"Q9TM", "Q9TR"}
+                If Trasformazioni.Rows.Find(Codice) IsNot Nothing Then Trasformazioni.Rows.Remove(Trasformazioni.Rows.Find(Codice))
+            Next
+            For i = 1 To 6
+                Dim Riga = DsCalcoli.PuntiTrattamentoCor.Rows.Find("Q9T" & i)
+                If Riga IsNot Nothing Then DsCalcoli.PuntiTrattamentoCor.Rows.Remove(Riga)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Progetto > Imposta Pagina: the margin chosen there frames the next report.
+    ''' </summary>
+    <Fact>
+    Public Sub ImpostaPaginaValePerIlReportSeguente()
+        AvviaProgramma()
+        QuandoAperta(Function(F) F.Controls.Find("textbox_left", True).Length > 0,
+                     Sub(F)
+                         F.Controls.Find("textbox_left", True)(0).Text = "30"
+                         Premi(F, "button_ok")
+                     End Sub)
+        Try
+            Programma.Forms.MdiInizio.MnuImpostaPagina.PerformClick()
+            Assert.InRange(DocumentoCampione.DefaultPageSettings.Margins.Left, 116, 120)
+            Dim Pagina As New Bitmap(Stampa_PuntiTrattamentoCorInAnteprima(DsCalcoli.PuntiTrattamentoCor.Clone)(0).Image)
+            Dim Cornice As Integer = Enumerable.Range(0, Pagina.Height).Count(Function(y) Pagina.GetPixel(FoglioStampa.MargineSinistro, y).ToArgb = Color.Blue.ToArgb)
+            Assert.True(Cornice > 500, "cornice non al margine scelto")
+        Finally
+            ImpostaDocumentoCampione()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Salva Immagine writes the diagram, at the size it has on screen, into the file chosen.
+    ''' </summary>
+    <Fact>
+    Public Sub SalvaImmagineScriveIlDiagramma()
+        AvviaProgramma()
+        Dim File As String = IO.Path.Combine(IO.Path.GetTempPath, "StampaTest_diagramma.png")
+        If IO.File.Exists(File) Then IO.File.Delete(File)
+        QuandoAperta(Function(F) F.Controls.OfType(Of Button).Any(Function(B) B.Text = "Save"),
+                     Sub(F)
+                         F.Controls.OfType(Of ComboBox).First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown AndAlso C.Text = "").Text = File
+                         F.Controls.OfType(Of Button).First(Function(B) B.Text = "Save").PerformClick()
+                     End Sub)
+        CType(Programma.Forms.MdiInizio.Controls.Find("CmdSalvaImmagine", True)(0), Button).PerformClick()
+
+        Assert.True(IO.File.Exists(File), "immagine non salvata")
+        Dim Grafico = Programma.Forms.FrmGrafico.Grafico
+        Using Flusso = IO.File.OpenRead(File), Immagine = Image.FromStream(Flusso)
+            Assert.Equal(Grafico.ClientSize, Immagine.Size)
+            Assert.True(Colorati(Immagine) > 20000, "diagramma non nell'immagine")
+        End Using
+        IO.File.Delete(File)
+    End Sub
+
+    Private Shared Function Stampa_PuntiTrattamentoCorInAnteprima(ByVal Punti As DataTable) As PreviewPageInfo()
+        Dim Stampa As New ClsStampaTrasformazioni
+        Stampa.FlagStampaDiretta = True
+        Stampa.TabellaDati = Punti
+        Dim Anteprima As New PreviewPrintController
+        Stampa.Stampa_Documento.PrintController = Anteprima
+        Stampa.Nometabella = "PuntiTrattamentoCor"
+        Assert.True(Stampa.StampaEffettuata)
+        Return Anteprima.GetPreviewPageInfo()
+    End Function
+
+    Private Shared Sub AggiungePunto(ByVal Tabella As DataTable, ByVal Codice As String)
+        Dim Riga = Tabella.NewRow()
+        Riga("CodicePunto") = Codice : Riga("CodiceLavoro") = CodiceLavoroCor : Riga("Etichetta") = Codice.Substring(2)
+        Riga("CodiceTrasformazione") = "Q9"
+        Riga("t_bs") = 25.0! : Riga("UR") = 0.5! : Riga("x") = 0.01! : Riga("h") = 50.6! : Riga("v_s") = 0.86! : Riga("Q_m") = 0.3!
+        Tabella.Rows.Add(Riga)
+    End Sub
+
+    Private Shared Sub AggiungeTrasformazione(ByVal Codice As String, ByVal Tipo As String, ByVal P1 As String, ByVal P2 As String, ByVal P3 As String)
+        Dim Riga = DsCalcoli.TrasformazioneCor.NewRow()
+        Riga("CodiceTrasformazione") = Codice : Riga("CodiceLavoro") = CodiceLavoroCor : Riga("CodiceTipoTrasformazione") = Tipo
+        Riga("TracciaBreve") = "Prova " & Tipo : Riga("Posizione") = 9000 + DsCalcoli.TrasformazioneCor.Rows.Count : Riga("CodicePuntoIn") = P1 : Riga("CodicePuntoFin") = P2 : Riga("CodicePunto3") = P3
+        DsCalcoli.TrasformazioneCor.Rows.Add(Riga)
+    End Sub
+End Class
+
+''' <summary>
+''' Helpers for the windows the program opens: pixels drawn on a page or image, and modal windows
+''' driven by a timer that the modal loop of ShowDialog pumps.
+''' </summary>
+Friend Module Modali
+
+    ''' <summary>
+    ''' Pixels (one in four) that are neither white nor transparent.
+    ''' </summary>
+    Friend Function Colorati(ByVal Immagine As Image, Optional ByVal Zona As Rectangle = Nothing) As Integer
+        If Zona.IsEmpty Then Zona = New Rectangle(Point.Empty, Immagine.Size)
+        Zona.Intersect(New Rectangle(Point.Empty, Immagine.Size))
+        Dim Conta As Integer = 0
+        Using Copia As New Bitmap(Immagine)
+            For x As Integer = Zona.Left To Zona.Right - 1 Step 2
+                For y As Integer = Zona.Top To Zona.Bottom - 1 Step 2
+                    Dim C = Copia.GetPixel(x, y)
+                    If C.A > 0 AndAlso (C.R < 230 OrElse C.G < 230 OrElse C.B < 230) Then Conta += 1
+                Next
+            Next
+        End Using
+        Return Conta
+    End Function
+
+    ''' <summary>
+    ''' Runs Azione on the first visible window that Cerca accepts; a window still open 5 s later is
+    ''' closed, so a test fails instead of hanging.
+    ''' </summary>
+    Friend Sub QuandoAperta(ByVal Cerca As Func(Of Form, Boolean), ByVal Azione As Action(Of Form))
+        Dim Orologio As New Timer With {.Interval = 100}
+        Dim Trovata As Form = Nothing
+        Dim Attese As Integer = 0
+        AddHandler Orologio.Tick,
+            Sub()
+                Attese += 1
+                If Trovata Is Nothing Then
+                    Trovata = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.Visible AndAlso Cerca(F))
+                    If Trovata IsNot Nothing Then
+                        Attese = 0
+                        Azione(Trovata)
+                    ElseIf Attese > 150 Then
+                        Orologio.Stop()
+                    End If
+                ElseIf Trovata.IsDisposed OrElse Not Trovata.Visible Then
+                    Orologio.Stop()
+                ElseIf Attese > 50 Then
+                    Orologio.Stop()
+                    Trovata.Close()
+                End If
+            End Sub
+        Orologio.Start()
+    End Sub
+
+    Friend Sub Premi(ByVal Finestra As Control, ByVal Nome As String)
+        CType(Finestra.Controls.Find(Nome, True)(0), Button).PerformClick()
+    End Sub
+End Module

@@ -31,7 +31,7 @@ Partial Public Class FrmMiscela
                 Else
                     'Trasformazione nuova
                     C_Miscela = New ClsMiscela("NUOVA", "")
-                    C_Miscela.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem.ToString
+                    C_Miscela.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
                 End If
                 ' Must follow the creation of C_Miscela, since CaricaDatiIniziali reads from it
                 ' straight away.
@@ -252,9 +252,12 @@ Partial Public Class FrmMiscela
                 End If
                 Dispose()
                 CancellaTrasformazioneDatasetCor("")
+                FrmGrafico.Grafico.Refresh()
                 ' The panel is handed back to FrmDati in cell 0,0.
                 MdiInizio.TlpSchemaGrafico.Hide()
                 MdiInizio.MnuTrattamenti.Enabled = True
+                ' Under Mono the hidden MDI child comes back maximized and fights the table cell over its size.
+                FrmDati.WindowState = FormWindowState.Normal
                 MdiInizio.TlpTrasformazioni.Controls.Add(FrmDati, 0, 0)
                 FrmDati.Show()
 
@@ -492,7 +495,7 @@ Partial Public Class FrmMiscela
         Ricalcola()
     End Sub
 
-    Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkPortata1.CheckStateChanged, CkPortata2.CheckStateChanged, _
+    Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkPortata1.CheckedChanged, CkPortata2.CheckedChanged, _
         CkPortataM.CheckedChanged, CkTemperatura2.CheckedChanged, CkTemperaturaM.CheckedChanged, CkUR2.CheckedChanged, CkURM.CheckedChanged
         Select Case sender.name
             Case "CkPortata1"

@@ -282,10 +282,15 @@ Partial Public Class MdiInizio
         Select Case sender.name
             Case "MnuAggiungePunto1"
                 ' Fixed sample values written straight into the text boxes of the mixing panel.
+                ' Each box takes the focus first, as when typed, so FrmMiscela reads it and recalculates.
+                FrmMiscela.TxtTemperatura1.Focus()
                 FrmMiscela.TxtTemperatura1.Text = "33"
+                FrmMiscela.TxtUR1.Focus()
                 FrmMiscela.TxtUR1.Text = "50"
             Case "MnuAggiungePunto2"
+                FrmMiscela.TxtTemperatura2.Focus()
                 FrmMiscela.TxtTemperatura2.Text = "23"
+                FrmMiscela.TxtUR2.Focus()
                 FrmMiscela.TxtUR2.Text = "30"
         End Select
 

@@ -136,7 +136,7 @@ Public Class ClsTrasformazioneBase
 #Region "Funzioni di generazione Codice trasformazione"
    ''' <summary>
    ''' An empty code builds an object with nothing assigned. A code that is neither six characters
-   ''' long nor "NUOVA" leaves the points unset and saves nothing. "NUOVA" sets only the code.
+   ''' long nor "NUOVA" leaves the points unset and saves nothing.
    ''' </summary>
    Public Sub New(ByRef _CodTrasf As String, ByVal _CodTipoTrasf As String, ByVal _CodLav As String)
 
@@ -156,6 +156,7 @@ Public Class ClsTrasformazioneBase
          End If
       Else
          _CodiceTrasformazione = _CodTrasf
+      End If
          '************************************************************************
          'Costruttore trassformazioni
          'Deve essere Chiamato dopo avere valorizzato il _CodiceTrasformazione (00 -99)
@@ -251,7 +252,6 @@ Public Class ClsTrasformazioneBase
          Catch ex As Exception
             MostraErrore(ex, "Salvo nuova Trasformazione" & CodiceTrasformazione.ToString)
          End Try
-      End If
 
 
    End Sub

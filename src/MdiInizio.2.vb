@@ -160,6 +160,7 @@ Partial Public Class MdiInizio
                 End With
 
             ElseIf sender_name = "CmdChiudi" OrElse sender_name = "MnuChiudi" Then
+                BackupDati_Calcolo_XML()
                 End
             Else
                 Exit Sub

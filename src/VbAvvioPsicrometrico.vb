@@ -198,6 +198,7 @@ Module VbAvvioPsicrometrico
             ImpostaDocumentoCampione()
             ' Modal. When the main window closes, Main returns and the application ends.
             MdiInizio.ShowDialog()
+            BackupDati_Calcolo_XML()
         Catch ex As Exception
             MostraErrore(ex, "Apre Quadro Iniziale", "")
             End
@@ -941,7 +942,7 @@ Module VbAvvioPsicrometrico
 
     Private Function Legge_DsCalcolo_XML() As Boolean
         Try
-            If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DatiCalcolo.xml") Then
+            If My.Computer.FileSystem.FileExists("DatiCalcolo.XML") Then
                 DsCalcoli.ReadXml("DatiCalcolo.XML")
                 Return True
             End If

@@ -26,6 +26,8 @@ Public Class FrmGrafico
 
     Private Sub Grafico_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Grafico.MouseClick
         'Determino il punto cliccato
+        ' Mono sends the wheel to the focused control only; the click gives it to the diagram.
+        Grafico.Focus()
 
         If e.Button = Windows.Forms.MouseButtons.Right Then
             ' A right click opens the point menu only while a point tagged 'SING' exists;

@@ -942,7 +942,7 @@ Module VbAvvioPsicrometrico
 
     Private Function Legge_DsCalcolo_XML() As Boolean
         Try
-            If My.Computer.FileSystem.FileExists("DatiCalcolo.XML") Then
+            If My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiCalcolo.XML")) Then
                 DsCalcoli.ReadXml("DatiCalcolo.XML")
                 Return True
             End If
@@ -980,8 +980,8 @@ Module VbAvvioPsicrometrico
 
     Friend Sub Cancella_DatiCalcolor_XML()
         Try
-            If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DatiCalcolo.xml") Then
-                My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\Daticalcolo.xml")
+            If My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiCalcolo.XML")) Then
+                My.Computer.FileSystem.DeleteFile(IO.Path.Combine(Application.StartupPath, "DatiCalcolo.XML"))
             End If
         Catch ex As Exception
             MostraErrore(ex, "Elimina DatiProgettoCor.xml", "")

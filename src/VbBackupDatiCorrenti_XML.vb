@@ -17,7 +17,7 @@ Module VbBackupDatiCorrenti_XML
         End Try
         ' The file is written even when the deletion above failed.
         DsCalcoli.WriteXml(NomeFileDatiCalcolo)
-        DsCalcoli.PuntiTrattamentoCor.WriteXml(Application.StartupPath & "\PuntiTrattamento.cor")
+        DsCalcoli.PuntiTrattamentoCor.WriteXml(IO.Path.Combine(Application.StartupPath, "PuntiTrattamento.cor"))
         Return True
 
     End Function

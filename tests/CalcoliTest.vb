@@ -73,6 +73,9 @@ Public Class CalcoliTest
         Dim Codice As String = SalvaRiscaldamento(22, 40, 30, 1800)
         Dim Prima As DataSet = DsCalcoli.Copy()
         Dim Legge = GetType(VbAvvioPsicrometrico).GetMethod("Legge_DsCalcolo_XML", BindingFlags.NonPublic Or BindingFlags.Static)
+        ' The program runs from its own folder: the file is written in the current folder and looked for beside the program.
+        Dim Cartella As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Application.StartupPath
         Try
             ' Chiudi (and the end of Main) write DatiCalcolo.XML; the next start reads it into DsCalcoli.
             BackupDati_Calcolo_XML()
@@ -83,7 +86,8 @@ Public Class CalcoliTest
             Assert.Equal(DsCalcoli.PuntiTrattamentoCor.FindByCodicePunto(CStr(T("CodicePuntoFin")))("H"), T("C_PuntoFin_H"))
         Finally
             IO.File.Delete("DatiCalcolo.XML")
-            IO.File.Delete(IO.Path.Combine(Application.StartupPath, "PuntiTrattamento.cor"))
+            IO.File.Delete("PuntiTrattamento.cor")
+            Environment.CurrentDirectory = Cartella
             CancellaTrasformazioneDatasetCor(Codice)
         End Try
     End Sub

@@ -3,7 +3,6 @@
 # ./run.sh start : installs what is missing, builds, starts the program under Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")"
-export MONO_IOMAP=all
 
 pkgs=""
 command -v mono >/dev/null || pkgs="$pkgs mono-complete"

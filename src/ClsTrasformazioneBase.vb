@@ -156,6 +156,7 @@ Public Class ClsTrasformazioneBase
          End If
       Else
          _CodiceTrasformazione = _CodTrasf
+      End If
          '************************************************************************
          'Costruttore trassformazioni
          'Deve essere Chiamato dopo avere valorizzato il _CodiceTrasformazione (00 -99)
@@ -251,7 +252,6 @@ Public Class ClsTrasformazioneBase
          Catch ex As Exception
             MostraErrore(ex, "Salvo nuova Trasformazione" & CodiceTrasformazione.ToString)
          End Try
-      End If
 
 
    End Sub

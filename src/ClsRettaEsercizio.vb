@@ -103,7 +103,7 @@ Public Class ClsRettaEsercizio
 
         'questa funzione dicalcolo incominciare solo se i punti sono calcolati
 
-        C_Dati_Potenze.PotenzaTotale(False) = Punto2.Portata.Valore_Massico(True) * (Punto1.h - Punto2.h)
+        C_Dati_Potenze.PotenzaTotale(False) = Punto2.Portata.Massica_Unitaria * (Punto1.h - Punto2.h)
         ' Sensible power uses moist-air specific heat; e.g. flow 1 kg/s, 30 to 20 °C, x 0.01 gives
         ' 10 * (1.006 + 0.01875) = 10.25 kW.
         C_Dati_Potenze.PotenzaSensibile(True) = Punto2.Portata.Massica_Unitaria * (Punto1.T - Punto2.T) * (cpa + cpv * Punto2.x)

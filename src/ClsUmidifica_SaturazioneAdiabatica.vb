@@ -268,12 +268,12 @@ Public Class ClsUmidifica_SaturazioneAdiabatica : Inherits ClsTrasformazioneBase
             Me.Punto1.Portata.Valore_Massico(True) = Me.Punto2.Portata.Massica_Unitaria
         ElseIf Me.Punto1.Bloccato(True) = False And Me.PortataP1(True) > ValoreErrato Then
             '#*** Legge la portata sovrascrive solo se vi è un dato.
-            Me.Punto1.PortataP(False) = Me.PortataP1(True)
+            Me.Punto1.PortataP(True) = Me.PortataP1(True)
         ElseIf Me.Punto1.Bloccato(True) = True And Me.Punto1.Portata.Valore_Massico(True) = ValoreErrato Then
             If CAV_PortateAria_Trasformazioni.Tot > ValoreErrato Then
                 Me.Punto1.Portata.Valore_Massico(True) = CAV_PortateAria_Trasformazioni.Tot
             ElseIf Me.PortataP1(True) > ValoreErrato Then
-                Me.Punto1.PortataP(False) = Me.PortataP1(True)
+                Me.Punto1.PortataP(True) = Me.PortataP1(True)
             End If
         End If
         Me.Punto1.Portata.CalcolaValoriPortata()
@@ -300,6 +300,7 @@ Public Class ClsUmidifica_SaturazioneAdiabatica : Inherits ClsTrasformazioneBase
             Dim deltax As Single = Me.Punto1.x + Me._RendimentoUmificazione / 100 * (Me.Punto3.x - Me.Punto1.x)
             'x2 = x1 + Resa / 100 * (XSaturazione - X1)
             Me.Punto2.Titolo(True) = deltax * 1000
+            Me.Punto2.Portata.Valore_Massico(True) = Me.Punto1.Portata.Massica_Unitaria
         End If
 
         'aggiunge portate

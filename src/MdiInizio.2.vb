@@ -116,6 +116,16 @@ Partial Public Class MdiInizio
 
     End Sub
 
+    ''' <summary>
+    ''' Mono maximizes each MDI child it shows while FrmGrafico is maximized, the panels held in the
+    ''' table panels too; a maximized panel and its table cell then resize each other without end.
+    ''' </summary>
+    Private Sub MdiInizio_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
+        For Each Quadro As Object In TlpTrasformazioni.Controls
+            If TypeOf Quadro Is Form AndAlso Quadro.WindowState = FormWindowState.Maximized Then Quadro.WindowState = FormWindowState.Normal
+        Next
+    End Sub
+
     Private Sub ApreQuadriProgetto(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuSalvaProgetto.Click, MnuImpostaPagina.Click, CmdChiudi.Click, MnuLeggiProgetto.Click, MnuNuovoProgetto.Click, MnuStampante.Click, MnuChiudi.Click
         Try
             ' Dispatch is by control name through late binding on Object. If a control is renamed

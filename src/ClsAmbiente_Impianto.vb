@@ -475,8 +475,8 @@ DatiNuovoLavoro:
         C_ImpiantoBase.C_PortataRicambio.Volume_Specifico(True) = PuntoEST.vs
         ' Only values above the sentinel are forwarded; the others are left for the base plant to
         ' work out.
-        If _PortAriaRica > ValoreErrato Then C_ImpiantoBase.PortAriaRica = _PortAriaRica
-        If _PortAria > ValoreErrato Then C_ImpiantoBase.PortAria = _PortAria
+        If _PortAriaRica > ValoreErrato Then C_ImpiantoBase.C_PortataRicambio(True) = _PortAriaRica : C_ImpiantoBase.PortAriaRica = C_ImpiantoBase.C_PortataRicambio.Massica_Unitaria
+        If _PortAria > ValoreErrato Then C_ImpiantoBase.C_PortataTotale(True) = _PortAria : C_ImpiantoBase.PortAria = C_ImpiantoBase.C_PortataTotale.Massica_Unitaria
         If _TempIm > ValoreErrato Then C_ImpiantoBase.TempIm = _TempIm
         If _VolAmb > ValoreErrato Then C_ImpiantoBase.VolAmb = _VolAmb
         If _NumRiciOra > ValoreErrato Then C_ImpiantoBase.NumRiciOra = _NumRiciOra
@@ -578,11 +578,12 @@ DatiNuovoLavoro:
 
     Friend Sub CambiaCodiceLavoro(ByVal _NuovoCodice As String, Optional ByVal _VecchioCodice As String = "NUOVO")
         AggiornaLavoroIntabella(_CodiceLavoro, "CodiceLavoro")
-        PuntoEST.CodiceLavoro(True) = _NuovoCodice
-        PuntoINT.CodiceLavoro(True) = _NuovoCodice
 
 
         Try
+            C_ImpiantoBase.C_RettaAmbiente.CodiceLavoro(True) = _NuovoCodice
+            C_ImpiantoBase.C_RettaEsercizio.CodiceLavoro(True) = _NuovoCodice
+            C_ImpiantoBase.C_Miscela.CodiceLavoro(True) = _NuovoCodice
         Catch ex As Exception
 
         End Try

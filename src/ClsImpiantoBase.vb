@@ -95,7 +95,7 @@ Public Class ClsImpiantoBase
         ' run leaves none of the previous run's results.
         TabDatiErrori.Clear()
 
-        CancellaTrasformazioneLavororCor(CodiceImpianto)
+        CancellaDatiLavoro(CodiceImpianto)
         Ck_RettaAmbiente = False
         Ck_Miscela = False
         Ck_RettaEsercizio = False

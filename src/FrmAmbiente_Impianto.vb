@@ -355,7 +355,7 @@ Errore:
             ' The model value is set to ValoreErrato before the text is cleared, so a value typed
             ' earlier cannot feed the calculation while its box is hidden. Clearing the text
             ' raises TextChanged, but the hidden box is not focused, so nothing is written back.
-            If sender.visible = False Then
+            If sender.visible = False And C_LavoroCor IsNot Nothing Then
                 AssegnaValoreErratoCasellaTesto_Lavoro(sender, False)
                 sender.text = ""
             End If

@@ -57,6 +57,7 @@ Partial Public Class MdiInizio
                         FrmAmbiente_Impianto.MdiParent = Me
                         TlpTrasformazioni.Controls.Add(FrmAmbiente_Impianto, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "Impianto"
+                        Filtra_DvDatiIngresso("LaCo")
                         FrmAmbiente_Impianto.Show()
                     End If
 

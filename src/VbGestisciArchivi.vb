@@ -726,6 +726,7 @@ Module VbGestisciArchivi
             DrArray = DsCalcoli.PuntiTrattamentoCor.Select("CodiceLavoro = '" & _Codice & "'")
             For J = 0 To DrArray.Length - 1
                 Dr = DrArray(J)
+                CAV_PortateAria_Trasformazioni.ScollegaPunto(Dr("CodicePunto"))
                 Dr.Delete()
             Next
             DsCalcoli.PuntiTrattamentoCor.AcceptChanges()

@@ -91,6 +91,7 @@ L0:
                 ' "NUOVA" marks an unsaved transformation. CmdChiudi checks for it to offer
                 ' saving.
                 C_RettaEsercizio = New ClsRettaEsercizio("NUOVA", "")
+                C_RettaEsercizio.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
             End If
             Call AzzeravisibilitaTesti()
 
@@ -147,6 +148,7 @@ L0:
     ''' </summary>
     Private Sub frmRettaesercizio_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Me.Visible = True Then
+            If C_RettaEsercizio Is Nothing Then Call frmRettaEsercizio_Load(Me, e)
         ElseIf Me.Visible = False Then
             Call EtiMsg("", 0, MdiInizio)
             Call CancellaTrasformazioneDatasetCor("")
@@ -215,8 +217,6 @@ L0:
                     End If
                 End If
 
-                'TOLGO LA MASCHERA
-                MdiInizio.TlpTrasformazioni.Controls.Remove(Me)
                 'TOLGO LO SCHEMA GRAFICO
                 MdiInizio.TlpSchemaGrafico.Hide()
 
@@ -518,7 +518,7 @@ L0:
 #End Region
 
 #Region " Tipo Linea"
-    Private Sub CmdTipolinea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmdTipolinea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdTipolinea.Click
         FrmScegliLinea.ColoreLinea = C_RettaEsercizio.ColoreLinea(True)
         FrmScegliLinea.Spessorelinea = C_RettaEsercizio.SpessoreLinea
         FrmScegliLinea.ColorePunto = C_RettaEsercizio.ColorePunto(True)
@@ -573,6 +573,7 @@ L0:
     End Sub
 
     Private Sub CmdCalcolaValori_Punto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.Click
+        FrmCalcoliValoriPunto.CmdSalva.Visible = False
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
         FrmCalcoliValoriPunto.ShowDialog()
 
@@ -1135,7 +1136,7 @@ L0:
             Try
                 For Cnt = 0 To Codice.Count - 1
 
-                    DrDati = TabDatiCalcolo.NewRow
+                    DrDati = _Tabella_Dati_Calcolo.NewRow
 
                     With DrDati
                         .Item("CodiceTipoTrasformazione") = "REES"
@@ -1145,7 +1146,7 @@ L0:
                     End With
 
                     ' Rows are appended rather than replaced, so each call adds nine more.
-                    TabDatiCalcolo.Rows.Add(DrDati)
+                    _Tabella_Dati_Calcolo.Rows.Add(DrDati)
                 Next
             Catch ex As Exception
                 Call MostraErrore(ex, "Carica dati Retta Ambiente ", "")

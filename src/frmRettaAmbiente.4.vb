@@ -76,6 +76,7 @@ Partial Public Class frmRettaAmbiente
 
     Private Sub CmdCalcolaValori_Punto_Click(sender As Object, e As System.EventArgs) Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.Click
 
+        FrmCalcoliValoriPunto.CmdSalva.Visible = False
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
         FrmCalcoliValoriPunto.ShowDialog()
 

@@ -596,6 +596,7 @@ Public Class ClsUmidifica_conAcquaLiquida
                 ' Flows are registered on both points only after every value has been fixed.
                 Punto1.AggiungePortata(Punto1(True))
                 Punto2.AggiungePortata(Punto2(True))
+                AggiornaValoriTrasformazioneDatasetCor()
 
                 Return True
 

@@ -481,6 +481,7 @@ Imports DiagrammaPsicrometrico.VbFunzioniPsicrometriche
             'Congiunge i due punti nella Trasformazione
             Punto1.AggiungePortata(Punto1(True))
             Punto2.AggiungePortata(Punto2(True))
+            AggiornaValoriTrasformazioneDatasetCor()
 
             TabDatiErrori.Clear()
 

@@ -5,7 +5,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
     ''' An empty value makes Load create a new process. Otherwise Load opens the process with this
     ''' code.
     ''' </summary>
-    Dim CodiceTrasDacaricare As String = ""
+    Friend CodiceTrasDacaricare As String = ""
     Dim C_Umidifica As New ClsUmidifica_conAcquaLiquida("NUOVA", "")
     Dim DvUnitaMisuraAcqua As New DataView
     Dim CodiceTipoTras As String = ""
@@ -50,6 +50,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
         DvUnitaMisuraAcqua.RowFilter = "CodiceGf like  'Po%'"
         CmbDatiIngresso.ValueMember = "Codice"
         CmbDatiIngresso.DisplayMember = "Dato"
+        Filtra_DvDatiIngresso(C_Umidifica.CodiceTipoTrasformazione)
         CmbDatiIngresso.DataSource = DvDatiIngresso
         ' Index 1 requires at least two rows in the view; otherwise the error goes to the handler
         ' below.
@@ -83,6 +84,7 @@ Errore: ShowError()
     Handles MyBase.Load
         Try
             CancellaTrasformazioneDatasetCor("")
+            Filtra_DvDatiIngresso(C_Umidifica.CodiceTipoTrasformazione)
             CmbDatiIngresso.SelectedIndex = 1
             C_Umidifica = Nothing
             ' In Visual Basic any non-empty string compares greater than "", so this tests for a
@@ -93,7 +95,7 @@ Errore: ShowError()
                 C_Umidifica = New ClsUmidifica_conAcquaLiquida("NUOVA", "")
                 ' Only a new process takes its calculation mode from the combo. A loaded one keeps
                 ' its own mode.
-                C_Umidifica.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem.ToString
+                C_Umidifica.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
             End If
             CaricaDatiIniziali()
             ' For a linked process whose total air flow has no point yet, the flow is tied to the
@@ -120,6 +122,10 @@ Errore: ShowError()
         ' Hiding discards the unsaved working rows and detaches the form from the panel, so the
         ' transient process vanishes from the chart.
         If Me.Visible = True Then
+            If C_Umidifica Is Nothing Then
+                C_Umidifica = New ClsUmidifica_conAcquaLiquida("NUOVA", "")
+                FrmUmidifica_conAcquaLiquida_Load(Me, E)
+            End If
         ElseIf Me.Visible = False Then
             EtiMsg("", 0, MdiInizio)
             CancellaTrasformazioneDatasetCor("")
@@ -209,7 +215,6 @@ Errore: ShowError()
                         CancellaTrasformazioneDatasetCor("")
                     End If
                 End If
-                MdiInizio.TlpTrasformazioni.Controls.Remove(Me)
                 MdiInizio.TlpSchemaGrafico.Hide()
                 ' Hiding raises VisibleChanged, which clears the current dataset, sets C_Umidifica
                 ' to Nothing and redraws the chart. Any step that needs the process object must
@@ -263,6 +268,7 @@ Errore: ShowError()
 
     Private Sub CmbDatiIngresso_SelectedIndexChanged(ByVal sender As System.Object, ByVal E As System.EventArgs) _
     Handles CmbDatiIngresso.SelectedIndexChanged
+        If C_Umidifica Is Nothing Then Exit Sub
         EtiMsg("Codice trovato  " & C_Umidifica.CK_Dati_Calcolo(True), 0, MdiInizio)
         ' This runs before the focus check, so the calculation mode follows the combo even when
         ' the index is changed by code.

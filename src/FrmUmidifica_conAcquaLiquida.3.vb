@@ -49,6 +49,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
     End Sub
     Private Sub CmbUnitaMisura_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles CmbUnitaMisuraAria.SelectedIndexChanged, CmbUnitaMisuraAcqua.SelectedIndexChanged
+        If C_Umidifica Is Nothing Then Exit Sub
         Select Case sender.name
             Case "CmbUnitaMisuraAria"
                 ' The air unit is stored on point 1 and the water unit on the model, even when the
@@ -151,27 +152,30 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
     Handles TxtUR2.MouseDoubleClick, TxtUR1.MouseDoubleClick, TxtTemperatura2.MouseDoubleClick, TxtTemperatura1.MouseDoubleClick, CmdCalcolaPunto1.Click, CmdCalcolaPunto2.MouseClick
         ' The reset button of the shared calculator is enabled only while it is opened from this
         ' form.
+        FrmCalcoliValoriPunto.CmdSalva.Visible = False
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
         FrmCalcoliValoriPunto.ShowDialog()
         If FrmCalcoliValoriPunto.FlagScelto = True Then
             Select Case sender.name
                 Case "CmdCalcolaPunto1", "TxtTemperatura1", "TxtUR1"
-                    TxtTemperatura1.Text = FrmCalcoliValoriPunto.Temperatura
-                    TxtUR1.Text = FrmCalcoliValoriPunto.Umidita
+                    C_Umidifica.TemperaturaP1(False) = FrmCalcoliValoriPunto.Temperatura
+                    C_Umidifica.UmiditaRelativaP1(False) = FrmCalcoliValoriPunto.Umidita
                 Case "CmdCalcolaPunto2", "TxtTemperatura2", "TxtUR2"
                     ' The data-input mode decides which results from the calculator are copied.
                     ' "CkT2_PS_PT" takes only the temperature. "CkP2_PoI" takes temperature and
                     ' humidity. In any other mode the result is not used for point 2.
                     Select Case C_Umidifica.CK_Dati_Calcolo
                         Case "CkT2_PS_PT"
-                            TxtTemperatura2.Text = FrmCalcoliValoriPunto.Temperatura
+                            C_Umidifica.TemperaturaP2(False) = FrmCalcoliValoriPunto.Temperatura
                         Case "CkP2_PoI"
-                            TxtTemperatura2.Text = FrmCalcoliValoriPunto.Temperatura
-                            TxtUR2.Text = FrmCalcoliValoriPunto.Umidita
+                            C_Umidifica.TemperaturaP2(False) = FrmCalcoliValoriPunto.Temperatura
+                            C_Umidifica.UmiditaRelativaP2(False) = FrmCalcoliValoriPunto.Umidita
                     End Select
             End Select
         End If
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = False
+        AggiornaCaselleTesto(True)
+        Ricalcola(False)
     End Sub
     Private Sub CmdScegliPunto1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         FrmCollegaPunti.EtiChiamante.Text = sender.name

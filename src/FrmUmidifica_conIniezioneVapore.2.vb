@@ -14,7 +14,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
     Private WithEvents CmdCollega As System.Windows.Forms.Button
     Private WithEvents Cmdcalcola As System.Windows.Forms.Button
 
-    Private CodiceTrasDacaricare As String = ""
+    Friend CodiceTrasDacaricare As String = ""
     Private C_Umidifica As New ClsUmidifica_conIniezioneVapore("NUOVA", "")
 
     Private _Tabella_Dati_Calcolo As New DataTable
@@ -99,6 +99,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
 
         CmbDatiIngresso.ValueMember = "Codice"
         CmbDatiIngresso.DisplayMember = "Dato"
+        Filtra_DvDatiIngresso(C_Umidifica.CodiceTipoTrasformazione)
         CmbDatiIngresso.DataSource = VbAvvioPsicrometrico.DvDatiIngresso
         CmbDatiIngresso.SelectedIndex = 1
 

@@ -6,6 +6,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
 
             ' Remove any leftover current transformation before the panel builds its own.
             CancellaTrasformazioneDatasetCor("")
+            Filtra_DvDatiIngresso(C_Umidifica.CodiceTipoTrasformazione)
             CmbDatiIngresso.SelectedIndex = 1
             C_Umidifica = Nothing
             ' A string comparison with "" that is also false for Nothing, so a missing code opens
@@ -14,7 +15,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
                 C_Umidifica = New ClsUmidifica_conIniezioneVapore(CodiceTrasDacaricare, "")
             Else
                 C_Umidifica = New ClsUmidifica_conIniezioneVapore("NUOVA", "")
-                C_Umidifica.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem.ToString
+                C_Umidifica.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
             End If
 
             CaricaDatiIniziali()
@@ -45,7 +46,10 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
     Private Sub FrmUmidifica_conIniezioneVapore_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
 
         If Me.Visible = True Then
-
+            If C_Umidifica Is Nothing Then
+                C_Umidifica = New ClsUmidifica_conIniezioneVapore("NUOVA", "")
+                FrmUmidifica_conIniezioneVapore_Load(Me, e)
+            End If
         ElseIf Me.Visible = False Then
             EtiMsg("", 0, MdiInizio)
             CancellaTrasformazioneDatasetCor("")
@@ -153,7 +157,6 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
                     End If
                 End If
 
-                MdiInizio.TlpTrasformazioni.Controls.Remove(Me)
                 MdiInizio.TlpSchemaGrafico.Hide()
                 Me.Hide()
                 MdiInizio.MnuTrattamenti.Enabled = True
@@ -205,6 +208,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
 
     Private Sub CmbDatiIngresso_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDatiIngresso.SelectedIndexChanged
         Dim S As String
+        If C_Umidifica Is Nothing Then Exit Sub
         ' The message shows the code held before the new selection is stored below.
         S = "Codice trovato  " & C_Umidifica.CK_Dati_Calcolo(True)
         EtiMsg(S, 0, MdiInizio)

@@ -132,6 +132,7 @@ CmdCalcolaPunto2.MouseClick, TxtTemperatura2.MouseDoubleClick, TxtUR2.MouseDoubl
         'il bottone e le caselle permettono di azzerare parzialmente il punto associato
         'e di ricalcolare. I valori delle caselle non bloccate viene ricalcolato.
 
+        FrmCalcoliValoriPunto.CmdSalva.Visible = False
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
         FrmCalcoliValoriPunto.ShowDialog()
 
@@ -140,8 +141,8 @@ CmdCalcolaPunto2.MouseClick, TxtTemperatura2.MouseDoubleClick, TxtUR2.MouseDoubl
         If FrmCalcoliValoriPunto.FlagScelto Then
             Select Case sender.name
                 Case "CmdCalcolaPunto1", "TxtTemperatura1", "TxtUR1"
-                    TxtTemperatura1.Text = FrmCalcoliValoriPunto.Temperatura
-                    TxtUR1.Text = FrmCalcoliValoriPunto.Umidita
+                    C_Umidifica.TemperaturaP1(False) = FrmCalcoliValoriPunto.Temperatura
+                    C_Umidifica.UmiditaRelativaP1(False) = FrmCalcoliValoriPunto.Umidita
 
                 Case "CmdCalcolaPunto2", "TxtTemperatura2", "TxtUR2"
                     ' The boxes that are overwritten for point 2 depend on the calculation mode.
@@ -149,16 +150,18 @@ CmdCalcolaPunto2.MouseClick, TxtTemperatura2.MouseDoubleClick, TxtUR2.MouseDoubl
                     ' boxes untouched.
                     Select Case C_Umidifica.CK_Dati_Calcolo
                         Case "CkT2_PS_PT"
-                            TxtTemperatura2.Text = FrmCalcoliValoriPunto.Temperatura
+                            C_Umidifica.TemperaturaP2(False) = FrmCalcoliValoriPunto.Temperatura
                         Case "CkP2_Por"
-                            TxtTemperatura2.Text = FrmCalcoliValoriPunto.Temperatura
-                            TxtUR2.Text = FrmCalcoliValoriPunto.Umidita
+                            C_Umidifica.TemperaturaP2(False) = FrmCalcoliValoriPunto.Temperatura
+                            C_Umidifica.UmiditaRelativaP2(False) = FrmCalcoliValoriPunto.Umidita
 
                     End Select
 
             End Select
         End If
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = False
+        AggiornaCaselleTesto(True)
+        Ricalcola()
 
     End Sub
 

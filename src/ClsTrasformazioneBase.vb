@@ -248,7 +248,7 @@ Public Class ClsTrasformazioneBase
          Try
             ' Saving comes last because the row takes the point codes from the points initialized
             ' above. Errors are shown, not thrown.
-            SalvaNuovaTrasformazione()
+            If Not ControllaMemorizzazioneTrasformazione(_CodiceTrasformazione) Then SalvaNuovaTrasformazione()
          Catch ex As Exception
             MostraErrore(ex, "Salvo nuova Trasformazione" & CodiceTrasformazione.ToString)
          End Try

@@ -25,8 +25,8 @@ Partial Public Class MdiInizio
                         ' share a value, such as "RiscRaffTitoloCost" and "Impianto", and so share
                         ' one diagram.
                         FrmGraficoSchema_Trasformazione.FlagSchema = "Miscela"
-                        ' Only this case and the room line case pass _CodiceTrasf on; the other
-                        ' panels ignore it.
+                        ' Each panel that can load a saved treatment takes _CodiceTrasf; an empty
+                        ' code opens a new one.
                         FrmMiscela.CodiceTrasDacaricare = _CodiceTrasf
                         FrmMiscela.Show()
                     End If
@@ -67,6 +67,7 @@ Partial Public Class MdiInizio
                         FrmUmidifica_conAcquaLiquida.MdiParent = Me
                         TlpTrasformazioni.Controls.Add(FrmUmidifica_conAcquaLiquida, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "Umidifica_conAcquaLiquida"
+                        FrmUmidifica_conAcquaLiquida.CodiceTrasDacaricare = _CodiceTrasf
                         FrmUmidifica_conAcquaLiquida.Show()
                     End If
                 Case "MnuUmidifica_conIniezioneVapore"
@@ -75,6 +76,7 @@ Partial Public Class MdiInizio
                         FrmUmidifica_conIniezioneVapore.MdiParent = Me
                         TlpTrasformazioni.Controls.Add(FrmUmidifica_conIniezioneVapore, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "Umidifica_conIniezioneVapore"
+                        FrmUmidifica_conIniezioneVapore.CodiceTrasDacaricare = _CodiceTrasf
                         FrmUmidifica_conIniezioneVapore.Show()
                     End If
                 Case "MnuRaffreddaeDeumidifica"
@@ -91,6 +93,7 @@ Partial Public Class MdiInizio
                         FrmRiscRaffTit_cost.MdiParent = Me
                         TlpTrasformazioni.Controls.Add(FrmRiscRaffTit_cost, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "RiscRaffTitoloCost"
+                        FrmRiscRaffTit_cost.CodiceTrasDacaricare = _CodiceTrasf
                         FrmRiscRaffTit_cost.Show()
                     End If
                 Case "MnuUmidificaSaturazioneAdiabatica"
@@ -99,6 +102,7 @@ Partial Public Class MdiInizio
                         frmUmidificaSaturazioneAdiabatica.MdiParent = Me
                         TlpTrasformazioni.Controls.Add(frmUmidificaSaturazioneAdiabatica, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "UmidificaSaturazioneAdiabatica"
+                        frmUmidificaSaturazioneAdiabatica.CodiceTrasDacaricare = _CodiceTrasf
                         frmUmidificaSaturazioneAdiabatica.Show()
                     End If
                 Case "MnuRettaAmbiente"
@@ -114,6 +118,7 @@ Partial Public Class MdiInizio
                         FrmRettaEsercizio.MdiParent = Me
                         TlpTrasformazioni.Controls.Add(FrmRettaEsercizio, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "Impianto"
+                        FrmRettaEsercizio.CodiceTrasDacaricare = _CodiceTrasf
                         FrmRettaEsercizio.Show()
                     End If
                 Case "MnuUmiditaRelativaCostante"
@@ -121,6 +126,7 @@ Partial Public Class MdiInizio
                         FrmUmiditaRelativaCostante.MdiParent = Me
                         TlpTrasformazioni.Controls.Add(FrmUmiditaRelativaCostante, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "UmiditaRelativaCostante"
+                        FrmUmiditaRelativaCostante.CodiceTrasDacaricare = _CodiceTrasf
                         FrmUmiditaRelativaCostante.Show()
                     End If
             End Select

@@ -256,8 +256,6 @@ Partial Public Class FrmMiscela
                 ' The panel is handed back to FrmDati in cell 0,0.
                 MdiInizio.TlpSchemaGrafico.Hide()
                 MdiInizio.MnuTrattamenti.Enabled = True
-                ' Under Mono the hidden MDI child comes back maximized and fights the table cell over its size.
-                FrmDati.WindowState = FormWindowState.Normal
                 MdiInizio.TlpTrasformazioni.Controls.Add(FrmDati, 0, 0)
                 FrmDati.Show()
 

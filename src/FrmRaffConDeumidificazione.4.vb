@@ -82,7 +82,7 @@ Partial Public Class FrmRaffConDeumidificazione
         Ricalcola()
     End Sub
 
-    Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkPortata1.CheckStateChanged, CkTemperatura2.CheckedChanged, CkUR2.CheckedChanged, CkTitolo2.CheckStateChanged, CkPotenzaTotale.CheckedChanged, CkPotenzaTermicaBatteria.CheckedChanged, CkFattoreByPass.CheckedChanged, CkTemperaturaBat.CheckedChanged
+    Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkPortata1.CheckedChanged, CkTemperatura2.CheckedChanged, CkUR2.CheckedChanged, CkTitolo2.CheckedChanged, CkPotenzaTotale.CheckedChanged, CkPotenzaTermicaBatteria.CheckedChanged, CkFattoreByPass.CheckedChanged, CkTemperaturaBat.CheckedChanged
         Select Case sender.name
             Case "CkPortata1"
                 TxtPortata1.Visible = sender.checked

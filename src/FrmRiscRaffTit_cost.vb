@@ -105,7 +105,7 @@ L0:
                 C_RiscRaffTit_Cost = New ClsRiscRaffTit_Cost(CodiceTrasDacaricare, "NESSUNO_")
             Else
                 C_RiscRaffTit_Cost = New ClsRiscRaffTit_Cost("NUOVA", "NESSUNO_")
-                C_RiscRaffTit_Cost.CK_Dati_Calcolo(True) = Me.CmbDatiIngresso.SelectedItem.ToString
+                C_RiscRaffTit_Cost.CK_Dati_Calcolo(True) = Me.CmbDatiIngresso.SelectedItem("Codice").ToString
             End If
             CaricaDatiIniziali()
 
@@ -131,6 +131,8 @@ L0:
     ''' </summary>
     Private Sub FrmRiscRaffTit_cost_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Me.Visible = True Then
+            ' Opened again after Chiudi: Load starts a new transformation.
+            If C_RiscRaffTit_Cost Is Nothing Then C_RiscRaffTit_Cost = New ClsRiscRaffTit_Cost("", "NESSUNO_") : FrmRiscRaffTit_cost_Load(Me, e)
         ElseIf Me.Visible = False Then
             EtiMsg("", 0, MdiInizio)
 
@@ -243,7 +245,6 @@ L0:
                             CancellaTrasformazioneDatasetCor("")
                         End If
                     End If
-                    MdiInizio.TlpTrasformazioni.Controls.Remove(Me)
                     MdiInizio.TlpSchemaGrafico.Hide()
                     Me.Hide()
 
@@ -399,6 +400,8 @@ L0:
     End Sub
 
     Private Sub CmbUnitaMisura_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbUnitaMisura.SelectedIndexChanged
+        ' Closed, the panel still follows the shared unit list; the changes do not reach a class.
+        If C_RiscRaffTit_Cost Is Nothing Then Exit Sub
         C_RiscRaffTit_Cost.PortataCodiceUM(False) = Me.CmbUnitaMisura.SelectedItem("CodiceUM").ToString
         ' Programmatic changes, from binding or AggiornaCaselleTesto, only store the unit.
         ' Recalculation runs only when the user changed the combo while it had focus.
@@ -423,6 +426,8 @@ L0:
     Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.MouseClick
 
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
+        ' Without Salva the dialog shows Scegli, as when FrmMiscela opens it.
+        FrmCalcoliValoriPunto.CmdSalva.Visible = False
 
         FrmCalcoliValoriPunto.ShowDialog()
 
@@ -431,7 +436,10 @@ L0:
             Select Case CType(sender, Object).name
 
                 Case "CmdCalcolaPunto1", "TxtTemperatura1", "TxtUR1"
+                    ' Each box takes the focus first, as when typed, so the value reaches the calculation.
+                    Me.TxtTemperatura1.Focus()
                     Me.TxtTemperatura1.Text = FrmCalcoliValoriPunto.Temperatura
+                    Me.TxtUR1.Focus()
                     Me.TxtUR1.Text = FrmCalcoliValoriPunto.Umidita
 
                 Case "CmdCalcolaPunto2", "TxtTemperatura2", "TxtUR2"
@@ -440,8 +448,10 @@ L0:
                     ' neither.
                     Select Case C_RiscRaffTit_Cost.CK_Dati_Calcolo(True)
                         Case "CkT2_Pot", "CkT2_Port"
+                            Me.TxtTemperatura2.Focus()
                             Me.TxtTemperatura2.Text = FrmCalcoliValoriPunto.Temperatura
                         Case "CkUR2_Port", "CkUR2_Pot"
+                            Me.TxtUR2.Focus()
                             Me.TxtUR2.Text = FrmCalcoliValoriPunto.Umidita
                     End Select
 
@@ -573,7 +583,7 @@ L0:
     End Sub
 
     Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-    Handles CkPortata1.CheckStateChanged, CkTemperatura2.CheckedChanged, CkUR2.CheckedChanged, CkPotenzaTotale.CheckedChanged
+    Handles CkPortata1.CheckedChanged, CkTemperatura2.CheckedChanged, CkUR2.CheckedChanged, CkPotenzaTotale.CheckedChanged
 
         Select Case CType(sender, Object).name
             Case "CkPortata1"        : Me.TxtPortata1.Visible = CType(sender, Object).checked

@@ -115,7 +115,7 @@ problema:
 
                 C_UmiditaRelativaCostante = New ClsUmiditaRelativaCostante("NUOVA", "NESSUNO_")
 
-                C_UmiditaRelativaCostante.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem.ToString
+                C_UmiditaRelativaCostante.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
             End If
             CaricaDatiIniziali()
 
@@ -134,7 +134,8 @@ problema:
     ''' </summary>
     Private Sub FrmUmiditaRelativaCostante_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Me.Visible = True Then
-
+            ' Opened again after Chiudi: Load starts a new transformation.
+            If C_UmiditaRelativaCostante Is Nothing Then C_UmiditaRelativaCostante = New ClsUmiditaRelativaCostante("", "NESSUNO_") : FrmUmiditaRelativaCostante_Load(Me, e)
         ElseIf Me.Visible = False Then
             EtiMsg("", 0, MdiInizio)
             CancellaTrasformazioneDatasetCor("")
@@ -245,7 +246,6 @@ problema:
                     End If
                 End If
                 ' The panel is swapped for FrmDati in cell 0,0 of the same host table.
-                MdiInizio.TlpTrasformazioni.Controls.Remove(Me)
                 MdiInizio.TlpSchemaGrafico.Hide()
                 Me.Hide()
                 MdiInizio.MnuTrattamenti.Enabled = True
@@ -388,6 +388,8 @@ problema:
     Private Sub CmdCalcolaValori_Punto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.Click
         ' The reset button of the point calculator is enabled only while it is opened from here.
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
+        ' Without Salva the dialog shows Scegli, as when FrmMiscela opens it.
+        FrmCalcoliValoriPunto.CmdSalva.Visible = False
 
         FrmCalcoliValoriPunto.ShowDialog()
 
@@ -395,13 +397,17 @@ problema:
             Select Case sender.name
                 Case Is = "CmdCalcolaPunto1", "TxtTemperatura1", "TxtUR1"
 
+                    ' Each box takes the focus first, as when typed, so the value reaches the calculation.
+                    TxtTemperatura1.Focus()
                     TxtTemperatura1.Text = FrmCalcoliValoriPunto.Temperatura
+                    TxtUR1.Focus()
                     TxtUR1.Text = FrmCalcoliValoriPunto.Umidita
 
                 Case Is = "CmdCalcolaPunto2", "TxtTemperatura2", "TxtUR2"
 
                     Select Case C_UmiditaRelativaCostante.CK_Dati_Calcolo(True)
                         Case Is = "CkT2_PA"
+                            TxtTemperatura2.Focus()
                             TxtTemperatura2.Text = FrmCalcoliValoriPunto.Temperatura
 
                         Case Is = "CkP2_Por"
@@ -506,6 +512,8 @@ problema:
 
     End Sub
     Private Sub CmbUnitaMisura_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbUnitaMisura.SelectedIndexChanged
+        ' Closed, the panel still follows the shared unit list; the changes do not reach a class.
+        If C_UmiditaRelativaCostante Is Nothing Then Exit Sub
 
         ' The unit is stored in the class even when it is set from code. Only a user change
         ' recalculates.
@@ -615,7 +623,7 @@ Uscita:
         Ricalcola()
 
     End Sub
-    Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkPortata1.CheckStateChanged, CkTemperatura2.CheckedChanged, CkPotenzaTotale.CheckedChanged, CkTitolo2.CheckStateChanged
+    Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkPortata1.CheckedChanged, CkTemperatura2.CheckedChanged, CkPotenzaTotale.CheckedChanged, CkTitolo2.CheckedChanged
         Select Case sender.name
             Case "CkPortata1"
 

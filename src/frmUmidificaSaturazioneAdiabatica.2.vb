@@ -68,7 +68,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
 
         CmbDatiIngresso.ValueMember = "Codice"
         CmbDatiIngresso.DisplayMember = "Dato"
-        CmbDatiIngresso.DataSource = VbAvvioPsicrometrico.DvDatiIngresso
+        CmbDatiIngresso.DataSource = _Tabella_Dati_Calcolo
         ' Index 1 needs at least two rows in the view; otherwise the error handler reports it and
         ' setup continues.
         CmbDatiIngresso.SelectedIndex = 1
@@ -106,7 +106,7 @@ Gesterr:
                 C_Umidifica = New ClsUmidifica_SaturazioneAdiabatica("NUOVA", "")
                 ' Only a new step takes its input-data choice from the combo; a saved step keeps
                 ' its own.
-                C_Umidifica.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem.ToString
+                C_Umidifica.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
             End If
             CaricaDatiIniziali()
             ' The linked flow is updated only when the total flow has no point code yet.
@@ -126,6 +126,8 @@ Gesterr:
 
     Private Sub frmUmidificaSaturazioneAdiabatica_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.VisibleChanged
         ' Cleanup runs only when the form is hidden, not when it is shown.
+        ' Opened again after Chiudi: Load starts a new transformation.
+        If Me.Visible And C_Umidifica Is Nothing Then C_Umidifica = New ClsUmidifica_SaturazioneAdiabatica("", "") : frmUmidificaSaturazioneAdiabatica_Load(Me, e)
         If Me.Visible Then Exit Sub
         If Not Me.Visible Then
             EtiMsg("", 0, MdiInizio)

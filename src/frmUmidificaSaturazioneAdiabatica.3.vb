@@ -69,7 +69,6 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                 End If
                 ' The form is hidden rather than closed, so this instance and its state stay alive
                 ' while FrmDati takes its place in the layout panel.
-                MdiInizio.TlpTrasformazioni.Controls.Remove(Me)
                 MdiInizio.TlpSchemaGrafico.Hide()
                 Me.Hide()
                 MdiInizio.MnuTrattamenti.Enabled = True

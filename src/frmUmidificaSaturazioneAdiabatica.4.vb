@@ -2,7 +2,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CkPortata1.CheckStateChanged, CkTitolo2.CheckStateChanged, CkUR2.CheckedChanged, CkTemperatura2.CheckedChanged, CkPortataAcqua.CheckedChanged, CkRendimentoUmidificazione.CheckedChanged, CkTemperaturaAcqua.CheckedChanged
+    Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CkPortata1.CheckedChanged, CkTitolo2.CheckedChanged, CkUR2.CheckedChanged, CkTemperatura2.CheckedChanged, CkPortataAcqua.CheckedChanged, CkRendimentoUmidificazione.CheckedChanged, CkTemperaturaAcqua.CheckedChanged
 
         Select Case sender.name
             Case "CkPortata1"
@@ -338,6 +338,8 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
 
         With FrmCalcoliValoriPunto
             .CmdAzzeraPunti.Enabled = True
+            ' Without Salva the dialog shows Scegli, as when FrmMiscela opens it.
+            .CmdSalva.Visible = False
 
             .ShowDialog()
 

@@ -137,7 +137,7 @@ Public Class ClsCalcoloImpianto
             End If
 
             C_RiscaldamentoTit_Cost = New ClsRiscaldamentoTit_Cost("NUOVA", CodiceImpianto)
-            C_RiscaldamentoTit_Cost.Punto1.CodicePuntoCollegato = C_RaffConDeumidificazione.Punto2.CodicePuntoCollegato
+            C_RiscaldamentoTit_Cost.Punto1.CodicePuntoCollegato = C_RaffConDeumidificazione.Punto2.CodicePunto
             C_RiscaldamentoTit_Cost.Punto2.CodicePuntoCollegato = PuntoFinale.CodicePuntoCollegato
 
             C_RiscaldamentoTit_Cost.RicalcolaTrasformazione()

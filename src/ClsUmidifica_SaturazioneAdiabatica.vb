@@ -314,6 +314,7 @@ Public Class ClsUmidifica_SaturazioneAdiabatica : Inherits ClsTrasformazioneBase
             Risultato = False
         Else
             Me.DisegnaLinee(True) = True
+            AggiornaValoriTrasformazioneDatasetCor()
             Risultato = True
         End If
         Return Risultato

@@ -215,6 +215,7 @@ Public Class ClsUmiditaRelativaCostante
             Punto1.AggiungePortata(Punto1(True))
             Punto2.AggiungePortata(Punto2(True))
             TrovaPunti_UR_Costante()
+            AggiornaValoriTrasformazioneDatasetCor()
             r = True
           End If
         End If
@@ -325,6 +326,7 @@ uscita:
       Dim listaDati() As String = {"Portata Aria", "Temp. T2, Portata Aria", "Titolo x2, Portata Aria", "Potenza termica Po, Portata Aria"}
       Try
 
+        CreaDati_Calcolo(Tabella_Dati_Calcolo)
         For i As Integer = 0 To listaCodici.Count - 1
           Dim row As DataRow = Tabella_Dati_Calcolo.NewRow
           With row

@@ -101,7 +101,7 @@ Module VbGeneraliPsicrometriche
                     ClasseCorrente.TemperaturaBatteria(EffettuaCalcolo) = Single.Parse(sender.Text)
 
                 Case "TxtPortataAcqua"
-                    ClasseCorrente.PortataAcqua(EffettuaCalcolo) = Single.Parse(sender.Text)
+                    ClasseCorrente.PortataAcqua_ValoreFornito(EffettuaCalcolo) = Single.Parse(sender.Text)
                 Case "TxtTemperaturaAcqua"
                     ClasseCorrente.TemperaturaAcqua(EffettuaCalcolo) = Single.Parse(sender.Text)
 
@@ -267,7 +267,7 @@ Module VbGeneraliPsicrometriche
             Case "TxtPotenzaAcqua"
                 ClasseCorrente.PotenzaAcqua(EffettuaCalcolo) = ClasseCorrente.ValoreErrato
             Case "TxtPortataAcqua"
-                ClasseCorrente.PortataAcqua(EffettuaCalcolo) = ClasseCorrente.ValoreErrato
+                ClasseCorrente.PortataAcqua_ValoreFornito(EffettuaCalcolo) = ClasseCorrente.ValoreErrato
             Case "TxtTemperaturaAcqua"
                 ClasseCorrente.TemperaturaAcqua(EffettuaCalcolo) = ClasseCorrente.ValoreErrato
 

@@ -1,0 +1,305 @@
+Imports DiagrammaPsicrometrico.VbAvvioPsicrometrico
+
+''' <summary>
+''' Trattamenti aperti dal menu come li apre l'utente (riscaldamento e raffreddamento a titolo
+''' costante, raffreddamento con deumidificazione, umidità relativa costante, saturazione
+''' adiabatica), Punti Ambienti e Trattamenti - UTA: dati scritti nelle caselle, punto d'uscita letto
+''' dalla classe del quadro e confrontato con un bilancio calcolato qui.
+''' </summary>
+Public Class TrasformazioniATest
+
+    ' Le finestre di messaggio ricevono la Risposta come dall'utente; quelle con il solo OK sono errori.
+    Private WithEvents Risponditore As New Timer With {.Interval = 200}
+    Private Risposta As String = "Yes"
+    Private Errori As New List(Of String)
+
+    Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
+        For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name.Contains("MessageBox")).ToList
+            Dim Tasti = F.Controls.OfType(Of Button).ToList
+            If Tasti.Count = 1 Then Errori.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F))
+            Dim Tasto = Tasti.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Risposta)
+            If Tasto Is Nothing Then Tasto = Tasti.Last
+            Tasto.PerformClick()
+        Next
+    End Sub
+
+    Private Function Apre(Of T As Form)(Voce As ToolStripMenuItem) As T
+        AvviaProgramma()
+        Errori.Clear()
+        Risponditore.Start()
+        Voce.PerformClick()
+        Return Application.OpenForms.OfType(Of T).Single
+    End Function
+
+    ' Salva, chiude e torna FrmDati nella sua cella con il menu Trattamenti; nessun errore mostrato.
+    Private Sub SalvaEChiude(F As Form)
+        Clic(F, "CmdSalva")
+        Clic(F, "CmdChiudi")
+        Risponditore.Stop()
+        Assert.False(F.Visible OrElse Programma.Forms.MdiInizio.TlpTrasformazioni.Controls.Contains(F))
+        Assert.True(Programma.Forms.MdiInizio.TlpTrasformazioni.Controls.Contains(Programma.Forms.FrmDati))
+        Assert.Equal(FormWindowState.Normal, Programma.Forms.FrmDati.WindowState)
+        Assert.True(Programma.Forms.MdiInizio.MnuTrattamenti.Enabled)
+        Assert.Empty(Errori)
+    End Sub
+
+    ' Dopo un controllo fallito il quadro ancora aperto si chiude senza salvare, per i test seguenti.
+    Private Sub Lascia(F As Form)
+        If F.IsDisposed OrElse Not F.Visible Then Return
+        Risposta = "No"
+        Clic(F, "CmdChiudi")
+        Risposta = "Yes"
+        Risponditore.Stop()
+    End Sub
+
+    Private Shared Sub Clic(F As Control, Nome As String)
+        CType(F.Controls.Find(Nome, True)(0), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' Come l'utente che scrive: il quadro legge solo la casella che ha il fuoco.
+    Private Shared Sub Scrive(F As Control, Nome As String, Testo As String)
+        Dim C = F.Controls.Find(Nome, True)(0)
+        C.Focus()
+        C.Text = Testo
+    End Sub
+
+    Private Shared Sub Sceglie(Cmb As ComboBox, Voce As String)
+        Cmb.Focus()
+        Cmb.SelectedIndex = Cmb.FindStringExact(Voce)
+    End Sub
+
+    ' La classe di calcolo del quadro aperto.
+    Private Shared Function Classe(Of T)(F As Form, Nome As String) As T
+        Return CType(F.GetType.GetField(Nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F), T)
+    End Function
+
+    ' Esegue Azione sulla finestra modale T appena è visibile (il ciclo di ShowDialog fa girare il timer).
+    Private Shared Sub Modale(Of T As Form)(Apri As Action, Azione As Action(Of T))
+        Dim Fatto = False
+        Dim Orologio As New Timer With {.Interval = 150}
+        AddHandler Orologio.Tick, Sub()
+                                      Dim F = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                      If Fatto OrElse F Is Nothing Then Return
+                                      Fatto = True
+                                      Orologio.Stop()
+                                      ' La finestra si attiva (Activated) prima che l'utente la usi.
+                                      F.Activate()
+                                      For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+                                      Try
+                                          Azione(F)
+                                      Finally
+                                          If F.Visible Then F.Close()
+                                      End Try
+                                  End Sub
+        Orologio.Start()
+        Apri()
+        Orologio.Stop()
+        Assert.True(Fatto, GetType(T).Name & " non aperta")
+    End Sub
+
+    ' Psicrometria indipendente dal programma (Magnus, 101325 Pa): x [kg/kg], h [kJ/kg].
+    Private Shared Function Titolo(t As Double, UR As Double) As Double
+        Dim pv = UR / 100 * 610.94 * Math.Exp(17.625 * t / (t + 243.04))
+        Return 0.622 * pv / (101325 - pv)
+    End Function
+
+    Private Shared Function Entalpia(t As Double, x As Double) As Double
+        Return 1.006 * t + x * (2501 + 1.86 * t)
+    End Function
+
+    Private Shared Sub Vicino(Atteso As Double, Valore As Double, Tolleranza As Double)
+        Assert.InRange(Valore, Atteso - Tolleranza, Atteso + Tolleranza)
+    End Sub
+
+    ''' <summary>
+    ''' Riscaldamento e Raffreddamento Titolo Costante aprono FrmRiscRaffTit_cost in Potenza, Portata
+    ''' con il verso del menu; 5 kW su 3600 kg/h danno T2 = T1 ± 5 / cp a titolo invariato. Il quadro
+    ''' chiuso si riapre e calcola una trasformazione nuova, lasciando com'è quella salvata.
+    ''' </summary>
+    <Fact>
+    Public Sub TitoloCostanteRiscaldaERaffreddaDalMenu()
+        Dim M = Programma.Forms.MdiInizio
+        Dim Salvata As String = "", hSalvata As Object = Nothing
+        For Each Caso In {(M.MnuRiscTitoloCost, 1), (M.MnuRaffTitoloCost, -1)}
+            Dim F = Apre(Of FrmRiscRaffTit_cost)(Caso.Item1)
+            Try
+                Assert.Equal("Potenza, Portata", F.CmbDatiIngresso.Text)
+                Assert.Equal(Caso.Item2 > 0, F.CkRiscaldamento.Checked)
+                Assert.Equal(Caso.Item2 < 0, F.CkRaffreddamento.Checked)
+                Scrive(F, "TxtEtichetta1", "A") : Scrive(F, "TxtEtichetta2", "B")
+                Scrive(F, "TxtTemperatura1", "20") : Scrive(F, "TxtUR1", "50")
+                Sceglie(F.CmbUnitaMisura, "kg/h") : Scrive(F, "TxtPortata1", "3600")
+                Scrive(F, "TxtPotenzaTotale", "5")
+                Clic(F, "Cmdcalcola")
+                Dim C = Classe(Of ClsRiscRaffTit_Cost)(F, "C_RiscRaffTit_Cost")
+                Assert.Equal("NUOVA", C.CodiceTrasformazione)
+                Dim x1 = Titolo(20, 50)
+                Vicino(x1, C.Punto2.x, 0.0001)
+                Vicino(20 + Caso.Item2 * 5 / (1.006 + 1.86 * x1), C.Punto2.T, 0.05)
+                Vicino(Caso.Item2 * 5, C.Punto2.h - C.Punto1.h, 0.01)
+                SalvaEChiude(F)
+                If Salvata = "" Then
+                    Salvata = C.CodiceTrasformazione
+                    hSalvata = DsCalcoli.TrasformazioneCor.Rows.Find(Salvata)("C_PuntoFin_h")
+                End If
+            Finally
+                Lascia(F)
+            End Try
+        Next
+        Dim Riga = DsCalcoli.TrasformazioneCor.Rows.Find(Salvata)
+        Assert.Equal("RRTC", Riga("CodiceTipoTrasformazione"))
+        Assert.Equal(hSalvata, Riga("C_PuntoFin_h"))
+    End Sub
+
+    ''' <summary>
+    ''' Punto 2, Portata: la potenza totale è la portata per il salto di entalpia, la condensa la
+    ''' portata per il salto di titolo.
+    ''' </summary>
+    <Fact>
+    Public Sub RaffreddamentoConDeumidificazionePunto2EPortata()
+        Dim F = Apre(Of FrmRaffConDeumidificazione)(Programma.Forms.MdiInizio.MnuRaffreddaeDeumidifica)
+        Try
+            Sceglie(F.CmbDatiIngresso, "Punto 2, Portata")
+            Scrive(F, "TxtEtichetta1", "A") : Scrive(F, "TxtEtichetta2", "B")
+            Scrive(F, "TxtTemperatura1", "30") : Scrive(F, "TxtUR1", "50")
+            Sceglie(F.CmbUnitaMisura, "kg/h") : Scrive(F, "TxtPortata1", "3600")
+            Scrive(F, "TxtTemperatura2", "14") : Scrive(F, "TxtUR2", "90")
+            Clic(F, "CmdCalcola")
+            Dim C = Classe(Of ClsRaffConDeumidificazione)(F, "C_RaffConDeumidificazione")
+            Dim x1 = Titolo(30, 50), x2 = Titolo(14, 90)
+            Vicino(x2, C.Punto2.x, 0.0001)
+            Vicino(Entalpia(30, x1) - Entalpia(14, x2), C.PotTot, 0.3)
+            Vicino((x1 - x2) * 1000, C.PortataCondensa(False), 0.1)
+            SalvaEChiude(F)
+        Finally
+            Lascia(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Temp. T2, Portata Aria, con il punto 1 scelto dal pulsante C: l'umidità relativa resta quella
+    ''' d'ingresso e la potenza è la portata per il salto di entalpia.
+    ''' </summary>
+    <Fact>
+    Public Sub UmiditaRelativaCostanteConPunto1DalPulsanteC()
+        Dim F = Apre(Of FrmUmiditaRelativaCostante)(Programma.Forms.MdiInizio.MnuUmiditaRelativaCostante)
+        Try
+            Sceglie(F.CmbDatiIngresso, "Temp. T2, Portata Aria")
+            Scrive(F, "TxtEtichetta1", "A") : Scrive(F, "TxtEtichetta2", "B")
+            Modale(Of FrmCalcoliValoriPunto)(Sub() Clic(F, "CmdCalcolaPunto1"),
+                                             Sub(D)
+                                                 Scrive(D, "TxtV1", "30") : Scrive(D, "TxtV2", "60")
+                                                 Clic(D, "CmdCalcola")
+                                                 Clic(D, "CmdScegli")
+                                             End Sub)
+            Sceglie(F.CmbUnitaMisura, "kg/h") : Scrive(F, "TxtPortata1", "3600")
+            Scrive(F, "TxtTemperatura2", "20")
+            Clic(F, "CmdCalcola")
+            Dim C = Classe(Of ClsUmiditaRelativaCostante)(F, "C_UmiditaRelativaCostante")
+            Assert.Equal(30.0F, C.TemperaturaP1(False))
+            Vicino(60, C.Punto2.UR100, 0.1)
+            Vicino(Titolo(20, 60), C.Punto2.x, 0.0001)
+            Vicino(Entalpia(30, Titolo(30, 60)) - Entalpia(20, Titolo(20, 60)), C.PotTot, 0.3)
+            SalvaEChiude(F)
+        Finally
+            Lascia(F)
+            ' Il quadro Calcolo Valori è condiviso: torna con il suo Salva.
+            Programma.Forms.FrmCalcoliValoriPunto.CmdSalva.Visible = True
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Temp. T2, Portata Aria: la saturazione adiabatica lascia l'entalpia d'ingresso, quindi il
+    ''' titolo d'uscita è quello che a T2 ha la stessa entalpia.
+    ''' </summary>
+    <Fact>
+    Public Sub SaturazioneAdiabaticaAEntalpiaCostante()
+        Dim F = Apre(Of frmUmidificaSaturazioneAdiabatica)(Programma.Forms.MdiInizio.MnuUmidificaSaturazioneAdiabatica)
+        Try
+            Sceglie(F.CmbDatiIngresso, "Temp. T2, Portata Aria")
+            Scrive(F, "TxtEtichetta1", "A") : Scrive(F, "TxtEtichetta2", "B")
+            Scrive(F, "TxtTemperatura1", "30") : Scrive(F, "TxtUR1", "20")
+            Scrive(F, "TxtTemperatura2", "23")
+            Clic(F, "Cmdcalcola")
+            Dim C = Classe(Of ClsUmidifica_SaturazioneAdiabatica)(F, "C_Umidifica")
+            Dim h1 = Entalpia(30, Titolo(30, 20))
+            Vicino(C.Punto1.h, C.Punto2.h, 0.01)
+            Vicino((h1 - 1.006 * 23) / (2501 + 1.86 * 23), C.Punto2.x, 0.0001)
+            SalvaEChiude(F)
+        Finally
+            Lascia(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Punti Ambienti memorizza PINT e PEST scritti dall'utente; Trattamenti - UTA calcola la zona:
+    ''' la portata d'aria viene dal carico sensibile fra ambiente e immissione, poi con due
+    ''' trattamenti (batteria e post-riscaldamento) il riscaldamento parte dall'uscita della batteria.
+    ''' </summary>
+    <Fact>
+    Public Sub PuntiAmbientiECalcoloZonaUTA()
+        AvviaProgramma()
+        Errori.Clear()
+        Risponditore.Start()
+        Dim M = Programma.Forms.MdiInizio
+        DsProgettoCor.Clear()
+        CAV_ProgettoCor = New ClsProgetto("")
+        CAV_ProgettoCor.ZonaCor.TabTrasformazione_Multipla = DsProgettoCor.TabTrasformazione_Multipla
+        CAV_ProgettoCor.MemorizzaProgettoCorrente()
+        Dim Z As New ClsZona(CAV_ProgettoCor.CodiceProgetto, "NUOVA")
+        Z.MemorizzaZonaCorrente()
+        CAV_ProgettoCor.CodiceZonaCorrente = Z.CodiceZona
+        CAV_ProgettoCor.ZonaCor = Z
+        Dim A As New ClsAmbiente(CAV_ProgettoCor.CodiceProgetto, Z.CodiceZona, "NUOVO")
+        A.TemperaturaPi = 26 : A.UmiditaRelativaPi = 50
+        A.PotenzaSensibileP = 10 : A.PotenzaLatenteP(True) = 2
+        A.SalvaAmbiente()
+
+        Modale(Of FrmPuntiAmbienti)(Sub() M.MnuPuntiAmbienti.PerformClick(),
+                                    Sub(D)
+                                        Scrive(D, "TxtT_Bs_Int", "26") : Scrive(D, "Txt_UR100_Int", "50")
+                                        Scrive(D, "TxtT_Bs_Est", "32") : Scrive(D, "Txt_UR100_Est", "60")
+                                        Clic(D, "CmdSalva")
+                                    End Sub)
+        For Each Punto In {("PINT", 26, 50), ("PEST", 32, 60)}
+            Dim Riga = DsCalcoli.PuntiTrattamentoCor.Rows.Find(Punto.Item1)
+            Vicino(Punto.Item2, CDbl(Riga("T_bs")), 0.01)
+            Vicino(Punto.Item3, CDbl(Riga("UR100")), 0.01)
+        Next
+
+        Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
+        Try
+            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() M.mnuTrattamenti_UTA.PerformClick(),
+                Sub(D)
+                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
+                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
+                                               Sub(B)
+                                                   Scrive(B, "TxtFattoreByPass", "10") : Scrive(B, "TxtTemperaturaBat", "8")
+                                                   Clic(B, "CmdOK")
+                                               End Sub)
+                    D.OpzRiscaldamento_TitoloCostante.PerformClick()
+                    Clic(D, "CmdAggiunge")
+                    Scrive(D, "TxtTemperaturaIm", "16")
+                    Dim Base = CAV_ProgettoCor.ZonaCor.C_ImpiantoBase
+                    Assert.True(Base.CalcoloEffettuato)
+                    Assert.True(D.CkRettaAmbiente.Checked And D.CkRettaEsecizio.Checked)
+                    Dim xi = Titolo(26, 50)
+                    Vicino(10 / ((1.006 + 1.86 * xi) * (26 - 16)), Base.C_PortataTotale.Massica_Unitaria, 0.02)
+                    Clic(D, "CmdChiudi")
+                End Sub)
+            Risponditore.Stop()
+            Assert.Empty(Errori)
+            Dim Tipo = Function(Codice As String) DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = '" & Codice & "'").Single
+            Tipo("REAM") : Tipo("REES")
+            Dim Uscita = Tipo("RADE")("CodicePuntoFin")
+            Dim Ingresso = DsCalcoli.PuntiTrattamentoCor.Rows.Find(Tipo("RITC")("CodicePuntoIn"))
+            Assert.Equal(Uscita, Ingresso("CodicePuntoCollegato"))
+        Finally
+            ' L'impianto lascia le sue trasformazioni e la portata totale condivisa: via, come fa Azzera Trattamenti.
+            CancellaTrasformazioneLavororCor(Lavoro)
+            CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
+        End Try
+    End Sub
+
+End Class

@@ -245,6 +245,8 @@ Partial Public Class MdiInizio
                 Case "MnuPuntiAmbienti"
                     FrmPuntiAmbienti.ShowDialog()
                 Case Else
+                    ' The panels' C buttons open it with Scegli and hide Salva; from here it saves.
+                    FrmCalcoliValoriPunto.CmdSalva.Visible = True
                     FrmCalcoliValoriPunto.ShowDialog()
             End Select
         Catch ex As Exception

@@ -173,6 +173,7 @@ Public Class ModelliTest
         Dim Salvato As DataRow = Nothing
         Try
             Dim Msg = Messaggi(Sub()
+                                   F.CmdSalva.Visible = True ' as Quadri > Calcolo Valori opens it
                                    F.Show() : Application.DoEvents()
                                    For Each C In Coppie
                                        C.Item1.Checked = True

@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
 # ./run.sh test  : installs what is missing (Mono, Xvfb, CUPS PDF printer), builds, runs the tests.
-# ./run.sh start : installs what is missing, builds, starts the program under Xvfb.
+# ./run.sh start : installs what is missing, builds, starts the program under Xvfb in the Italian
+#                  locale it is written for (decimal commas, dates dd/mm/yyyy).
 set -euo pipefail
 cd "$(dirname "$0")"
 
@@ -40,5 +41,5 @@ PY
     dotnet build src/DiagrammaPsicrometrico.vbproj
     export PATH="$PWD/stubs:$PATH"
     cd src/bin/Debug/net48
-    exec xvfb-run -a -s "-screen 0 1600x1000x24" mono DiagrammaPsicrometrico.exe ;;
+    exec env -u LC_ALL LANG=it_IT.UTF-8 xvfb-run -a -s "-screen 0 1600x1000x24" mono DiagrammaPsicrometrico.exe ;;
 esac

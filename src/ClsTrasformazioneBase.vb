@@ -29,7 +29,6 @@ Public Class ClsTrasformazioneBase
    ''' missing.
    ''' </summary>
    Public ValoreErrato As Integer = -2000
-   Public SpessoreLinea As Short = 2
 
    Friend DatoErrore_Routine As String = "Calcolo Trasformazione"
    Friend DatoErrore As String = ""
@@ -291,6 +290,16 @@ Public Class ClsTrasformazioneBase
       Set(ByVal value As Integer)
          _ColoreLinea = value
          If EffettuaSalvataggio Then AggiornaTrasformazioneInTabella(_CodiceTrasformazione, "ColoreLinea")
+      End Set
+   End Property
+
+   Public Property SpessoreLinea(Optional ByVal EffettuaSalvataggio As Boolean = True) As Short
+      Get
+         Return _SpessoreLinea
+      End Get
+      Set(ByVal value As Short)
+         _SpessoreLinea = value
+         If EffettuaSalvataggio Then AggiornaTrasformazioneInTabella(_CodiceTrasformazione, "SpessoreLinea")
       End Set
    End Property
 

@@ -83,9 +83,8 @@ Public Class ClsUmidifica_conAcquaLiquida
             Me.ColoreLinea(True) = Drawing.Color.Blue.ToArgb
 
             C_PortataAcquaIniettata.TipoFluido = "AL"
-            ' The injected flow starts in kgh while _PortataAcqua_CodiceUM says kgs. The two only
-            ' agree once PortataAcqua_CodiceUMP is assigned.
-            C_PortataAcquaIniettata.CodiceUM(True) = "kgh"
+            ' Portate d'acqua iniettata e di reintegro in kg/h, come le didascalie del quadro.
+            PortataAcqua_CodiceUMP(False) = "kgh"
         Catch ex As Exception
             MostraErrore(ex, _DatoErrore & "Calcolo Umificazione con Acqua Liquida: Avvio Classe", "")
         End Try
@@ -248,7 +247,7 @@ Public Class ClsUmidifica_conAcquaLiquida
         Punto1.Portata.AzzeraValoriCalcolati()
         Punto2.AzzeraValoriForniti()
         Punto3.AzzeraValoriForniti()
-        Me.C_PortataAcquaReintegro.AzzeraValoriCalcolati()
+        Me.C_PortataAcquaReintegro.Valore_Massico(True) = ValoreErrato
         ' The injected flow is emptied here and refilled from _PortAcq_Iniet once the inputs have
         ' passed validation.
         Me.C_PortataAcquaIniettata.Valore_Massico(True) = ValoreErrato

@@ -52,11 +52,12 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
         If C_Umidifica Is Nothing Then Exit Sub
         Select Case sender.name
             Case "CmbUnitaMisuraAria"
-                ' The air unit is stored on point 1 and the water unit on the model, even when the
-                ' change comes from code. Only a user selection recalculates.
-                C_Umidifica.Punto1.CodiceUMP = CmbUnitaMisuraAria.SelectedItem("CodiceUM").ToString
+                ' Both units are stored on the model (the water one also in its captions), even when
+                ' the change comes from code. Only a user selection recalculates.
+                C_Umidifica.PortataCodiceUM(False) = CmbUnitaMisuraAria.SelectedItem("CodiceUM").ToString
             Case "CmbUnitaMisuraAcqua"
                 C_Umidifica.PortataAcqua_CodiceUMP(False) = CmbUnitaMisuraAcqua.SelectedItem("CodiceUM").ToString
+                Label9.Text = "[" & CmbUnitaMisuraAcqua.SelectedItem("NomeUM").ToString & "]" : EtiUM_PRi.Text = Label9.Text
         End Select
         If sender.focused = False Then Exit Sub
         Ricalcola()
@@ -140,6 +141,8 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
     End Sub
     Private Sub CmdTipolinee_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles CmdTipolinee.Click
+        FrmScegliLinea.ColoreLinea = C_Umidifica.ColoreLinea(True)
+        FrmScegliLinea.Spessorelinea = C_Umidifica.SpessoreLinea
         FrmScegliLinea.ShowDialog()
         Try
             C_Umidifica.ColoreLinea = FrmScegliLinea.ColoreLinea

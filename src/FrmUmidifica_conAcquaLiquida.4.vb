@@ -94,6 +94,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
 
         Try
             CmbUnitaMisuraAria.SelectedValue = C_Umidifica.PortataCodiceUM(False)
+            CmbUnitaMisuraAcqua.SelectedValue = C_Umidifica.PortataAcqua_CodiceUMP
         Catch ex As Exception
             MostraErrore(ex, "Etichette parzialmente aggiornate", "")
             ' If the stored unit code cannot be selected, the combo falls back to its first entry

@@ -20,7 +20,7 @@ Public Class FrmGrafico
     Private Sub FrmGrafico_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.ContextMenuStrip = MdiInizio.CMSPuntoGrafico
         ' Zoom starts from Zoom_Grafico. A left click adds a point only while this factor is
-        ' exactly 1.
+        ' 1 (to four decimals: equal wheel steps in and out leave 0.9999999).
         C_Disegna.Flag_ZOOM = Zoom_Grafico
     End Sub
 
@@ -38,7 +38,7 @@ Public Class FrmGrafico
                 MdiInizio.CMSPuntoGrafico.Show()
             End If
 
-        ElseIf e.Button = Windows.Forms.MouseButtons.Left And C_Disegna.Flag_ZOOM = 1 Then
+        ElseIf e.Button = Windows.Forms.MouseButtons.Left And Round(C_Disegna.Flag_ZOOM, 4) = 1 Then
 
             'inserisco un punto nel diagramma corrente.
 
@@ -50,8 +50,8 @@ Public Class FrmGrafico
             Dim PuntoMouse As New Point
             ' Convert to chart coordinates. Y is flipped because screen Y grows downward. For
             ' example, with a height of 600, a click at Y 100 gives 500.
-            PuntoMouse.X = e.Location.X - Margine - DeltaX
-            PuntoMouse.Y = Grafico.Height - e.Location.Y - DeltaY
+            PuntoMouse.X = e.Location.X - Margine - C_Disegna.DeltaX
+            PuntoMouse.Y = Grafico.Height - e.Location.Y - C_Disegna.DeltaY
 
 
             ' The old single point is removed on every left click at zoom 1. A click outside RegA
@@ -106,8 +106,8 @@ Public Class FrmGrafico
         MPosiy = Grafico.Height - e.Location.Y
 
         Dim PuntoMouse As New Point
-        PuntoMouse.X = e.Location.X - DatiDiagramma.MargineSinistro - DeltaX
-        PuntoMouse.Y = Grafico.Height - e.Location.Y - DeltaY
+        PuntoMouse.X = e.Location.X - C_Disegna.Dati_Diagramma.MargineSinistro - C_Disegna.DeltaX
+        PuntoMouse.Y = Grafico.Height - e.Location.Y - C_Disegna.DeltaY
 
 
         If RegA.IsVisible(PuntoMouse) Then

@@ -192,6 +192,7 @@ Partial Public Class MdiInizio
             Dim sender_name = sender.name
             If sender_name = "MnuDatiProgetto" Then
                 FrmDatiProgetto.ShowDialog()
+                FrmDati.EtiDescrizioneProgetto.Text = CAV_ProgettoCor.DescrizioneBreve
             ElseIf sender_name = "MnuDatiZone" Then
                 ' Zone, room and UTA dialogs open only when ControllaPresenzaDati returns True.
                 ' The project data dialog opens without this check.

@@ -285,20 +285,23 @@ Partial Public Class MdiInizio
     End Sub
 
     Private Sub AggiungePuntoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAggiungePunto1.Click, MnuAggiungePunto2.Click
+        ' The point clicked on the diagram (SING); without it, as for the right click, nothing is done.
+        Dim Punti() As DataRow = DsCalcoli.PuntiTrattamentoCor.Select("EtichettaPredefinita = 'SING'")
+        If Punti.Length = 0 Then Exit Sub
         ' sender.name is read late-bound; a name that is not listed does nothing.
         Select Case sender.name
             Case "MnuAggiungePunto1"
-                ' Fixed sample values written straight into the text boxes of the mixing panel.
+                ' The clicked point's temperature and relative humidity go into the mixing panel's boxes.
                 ' Each box takes the focus first, as when typed, so FrmMiscela reads it and recalculates.
                 FrmMiscela.TxtTemperatura1.Focus()
-                FrmMiscela.TxtTemperatura1.Text = "33"
+                FrmMiscela.TxtTemperatura1.Text = Punti(0)("t_bs").ToString
                 FrmMiscela.TxtUR1.Focus()
-                FrmMiscela.TxtUR1.Text = "50"
+                FrmMiscela.TxtUR1.Text = Punti(0)("UR100").ToString
             Case "MnuAggiungePunto2"
                 FrmMiscela.TxtTemperatura2.Focus()
-                FrmMiscela.TxtTemperatura2.Text = "23"
+                FrmMiscela.TxtTemperatura2.Text = Punti(0)("t_bs").ToString
                 FrmMiscela.TxtUR2.Focus()
-                FrmMiscela.TxtUR2.Text = "30"
+                FrmMiscela.TxtUR2.Text = Punti(0)("UR100").ToString
         End Select
 
     End Sub

@@ -579,6 +579,7 @@ Module VbGestisciArchivi
 
             'crea la trasformazione base e carica i codici lavoro e lavoro corrente, inoltre il codice progetto
             MdiInizio.BarraStato.Panels("Codice_Progetto").Text = CAV_ProgettoCor.CodiceProgetto
+            FrmGrafico.Grafico.Refresh()
 
             MdiInizio.MnuNuovoProgetto.Checked = False
             MsgBar("", 0)

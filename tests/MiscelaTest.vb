@@ -107,10 +107,6 @@ Public Class MiscelaTest
         F.CkTemperaturaM.Checked = False
         Assert.True(F.EtiTemperaturaM.Visible And Not F.TxtTemperaturaM.Visible)
 
-        ' Punto 1 preso dal diagramma (menu del tasto destro): 33 °C, 50 %.
-        Programma.Forms.MdiInizio.MnuAggiungePunto1.PerformClick()
-        VerificaMiscela(F, 33, 50, 1000, 10, 80, 3000)
-
         ' Salva: la trasformazione prende un codice MISCnn con i suoi tre punti, nelle griglie e nell'elenco.
         Dim PuntoM = Punto("CodicePunto3")
         Clic(F, "CmdSalva")

@@ -93,6 +93,43 @@ Public Class ClsRettaEsercizio
         Punto2.PortataP(False) = PortataP2(True)
         Punto2.CodiceUMP = PortataCodiceUM(False)
 
+        ' Il punto 2 dato (o collegato) si calcola subito; se mancano dati li danno i carichi, come nella retta ambiente
+        Punto2.RicalcolaValoriPunto()
+        Dim ContaDatiPunto2 As Int32 = Punto2.ContaValoriInseriti()
+        Dim ContaDatiAmbiente As Int32 = 0
+        If FattoreTermicoP(False) > ValoreErrato Then ContaDatiAmbiente += 1
+        If PotenzaLatenteP(False) > ValoreErrato Then ContaDatiAmbiente += 1
+        If PotenzaTotaleP(False) > ValoreErrato Then ContaDatiAmbiente += 1
+        If PotenzaSensibileP(False) > ValoreErrato Then ContaDatiAmbiente += 1
+        If Not VerificaEsattezzaDatiForniti(ContaDatiPunto2, ContaDatiAmbiente) Then Return False
+
+        C_Dati_Potenze.PotenzaTotale(False) = PotenzaTotaleP(False)
+        C_Dati_Potenze.PotenzaLatente(False) = PotenzaLatenteP(False)
+        C_Dati_Potenze.PotenzaSensibile(False) = PotenzaSensibileP(False)
+        C_Dati_Potenze.FattoreTermico(True) = FattoreTermicoP(False)
+        Dim Portata2 As Single = Punto2.Portata.Massica_Unitaria
+
+        If ContaDatiPunto2 = 1 And Portata2 = ValoreErrato Then
+            If TemperaturaP2(True) > ValoreErrato And C_Dati_Potenze.PotSens > ValoreErrato And C_Dati_Potenze.PotTot > ValoreErrato Then
+                ' x2 dal fattore termico: Ps/Pt = (cpa + cpv x2)(T1 - T2)/(h1 - h2), con h2 = cpa T2 + x2 (Hvs + cpv T2)
+                Dim Umt As Single = C_Dati_Potenze.PotSens / (C_Dati_Potenze.PotTot * (Punto1.T - TemperaturaP2(True)))
+                Punto2.TitoloCalcolato(False) = 1000 * (Umt * (Punto1.h - cpa * TemperaturaP2(True)) - cpa) / (cpv + (Hvs + cpv * TemperaturaP2(True)) * Umt)
+            ElseIf UmiditaRelativaP2(False) > ValoreErrato Then
+                TrovaPuntidaFattoreTermicoAmbiente(Punto1, Punto2, Punto3, C_Dati_Potenze.FatTer)
+            End If
+        ElseIf ContaDatiPunto2 = 1 Then
+            ' portata data: l'entalpia del punto 2 dalla potenza totale, o dalla sensibile con UR2
+            If C_Dati_Potenze.PotTot > ValoreErrato Then
+                Punto2.Entalpia(True) = Punto1.h - C_Dati_Potenze.PotTot / Portata2
+            ElseIf UmiditaRelativaP2(False) > ValoreErrato Then
+                TrovaPuntidaPotenzaSensibile(Punto1, Punto2, Punto3, C_Dati_Potenze.PotSens)
+            End If
+        ElseIf ContaDatiPunto2 = 0 And Portata2 > ValoreErrato And C_Dati_Potenze.CalcoloEffettuato Then
+            ' portata e carichi: h2 dalla potenza totale, x2 dalla latente
+            Punto2.Entalpia(False) = Punto1.h - C_Dati_Potenze.PotTot / Portata2
+            Punto2.TitoloCalcolato(False) = 1000 * (Punto1.x - C_Dati_Potenze.PotLat / (Portata2 * (Hvs + cpv * Punto1.T)))
+        End If
+
         If Not Punto2.RicalcolaValoriPunto() Then
             DatoErrore = _DatoErrore & "Dati Punto 2 insufficienti"
             AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
@@ -103,6 +140,16 @@ Public Class ClsRettaEsercizio
 
         'questa funzione dicalcolo incominciare solo se i punti sono calcolati
 
+        ' Portata non data: dalla potenza totale e dai due punti
+        If Punto2.Portata.Massica_Unitaria = ValoreErrato And C_Dati_Potenze.PotTot > ValoreErrato Then
+            Punto2.Portata.Valore_Massico(True) = C_Dati_Potenze.PotTot / (Punto1.h - Punto2.h)
+            If Punto2.Portata.Massica_Unitaria = ValoreErrato Then
+                DatoErrore = _DatoErrore & "La portata massica è negativa"
+                AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
+                Return False
+            End If
+        End If
+        C_Dati_Potenze.AzzeraValori()
         C_Dati_Potenze.PotenzaTotale(False) = Punto2.Portata.Massica_Unitaria * (Punto1.h - Punto2.h)
         ' Sensible power uses moist-air specific heat; e.g. flow 1 kg/s, 30 to 20 °C, x 0.01 gives
         ' 10 * (1.006 + 0.01875) = 10.25 kW.
@@ -333,7 +380,7 @@ Public Class ClsRettaEsercizio
         End If
 
         ' With positive total power (cooling) the outlet cannot be warmer than the inlet.
-        If TemperaturaP2(True) > ValoreErrato And _PotTot > 0 And (TemperaturaP2(True) - TemperaturaP1(False)) * _PotTot > 0 Then
+        If TemperaturaP2(True) > ValoreErrato And PotenzaTotaleP(False) > 0 And (TemperaturaP2(True) - TemperaturaP1(False)) * PotenzaTotaleP(False) > 0 Then
             DatoErrore = ("La temperatura del punto 2 non è congruente con il segno della potenza totale")
             AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
             Return False
@@ -357,10 +404,10 @@ Public Class ClsRettaEsercizio
     Friend Sub Azzera(Optional ByVal AzzeraPunto1 As Boolean = True)
         'invalido tutti i dati calcolati
         'da qui posso lanciare il ricalcolo delle trasformazioni preesistenti
-        _PotLat = ValoreErrato
-        _PotSens = ValoreErrato
-        _PotTot = ValoreErrato
-        _FatTer = ValoreErrato
+        PotenzaLatenteP(False) = ValoreErrato
+        PotenzaSensibileP(False) = ValoreErrato
+        PotenzaTotaleP(False) = ValoreErrato
+        FattoreTermicoP(False) = ValoreErrato
         'azzeramento dati punto 2
         AzzeraValoriTrasformazioneBase(AzzeraPunto1)
 

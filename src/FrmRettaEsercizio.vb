@@ -87,13 +87,14 @@ L0:
             If CodiceTrasDacaricare > "" Then
                 C_RettaEsercizio = New ClsRettaEsercizio(CodiceTrasDacaricare, "")
                 Call LeggeTrasformazione(CodiceTrasDacaricare)
+                Call AzzeravisibilitaTesti()
             Else
                 ' "NUOVA" marks an unsaved transformation. CmdChiudi checks for it to offer
                 ' saving.
                 C_RettaEsercizio = New ClsRettaEsercizio("NUOVA", "")
                 C_RettaEsercizio.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
+                Call AggiornaVibilitaTesti(C_RettaEsercizio.CK_Dati_Calcolo(True))
             End If
-            Call AzzeravisibilitaTesti()
 
             CodiceTras = C_RettaEsercizio.CodiceTrasformazione
             If CodiceTras <> "NUOVA" Then
@@ -518,7 +519,7 @@ L0:
 #End Region
 
 #Region " Tipo Linea"
-    Private Sub CmdTipolinea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdTipolinea.Click
+    Private Sub CmdTipolinea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         FrmScegliLinea.ColoreLinea = C_RettaEsercizio.ColoreLinea(True)
         FrmScegliLinea.Spessorelinea = C_RettaEsercizio.SpessoreLinea
         FrmScegliLinea.ColorePunto = C_RettaEsercizio.ColorePunto(True)

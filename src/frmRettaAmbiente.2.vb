@@ -129,6 +129,7 @@ L0:
                 C_RettaAmbiente = New ClsRettaAmbiente("NUOVA", "")
 
                 C_RettaAmbiente.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
+                Call AggiornaVibilitaTesti(C_RettaAmbiente.CK_Dati_Calcolo(True))
 
             End If
 

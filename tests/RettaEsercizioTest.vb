@@ -1,0 +1,231 @@
+Imports DiagrammaPsicrometrico.VbAvvioPsicrometrico
+
+''' <summary>
+''' Retta carichi esercizio dai carichi e dalla potenza totale, e le caselle che Retta carichi
+''' ambiente ed esercizio mostrano all'apertura, usate come un utente: dal menu, tasti C, caselle
+''' scritte. I risultati si confrontano con bilanci scritti qui.
+''' </summary>
+Public Class RettaEsercizioTest
+
+#Region "Come un utente"
+    ''' <summary>
+    ''' Risponde ai messaggi (con le risposte in coda, o OK) e passa le altre finestre modali
+    ''' all'azione in coda (o le chiude). I messaggi restano in Messaggi.
+    ''' </summary>
+    Private Shared WithEvents Orologio As Timer
+    Private Shared ReadOnly Risposte As New Queue(Of String)
+    Private Shared ReadOnly Azioni As New Queue(Of Action(Of Form))
+    Private Shared ReadOnly Messaggi As New List(Of String)
+    Private Shared InAzione As Boolean
+
+    Private Shared Sub Orologio_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Orologio.Tick
+        If InAzione Then Return
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not F.Modal Then Continue For
+            InAzione = True
+            If F.GetType().FullName.Contains("MessageBoxForm") Then
+                Messaggi.Add(CStr(F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)))
+                Dim Risposta As String = If(Risposte.Count > 0, Risposte.Dequeue(), "OK")
+                Dim Tasti = F.Controls.OfType(Of Button)()
+                Dim Tasto = If(Tasti.FirstOrDefault(Function(B) B.Text.Replace("&", "") = Risposta), Tasti.FirstOrDefault(Function(B) B.Text.Replace("&", "") = "No"))
+                Tasto.PerformClick()
+            ElseIf Azioni.Count > 0 Then
+                Azioni.Dequeue()(F)
+            Else
+                F.Close()
+            End If
+            InAzione = False
+        Next
+    End Sub
+
+    Private Shared Sub Inizia()
+        AvviaProgramma()
+        If Orologio Is Nothing Then Orologio = New Timer With {.Interval = 150}
+        Risposte.Clear() : Azioni.Clear() : Messaggi.Clear()
+        Orologio.Start()
+        DsCalcoli.PuntiTrattamentoCor.Clear() : DsCalcoli.TrasformazioneCor.Clear() : DsCalcoli.LavoroCor.Clear()
+        DsCalcoli.AcceptChanges()
+        CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
+    End Sub
+
+    ''' <summary>Chiude senza salvare il quadro rimasto aperto.</summary>
+    Private Shared Sub Finisci()
+        Dim Q = Quadro()
+        If Q IsNot Programma.Forms.FrmDati And Q IsNot Nothing Then Chiudi(Q)
+        Orologio.Stop()
+    End Sub
+
+    Private Shared Sub Chiudi(ByVal F As Control)
+        Risposte.Clear() : Risposte.Enqueue("No")
+        Clicca(F, "CmdChiudi")
+    End Sub
+
+    Private Shared Sub Attendi(Optional ByVal N As Integer = 10)
+        For I = 1 To N : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+    End Sub
+
+    Private Shared Function Ctl(ByVal F As Control, ByVal Nome As String) As Control
+        Return F.Controls.Find(Nome, True)(0)
+    End Function
+
+    Private Shared Sub Clicca(ByVal F As Control, ByVal Nome As String)
+        CType(Ctl(F, Nome), Button).PerformClick()
+        Attendi()
+    End Sub
+
+    ''' <summary>La casella prende il fuoco e poi il testo, come quando si scrive.</summary>
+    Private Shared Sub Digita(ByVal F As Control, ByVal Nome As String, ByVal Testo As String)
+        Dim C = Ctl(F, Nome)
+        C.Focus() : Attendi(2)
+        C.Text = Testo : Attendi(2)
+    End Sub
+
+    ''' <summary>Sceglie i dati d'ingresso nella lista, come l'utente (passando da un'altra voce).</summary>
+    Private Shared Sub Scegli(ByVal F As Control, ByVal Indice As Integer)
+        Dim Cmb = CType(Ctl(F, "CmbDatiIngresso"), ComboBox)
+        Cmb.Focus() : Attendi(2)
+        Cmb.SelectedIndex = If(Indice = 0, 1, 0) : Attendi(2)
+        Cmb.SelectedIndex = Indice : Attendi(2)
+    End Sub
+
+    ''' <summary>Il tasto C del punto: in Calcolo Valori scrive t e UR, Scegli, chiude.</summary>
+    Private Shared Sub Punto(ByVal F As Control, ByVal N As Integer, ByVal T As String, ByVal UR As String)
+        Azioni.Enqueue(Sub(D)
+                           Digita(D, "TxtV1", T) : Digita(D, "TxtV2", UR)
+                           Clicca(D, "CmdScegli")
+                           D.Close()
+                       End Sub)
+        Clicca(F, "CmdCalcolaPunto" & N)
+    End Sub
+
+    ''' <summary>Le caselle di testo visibili del quadro.</summary>
+    Private Shared Function Caselle(ByVal F As Control) As String
+        Dim Figli As New List(Of Control)
+        Dim Pila As New Stack(Of Control)(F.Controls.Cast(Of Control))
+        Do While Pila.Count > 0
+            Dim C = Pila.Pop()
+            If TypeOf C Is TextBox AndAlso C.Visible Then Figli.Add(C)
+            For Each D As Control In C.Controls : Pila.Push(D) : Next
+        Loop
+        Return String.Join(" ", Figli.Select(Function(C) C.Name).OrderBy(Function(N) N))
+    End Function
+
+    ''' <summary>Il quadro aperto nella cella dei trattamenti (FrmDati quando non ce n'è).</summary>
+    Private Shared Function Quadro() As Control
+        Return Programma.Forms.MdiInizio.TlpTrasformazioni.GetControlFromPosition(0, 0)
+    End Function
+#End Region
+
+#Region "Bilanci indipendenti"
+    Private Shared Function Pressione() As Double
+        Return PressioneAtmosfericaCorrente * If(PressioneAtmosfericaCorrente < 200, 1000, 1)
+    End Function
+
+    ''' <summary>Titolo [kg/kg] da t [°C] e UR [%], pressione di saturazione di Magnus.</summary>
+    Private Shared Function Xdi(ByVal T As Double, ByVal UR As Double) As Double
+        Dim Pv = UR / 100 * 610.94 * Math.Exp(17.625 * T / (T + 243.04))
+        Return 0.622 * Pv / (Pressione() - Pv)
+    End Function
+
+    Private Shared Function Hdi(ByVal T As Double, ByVal X As Double) As Double
+        Return 1.006 * T + X * (2501 + 1.86 * T)
+    End Function
+
+    Private Shared Sub Vicino(ByVal Atteso As Double, ByVal Trovato As Double, ByVal Tolleranza As Double, Optional ByVal Cosa As String = "")
+        Assert.True(Math.Abs(Atteso - Trovato) <= Tolleranza, Cosa & ": atteso " & Atteso & ", trovato " & Trovato)
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' Punto 1 e carichi (sensibile 10 kW, latente 3 kW) con T2, con UR2 o con la portata: il punto 2
+    ''' e la portata trovati rispettano Pt = m (h1 - h2), Ps = m cp (t1 - t2) e il fattore Ps / Pt.
+    ''' </summary>
+    <Fact>
+    Public Sub RettaEsercizioDaiCarichi()
+        Inizia()
+        Dim M = Programma.Forms.MdiInizio
+        Try
+            M.MnuRettaCarichiEsercizio.PerformClick() : Attendi()
+            Dim F = Programma.Forms.FrmRettaEsercizio
+            Dim H1 = Hdi(26, Xdi(26, 50))
+            For Each Modo In {3, 5, 8}
+                Scegli(F, Modo)
+                Punto(F, 1, "26", "50")
+                If Modo = 8 Then Digita(F, "TxtPortata2", "1") Else Punto(F, 2, "16", "80")
+                Digita(F, "TxtPotenzaSensibile", "10") : Digita(F, "TxtPotenzaLatente", "3")
+                Dim C = F.C_RettaEsercizio, P2 = C.Punto2, Q = P2.Portata.Massica_Unitaria
+                Assert.True(C.CalcoloEffettuato, Modo & ": " & M.EtiMessaggio.Text)
+                If Modo = 3 Then Vicino(16, P2.T, 0.01, "T2")
+                If Modo = 5 Then Vicino(Xdi(P2.T, 80), P2.x, 0.0001, "x2")
+                If Modo = 8 Then Vicino(1, Q, 0.0001, "m")
+                Vicino(13, Q * (H1 - Hdi(P2.T, P2.x)), 0.15, Modo & " Pt")
+                Vicino(10, Q * (1.006 + 1.86 * P2.x) * (26 - P2.T), 0.1, Modo & " Ps")
+                Vicino(10 / 13, C.C_Dati_Potenze.FatTer, 0.005, Modo & " Ps/Pt")
+            Next
+            Assert.Empty(Messaggi)
+        Finally
+            Finisci()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Punti 1 e 2 e potenza totale (riscaldamento, -12 kW): la portata è Pt / (h1 - h2) e la
+    ''' sensibile m cp (t1 - t2); Salva li memorizza, senza i carichi scritti in un'altra voce.
+    ''' </summary>
+    <Fact>
+    Public Sub RettaEsercizioPotenzaTotale()
+        Inizia()
+        Dim M = Programma.Forms.MdiInizio
+        Try
+            M.MnuRettaCarichiEsercizio.PerformClick() : Attendi()
+            Dim F = Programma.Forms.FrmRettaEsercizio
+            Scegli(F, 8)
+            Digita(F, "TxtPotenzaSensibile", "10") : Digita(F, "TxtPotenzaLatente", "3")
+            Scegli(F, 2)
+            Punto(F, 1, "21", "45") : Punto(F, 2, "32", "25")
+            Digita(F, "TxtPotenzaTotale", "-12")
+            Dim C = F.C_RettaEsercizio
+            Assert.True(C.CalcoloEffettuato, M.EtiMessaggio.Text)
+            Dim X2 = Xdi(32, 25), Q = -12 / (Hdi(21, Xdi(21, 45)) - Hdi(32, X2)), Ps = Q * (1.006 + 1.86 * X2) * (21 - 32)
+            Vicino(Q, C.Punto2.Portata.Massica_Unitaria, Q / 100, "m")
+            Vicino(Ps, C.C_Dati_Potenze.PotSens, 0.1, "Ps")
+            Vicino(Ps / -12, C.C_Dati_Potenze.FatTer, 0.01, "Ps/Pt")
+
+            Clicca(F, "CmdSalva")
+            Dim Riga = DsCalcoli.TrasformazioneCor.Rows.Find(C.CodiceTrasformazione)
+            Vicino(-12, Riga("PotTot"), 0.01, "PotTot")
+            Vicino(Ps, Riga("PotSens"), 0.1, "PotSens")
+            Assert.True(Riga.IsNull("PotenzaSensibile") And Riga.IsNull("PotenzaLatente"))
+            Assert.Empty(Messaggi)
+        Finally
+            Finisci()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Retta carichi ambiente ed esercizio aperte dal menu mostrano le caselle della voce che la
+    ''' lista dei dati d'ingresso mostra (come quando l'utente la sceglie); Tipo linea si apre una volta.
+    ''' </summary>
+    <Fact>
+    Public Sub CaselleAllApertura()
+        Inizia()
+        Dim M = Programma.Forms.MdiInizio
+        Try
+            For Each Voce In {M.MnuRettaAmbiente, M.MnuRettaCarichiEsercizio}
+                Voce.PerformClick() : Attendi()
+                Dim F = Quadro()
+                Dim Aperta = Caselle(F)
+                Scegli(F, CType(Ctl(F, "CmbDatiIngresso"), ComboBox).SelectedIndex)
+                Assert.Equal(Caselle(F), Aperta)
+                Chiudi(F)
+            Next
+            M.MnuRettaCarichiEsercizio.PerformClick() : Attendi()
+            Azioni.Enqueue(Sub(D) D.Close()) : Azioni.Enqueue(Sub(D) D.Close())
+            Clicca(Quadro(), "CmdTipolinea")
+            Assert.Single(Azioni)
+        Finally
+            Finisci()
+        End Try
+    End Sub
+
+End Class

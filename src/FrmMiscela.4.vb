@@ -36,6 +36,8 @@ Partial Public Class FrmMiscela
                 ' Must follow the creation of C_Miscela, since CaricaDatiIniziali reads from it
                 ' straight away.
                 CaricaDatiIniziali()
+                ' Le caselle sono quelle della modalità mostrata (CaricaDatiIniziali toglie la spunta a CkPortataM).
+                AggiornaVibilitaTesti(CmbDatiIngresso.SelectedItem("Codice").ToString)
                 'Aggiorno il punto collegato in Trasformazione
                 If C_Miscela.Punto1.Bloccato(True) And CAV_PortateAria_Trasformazioni.C_PortataRicambio.CodicePunto = "" Then
                     ' A point is linked only when it is locked and the stored flow has no point

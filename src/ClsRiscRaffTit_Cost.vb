@@ -254,6 +254,9 @@ Public Class ClsRiscRaffTit_Cost
         If dr Is Nothing Then Return False
 
         LeggeDatiTasformazioneBase(dr)
+        ' La portata è data al punto 1; il verso di Potenza, Portata è quello del salto di entalpia salvato.
+        If Not dr.IsNull("Portata") Then PortataP1(False) = dr("Portata")
+        If Not dr.IsNull("D_h") Then _Riscaldamento = dr("D_h") > 0
         Try
             Call LeggeDatiPunto(Me.Punto3, "")
             If LeggeDatiPunto(Me.Punto2, "") = True Then

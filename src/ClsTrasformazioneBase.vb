@@ -220,10 +220,13 @@ Public Class ClsTrasformazioneBase
 
          ' etichette predefinite
          Try
-            Punto0.EtichettaPredefinita = "0"
-            Punto1.EtichettaPredefinita = "A"
-            Punto2.EtichettaPredefinita = "B"
-            Punto3.EtichettaPredefinita = "C"
+            ' Una trasformazione già memorizzata ritrova i suoi punti in LeggeDatiTasformazioneBase.
+            If Not ControllaMemorizzazioneTrasformazione(_CodiceTrasformazione) Then
+               Punto0.EtichettaPredefinita = "0"
+               Punto1.EtichettaPredefinita = "A"
+               Punto2.EtichettaPredefinita = "B"
+               Punto3.EtichettaPredefinita = "C"
+            End If
 
             Punto0.Etichetta = "NOMEM"
             Punto1.Etichetta = "A"
@@ -771,14 +774,17 @@ Public Class ClsTrasformazioneBase
    End Property
 
    ''' <summary>
-   ''' For "MISC" the delivered flow is the mix at point 3; otherwise it is point 2.
+   ''' For "MISC" the delivered flow is the mix at point 3; otherwise it is point 2, or point 1
+   ''' where the flow is given at the inlet (RRTC, URCo).
    ''' </summary>
    Public ReadOnly Property _Portata_Tras_Fornita() As Single
       Get
          If _CodiceTipoTrasformazione = "MISC" Then
             Return _Q3
-         Else
+         ElseIf _Q2 > ValoreErrato Then
             Return _Q2
+         Else
+            Return _Q1
          End If
       End Get
    End Property
@@ -1484,25 +1490,25 @@ Public Class ClsTrasformazioneBase
       Punto1.LeggeDatiPunto(Riga("CodicePuntoIn"))
       Punto2.LeggeDatiPunto(Riga("CodicePuntoFIN"))
       Punto3.LeggeDatiPunto(Riga("CodicePunto3"))
+      If IsDBNull(Riga("CodiceUnitaMisura")) = False Then PortataCodiceUM() = Riga("CodiceUnitaMisura")
 
       If Punto2.Bloccato Or Punto1.Bloccato Or Punto3.Bloccato Then Collegata = True
 
       If Not Punto1.Bloccato Then
-         ' Unblocked points copy their values into the given fields. TemperaturaP2 recalculates by
-         ' default, so a recalculation runs before UR2 and x2 are loaded; the final call below
-         ' uses them all.
+         ' Unblocked points copy their values into the given fields, without recalculating: a
+         ' calculation before all is loaded would clear the saved rows. The caller recalculates.
          TemperaturaP1() = Punto1.Temperatura
          UmiditaRelativaP1() = Punto1.UmiditaRelativa
          TitoloP1() = Punto1.Titolo
+         PortataP1(False) = Punto1.PortataP
       End If
 
       If Not Punto2.Bloccato Then
-         TemperaturaP2() = Punto2.Temperatura
+         TemperaturaP2(False) = Punto2.Temperatura
          UmiditaRelativaP2() = Punto2.UmiditaRelativa
          TitoloP2() = Punto2.Titolo
+         PortataP2(False) = Punto2.PortataP
       End If
-
-      CalcoloEffettuato = CalcolaTrasformazione()
 
       Return True
 

@@ -288,6 +288,8 @@ uscita:
       End If
       CodiceLavoro = myRow("CodiceLavoro")
       LeggeDatiTasformazioneBase(myRow)
+      ' La portata è data al punto 1.
+      If Not myRow.IsNull("Portata") Then PortataP1(False) = myRow("Portata")
     Catch ex As Exception
       Return False
     End Try

@@ -160,7 +160,7 @@ Partial Public Class FrmMiscela
         Else
             'Modificazione portate
             C_Miscela.CK_PortataM_Bloccata = False
-            CkPortataM.Checked = False
+            CkPortataM.Checked = C_Miscela.PortataPM > C_Miscela.ValoreErrato
             CkPortataM.Enabled = True
             CkPortataM.Visible = True
         End If

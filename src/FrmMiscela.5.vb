@@ -306,7 +306,7 @@ Partial Public Class FrmMiscela
     Friend Function LeggeTrasformazione(ByVal _Codice As String) As Boolean
 
 
-        If C_Miscela.LeggeTasformazione(_Codice) = False Then
+        If C_Miscela.LeggeDatiTasformazione(_Codice) = False Then
             MsgBox("Errore nella letura dei dati della trasformazione", MsgBoxStyle.Critical, "Attenzione")
             LeggeTrasformazione = False
         Else
@@ -323,6 +323,11 @@ Partial Public Class FrmMiscela
                 If C_Miscela.PortataP1 > ValoreNull Then CkPortata1.Checked = True Else CkPortata1.Checked = False
                 If C_Miscela.PortataP2 > ValoreNull Then CkPortata2.Checked = True Else CkPortata2.Checked = False
                 If C_Miscela.PortataPM > ValoreNull Then CkPortataM.Checked = True Else CkPortataM.Checked = False
+                ' La modalità mostrata è quella dei valori salvati.
+                Dim Modo As String = If(CkPortata1.Checked And CkPortata2.Checked, "CkP1_P2", If(CkPortata1.Checked, "CkP1_PM", If(CkPortata2.Checked, "CkP2_PM",
+                    If(CkTemperaturaM.Checked And CkURM.Checked, "CkT3_P3_PM", If(CkURM.Checked, "CkURM_PM", "CkTM_PM")))))
+                MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
+                C_Miscela.CK_Dati_Calcolo(False) = Modo
             Catch ex As Exception : LeggeTrasformazione = False
                 Return LeggeTrasformazione
             End Try

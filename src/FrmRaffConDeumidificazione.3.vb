@@ -15,8 +15,6 @@ Partial Public Class FrmRaffConDeumidificazione
                 ' CodiceTrasformazione is read below.
                 C_RaffConDeumidificazione = New ClsRaffConDeumidificazione(CodiceTrasDacaricare, "NESSUNO_")
 
-                LeggeTrasformazione(CodiceTrasDacaricare)
-
             Else
 
                 C_RaffConDeumidificazione = New ClsRaffConDeumidificazione("NUOVA", "NESSUNO_")
@@ -34,6 +32,8 @@ Partial Public Class FrmRaffConDeumidificazione
             'esegue una select su BDs_Trasformazioni in base a codiceTrasformazione
 
             BloccaTestiCollegati()
+            ' Una trasformazione salvata si legge dopo aver azzerato le caselle, che ne toglierebbero i valori.
+            If CodiceTrasDacaricare > "" Then LeggeTrasformazione(CodiceTrasDacaricare)
             Dim J As Integer
             ' The binding source is moved only when the code is found, so Find's -1 is never set
             ' as a position.

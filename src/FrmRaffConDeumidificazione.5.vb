@@ -341,6 +341,11 @@ Partial Public Class FrmRaffConDeumidificazione
         Try
             Dim ValoreErrato As Single = C_RaffConDeumidificazione.ValoreErrato
             CkBloccatoPunto1.Checked = C_RaffConDeumidificazione.Punto1.Bloccato(True)
+            ' La modalità mostrata è quella dei valori salvati (i dati della batteria non si salvano).
+            Dim Modo As String = If(C_RaffConDeumidificazione.TemperaturaP2(True) > ValoreErrato And C_RaffConDeumidificazione.UmiditaRelativaP2(False) > ValoreErrato, "CkP2_Por", "CkP1_PA")
+            MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
+            C_RaffConDeumidificazione.CK_Dati_Calcolo(False) = Modo
+            AggiornaVibilitaTesti(Modo)
         Catch ex As Exception
             Return False
         End Try

@@ -86,14 +86,16 @@ L0:
             ' transformation.
             If CodiceTrasDacaricare > "" Then
                 C_RettaEsercizio = New ClsRettaEsercizio(CodiceTrasDacaricare, "")
+                ' Le caselle si azzerano prima di leggere, perché azzerate dopo ne toglierebbero i valori.
+                Call AzzeravisibilitaTesti()
                 Call LeggeTrasformazione(CodiceTrasDacaricare)
             Else
                 ' "NUOVA" marks an unsaved transformation. CmdChiudi checks for it to offer
                 ' saving.
                 C_RettaEsercizio = New ClsRettaEsercizio("NUOVA", "")
                 C_RettaEsercizio.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
+                Call AzzeravisibilitaTesti()
             End If
-            Call AzzeravisibilitaTesti()
 
             CodiceTras = C_RettaEsercizio.CodiceTrasformazione
             If CodiceTras <> "NUOVA" Then
@@ -888,6 +890,17 @@ L0:
             Else
                 CkPotenzaLatente.Checked = False
             End If
+            ' Le caselle e la modalità mostrate sono quelle dei valori salvati.
+            CkPortata2.Checked = C_RettaEsercizio.PortataP2(True) > ValErrato
+            CkPotenzaTotale.Checked = C_RettaEsercizio.PotenzaTotaleP(False) > ValErrato
+            CkPotenzaSensibile.Checked = C_RettaEsercizio.PotenzaSensibileP(False) > ValErrato
+            CkFattoreDiCarico.Checked = C_RettaEsercizio.FattorediCaricoP(False) > ValErrato
+            Dim Q2 = CkPortata2.Checked, T2 = C_RettaEsercizio.TemperaturaP2(True) > ValErrato, U2 = C_RettaEsercizio.UmiditaRelativaP2(False) > ValErrato,
+                X2 = C_RettaEsercizio.TitoloP2(False) > ValErrato, PL = CkPotenzaLatente.Checked
+            Dim Modo As String = If(Q2, If(T2 And U2, "CkP2_PrA", If(T2, "CkT2_PrA_PtT", If(X2, "CkX2_PrA_PtT", If(PL, "CkPrA_PS_TL", "CkP1_PA")))),
+                If(T2 And U2, "CkP2_Pt", If(T2, "CkT2_PtL_PtS", If(U2, "CkU2_PtL_PtS", "CkX2_PtL_PtS"))))
+            MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
+            C_RettaEsercizio.CK_Dati_Calcolo(False) = Modo
 
         Catch ex As Exception
             Return False

@@ -168,7 +168,6 @@ L0:
         Catch ex As Exception
             MostraErrore(ex, "Carica Datiniziali", "")
         End Try
-        Me.CmbDatiIngresso.SelectedIndex = 1
         Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
 
 
@@ -955,7 +954,7 @@ L0:
     Friend Function LeggeTrasformazione(ByVal _Codice As String) As Boolean
 
         ' If reading fails, the form is not refreshed and the caller gets False.
-        If C_RiscRaffTit_Cost.LeggeTasformazione(_Codice, True) = False Then
+        If C_RiscRaffTit_Cost.LeggeDatiTasformazione(_Codice, True) = False Then
             MsgBox("Errore nella letura dei dati della trasformazione", MsgBoxStyle.Critical, "Attenzione")
             Return False
         End If
@@ -964,6 +963,13 @@ L0:
             Dim ValoreErrato As Single = C_RiscRaffTit_Cost.ValoreErrato
 
             Me.CkBloccatoPunto1.Checked = C_RiscRaffTit_Cost.Punto1.Bloccato(True)
+            ' La modalità e il verso mostrati seguono i valori salvati, che la scelta da codice non azzera.
+            Dim Modo As String = If(C_RiscRaffTit_Cost.TemperaturaP2(True) > ValoreErrato, "CkT2_", If(C_RiscRaffTit_Cost.UmiditaRelativaP2(False) > ValoreErrato, "CkUR2_", "CkPot_")) _
+                & If(C_RiscRaffTit_Cost.PortataP1(True) > ValoreErrato, "Port", "Pot")
+            MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
+            C_RiscRaffTit_Cost.CK_Dati_Calcolo(False) = Modo
+            AggiornaVibilitaTesti(Modo)
+            CkRiscaldamento.Checked = C_RiscRaffTit_Cost.Ck_Riscaldamento : CkRaffreddamento.Checked = Not CkRiscaldamento.Checked
         Catch ex As Exception
             Return False
         End Try

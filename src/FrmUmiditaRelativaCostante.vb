@@ -878,6 +878,12 @@ Uscita:
             Dim ValoreErrato As Single = C_UmiditaRelativaCostante.ValoreErrato
             ' Only the point 1 lock is synced from the loaded data.
             CkBloccatoPunto1.Checked = C_UmiditaRelativaCostante.Punto1.Bloccato(True)
+            ' La modalità mostrata è quella dei valori salvati.
+            Dim Modo As String = If(C_UmiditaRelativaCostante.TemperaturaP2(True) > ValoreErrato, "CkT2_PA", If(C_UmiditaRelativaCostante.TitoloP2(False) > ValoreErrato, "CkX2_PA",
+                If(C_UmiditaRelativaCostante.PotenzaTotaleP(False) > ValoreErrato, "CkPO_PA", "CkP1_PA")))
+            MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
+            C_UmiditaRelativaCostante.CK_Dati_Calcolo(False) = Modo
+            AggiornaVibilitaTesti(Modo)
 
 
         Catch ex As Exception

@@ -36,6 +36,7 @@ Partial Public Class MdiInizio
                         FrmRiscRaffTit_cost.MdiParent = Me
                         TlpTrasformazioni.Controls.Add(FrmRiscRaffTit_cost, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "RiscRaffTitoloCost"
+                        FrmRiscRaffTit_cost.CodiceTrasDacaricare = _CodiceTrasf
                         FrmRiscRaffTit_cost.Show()
                         ' Heating or cooling is the user's choice only with Potenza, Portata; the
                         ' other modes derive it from the end point.
@@ -48,6 +49,7 @@ Partial Public Class MdiInizio
                         FrmRiscRaffTit_cost.MdiParent = Me
                         TlpTrasformazioni.Controls.Add(FrmRiscRaffTit_cost, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "RiscRaffTitoloCost"
+                        FrmRiscRaffTit_cost.CodiceTrasDacaricare = _CodiceTrasf
                         FrmRiscRaffTit_cost.Show()
                         FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedIndex = FrmRiscRaffTit_cost.CmbDatiIngresso.FindStringExact("Potenza, Portata")
                         FrmRiscRaffTit_cost.CkRaffreddamento.PerformClick()
@@ -85,6 +87,7 @@ Partial Public Class MdiInizio
                         FrmRaffConDeumidificazione.MdiParent = Me
                         TlpTrasformazioni.Controls.Add(FrmRaffConDeumidificazione, 0, 0)
                         FrmGraficoSchema_Trasformazione.FlagSchema = "RaffreddaeDeumidifica"
+                        FrmRaffConDeumidificazione.CodiceTrasDacaricare = _CodiceTrasf
                         FrmRaffConDeumidificazione.Show()
                     End If
                 Case "MnuRiscRaffTitoloCost"

@@ -335,6 +335,16 @@ Module VbGeneraliPsicrometriche
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Mostra la modalità di una trasformazione riletta: sceglie la voce di Cmb per codice (Mono
+    ''' ordina la lista) senza il gestore del cambio, che azzererebbe i valori appena letti.
+    ''' </summary>
+    Friend Sub MostraModalitaSalvata(ByVal Cmb As ComboBox, ByVal Codice As String, ByVal Gestore As EventHandler)
+        RemoveHandler Cmb.SelectedIndexChanged, Gestore
+        Cmb.SelectedItem = Cmb.Items.Cast(Of DataRowView).First(Function(Voce) Voce("Codice") = Codice)
+        AddHandler Cmb.SelectedIndexChanged, Gestore
+    End Sub
+
 
     ''' <summary>
     ''' 'Aggiorna PuntoCollegato_Portata

@@ -6,7 +6,7 @@ Partial Public Class FrmRaffConDeumidificazione
     Private WithEvents CmdCalcola As System.Windows.Forms.Button
     Private WithEvents CmdChiudi As System.Windows.Forms.Button
 
-    Dim CodiceTrasDacaricare As String = ""
+    Friend CodiceTrasDacaricare As String = ""
 
     ''' <summary>
     ''' Starts with code "NESSUNO_", so closing raises no save prompt unless the code has been set

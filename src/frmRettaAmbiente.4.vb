@@ -529,6 +529,12 @@ Partial Public Class frmRettaAmbiente
                 CkFattoreDiCarico.Checked = False
 
             End If
+            ' La modalità mostrata è quella dei valori salvati.
+            Dim Q2 = CkPortata2.Checked, T2 = CkTemperatura2.Checked, U2 = CkUR2.Checked, X2 = CkTitolo2.Checked, PL = CkPotenzaLatente.Checked
+            Dim Modo As String = If(Q2, If(T2 And U2, "CkP2_PrA", If(T2, "CkT2_PrA_PtT", If(X2, "CkX2_PrA_PtT", If(PL, "CkPrA_PS_TL", "CkP1_PA")))),
+                If(T2 And U2, "CkP2_Pt", If(T2, "CkT2_PtL_PtS", If(U2, "CkU2_PtL_PtS", "CkX2_PtL_PtS"))))
+            MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
+            C_RettaAmbiente.CK_Dati_Calcolo(False) = Modo
 
             '******************************************************************************************************************
         Catch ex As Exception

@@ -457,6 +457,12 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
             Dim ValoreErr As Single = C_Umidifica.ValoreErrato
 
             CkBloccatoPunto1.Checked = C_Umidifica.Punto1.Bloccato
+            ' La modalità mostrata è quella dei valori salvati.
+            Dim Modo As String = If(C_Umidifica.TemperaturaP2(True) > ValoreErr, "CkT2_PA", If(C_Umidifica.UmiditaRelativaP2(False) > ValoreErr, "CkU2_PA",
+                If(C_Umidifica.TitoloP2(False) > ValoreErr, "CkX2_PA", "CkP1_PA")))
+            MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
+            C_Umidifica.CK_Dati_Calcolo(False) = Modo
+            AggiornaVibilitaTesti(Modo)
 
         Catch
             Return False

@@ -1,0 +1,177 @@
+Imports DiagrammaPsicrometrico.VbAvvioPsicrometrico
+
+''' <summary>
+''' Trattamenti salvati e riaperti con il doppio clic nella lista di FrmDati: il quadro torna con i
+''' dati, la modalità e l'unità salvati, e le righe della trasformazione e dei suoi punti restano
+''' quelle di prima; dopo la riapertura il menu apre una trasformazione nuova.
+''' </summary>
+Public Class RiaperturaTest
+
+    ' Le finestre di messaggio ricevono la Risposta come dall'utente; quelle con il solo OK sono errori.
+    Private WithEvents Risponditore As New Timer With {.Interval = 200}
+    Private Risposta As String = "No"
+    Private Errori As New List(Of String)
+
+    Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
+        For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name.Contains("MessageBox")).ToList
+            Dim Tasti = F.Controls.OfType(Of Button).ToList
+            If Tasti.Count = 1 Then Errori.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F))
+            Dim Tasto = Tasti.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Risposta)
+            If Tasto Is Nothing Then Tasto = Tasti.Last
+            Tasto.PerformClick()
+        Next
+    End Sub
+
+    Private Function Apre(Of T As Form)(Voce As ToolStripMenuItem) As T
+        AvviaProgramma()
+        Risponditore.Start()
+        Voce.PerformClick()
+        Return Application.OpenForms.OfType(Of T).Single(Function(x) x.Visible)
+    End Function
+
+    ' Doppio clic sulla trasformazione nella lista dei trattamenti di FrmDati.
+    Private Shared Function Riapre(Of T As Form)(Codice As String) As T
+        Dim L = Programma.Forms.FrmDati.LstTrattamenti
+        L.SelectedIndex = Enumerable.Range(0, L.Items.Count).First(Function(I) L.Items(I)("CodiceTrasformazione") = Codice)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(L, {EventArgs.Empty})
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T).Single(Function(x) x.Visible)
+    End Function
+
+    ' Chiude il quadro (senza salvare una trasformazione nuova) e torna a FrmDati.
+    Private Shared Sub Chiude(F As Form)
+        If Not F.IsDisposed AndAlso F.Visible Then Clic(F, "CmdChiudi")
+    End Sub
+
+    Private Shared Sub Clic(F As Control, Nome As String)
+        CType(F.Controls.Find(Nome, True)(0), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' Come l'utente che scrive: il quadro legge solo la casella che ha il fuoco.
+    Private Shared Sub Scrive(F As Control, Nome As String, Testo As String)
+        Dim C = F.Controls.Find(Nome, True)(0)
+        C.Focus()
+        C.Text = Testo
+    End Sub
+
+    Private Shared Sub Sceglie(Cmb As ComboBox, Voce As String)
+        Cmb.Focus()
+        Cmb.SelectedIndex = Cmb.FindStringExact(Voce)
+    End Sub
+
+    Private Shared Function Classe(Of T)(F As Form, Nome As String) As T
+        Return CType(F.GetType.GetField(Nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F), T)
+    End Function
+
+    ' Le righe della trasformazione e dei suoi punti, tutte le colonne.
+    Private Shared Function Righe(Codice As String) As String
+        Dim Filtro = "CodiceTrasformazione = '" & Codice & "'"
+        Return String.Join(vbLf, DsCalcoli.TrasformazioneCor.Select(Filtro).Concat(DsCalcoli.PuntiTrattamentoCor.Select(Filtro)).Select(Function(R) String.Join("|", R.ItemArray)))
+    End Function
+
+    ' Psicrometria indipendente dal programma (Magnus, 101325 Pa): x [kg/kg], h [kJ/kg].
+    Private Shared Function Titolo(t As Double, UR As Double) As Double
+        Dim pv = UR / 100 * 610.94 * Math.Exp(17.625 * t / (t + 243.04))
+        Return 0.622 * pv / (101325 - pv)
+    End Function
+
+    Private Shared Function Entalpia(t As Double, x As Double) As Double
+        Return 1.006 * t + x * (2501 + 1.86 * t)
+    End Function
+
+    Private Shared Sub Vicino(Atteso As Double, Valore As Double, Tolleranza As Double)
+        Assert.InRange(Valore, Atteso - Tolleranza, Atteso + Tolleranza)
+    End Sub
+
+    ''' <summary>
+    ''' FrmMiscela aperto dal menu mostra le caselle della modalità che la lista mostra (Punto 2,
+    ''' Portata 1, Portata Miscela).
+    ''' </summary>
+    <Fact>
+    Public Sub MiscelaApertaConLeCaselleDellaModalitaMostrata()
+        Dim F = Apre(Of FrmMiscela)(Programma.Forms.MdiInizio.MnuMiscela)
+        Try
+            Assert.Equal("Punto 2, Portata 1, Portata Miscela", F.CmbDatiIngresso.Text)
+            Assert.True(F.TxtTemperatura2.Visible And F.TxtUR2.Visible And F.TxtPortata1.Visible And F.TxtPortataM.Visible)
+            Assert.False(F.TxtPortata2.Visible Or F.TxtTemperaturaM.Visible Or F.TxtURM.Visible)
+            Assert.Empty(Errori)
+        Finally
+            Chiude(F)
+            Risponditore.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Miscela di 3000 kg/h a 31 °C, 45 % con 1200 kg/h a 6 °C, 85 % (titolo pesato sulle portate),
+    ''' salvata e riaperta: stessa modalità, unità, portate e punti.
+    ''' </summary>
+    <Fact>
+    Public Sub MiscelaSalvataRiapertaDallaLista()
+        Dim F = Apre(Of FrmMiscela)(Programma.Forms.MdiInizio.MnuMiscela)
+        Try
+            Sceglie(F.CmbDatiIngresso, "Punto 2, Portata 1, Portata 2")
+            Scrive(F, "TxtTemperatura1", "31") : Scrive(F, "TxtUR1", "45")
+            Sceglie(F.CmbUnitaMisura, "kg/h") : Scrive(F, "TxtPortata1", "3000")
+            Scrive(F, "TxtTemperatura2", "6") : Scrive(F, "TxtUR2", "85") : Scrive(F, "TxtPortata2", "1200")
+            Dim C = Classe(Of ClsMiscela)(F, "C_Miscela")
+            Vicino((3000 * Titolo(31, 45) + 1200 * Titolo(6, 85)) / 4200, C.Punto3.x, 0.0002)
+            Clic(F, "CmdSalva")
+            Dim Codice = C.CodiceTrasformazione
+            Chiude(F)
+            Dim Prima = Righe(Codice)
+
+            F = Riapre(Of FrmMiscela)(Codice)
+            Assert.Equal(Codice, Classe(Of ClsMiscela)(F, "C_Miscela").CodiceTrasformazione)
+            Assert.Equal("Punto 2, Portata 1, Portata 2", F.CmbDatiIngresso.Text)
+            Assert.Equal("kg/h", F.CmbUnitaMisura.Text)
+            Assert.Equal({"3000", "85", "1200"}, {F.TxtPortata1.Text, F.TxtUR2.Text, F.TxtPortata2.Text})
+            Assert.Equal(Prima, Righe(Codice))
+            Assert.Empty(Errori)
+        Finally
+            Chiude(F)
+            Risponditore.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Riscaldamento Titolo Costante, Potenza, Portata: 25 kW su 4500 kg/h a 12 °C, 70 % danno h2 = h1 +
+    ''' 25 / 1.25. Riaperto torna con la modalità, il verso, l'unità e le righe salvate; dopo, il menu
+    ''' Raffreddamento Titolo Costante apre una trasformazione nuova.
+    ''' </summary>
+    <Fact>
+    Public Sub RiscaldamentoRiapertoDallaListaPoiMenuNuovo()
+        Dim M = Programma.Forms.MdiInizio
+        Dim F = Apre(Of FrmRiscRaffTit_cost)(M.MnuRiscTitoloCost)
+        Try
+            Scrive(F, "TxtTemperatura1", "12") : Scrive(F, "TxtUR1", "70")
+            Sceglie(F.CmbUnitaMisura, "kg/h") : Scrive(F, "TxtPortata1", "4500")
+            Scrive(F, "TxtPotenzaTotale", "25")
+            Dim C = Classe(Of ClsRiscRaffTit_Cost)(F, "C_RiscRaffTit_Cost")
+            Vicino(Entalpia(12, Titolo(12, 70)) + 20, C.Punto2.h, 0.1)
+            Clic(F, "CmdSalva")
+            Dim Codice = C.CodiceTrasformazione
+            Chiude(F)
+            Dim Prima = Righe(Codice)
+
+            F = Riapre(Of FrmRiscRaffTit_cost)(Codice)
+            C = Classe(Of ClsRiscRaffTit_Cost)(F, "C_RiscRaffTit_Cost")
+            Assert.Equal(Codice, C.CodiceTrasformazione)
+            Assert.Equal("Potenza, Portata", F.CmbDatiIngresso.Text)
+            Assert.True(F.CkRiscaldamento.Checked)
+            Assert.Equal("kg/h", F.CmbUnitaMisura.Text)
+            Assert.Equal({"4500", "25"}, {F.TxtPortata1.Text, F.TxtPotenzaTotale.Text})
+            Assert.Equal(Prima, Righe(Codice))
+            Chiude(F)
+
+            F = Apre(Of FrmRiscRaffTit_cost)(M.MnuRaffTitoloCost)
+            Assert.Equal("NUOVA", Classe(Of ClsRiscRaffTit_Cost)(F, "C_RiscRaffTit_Cost").CodiceTrasformazione)
+            Assert.Equal(Prima, Righe(Codice))
+            Assert.Empty(Errori)
+        Finally
+            Chiude(F)
+            Risponditore.Stop()
+        End Try
+    End Sub
+
+End Class

@@ -239,6 +239,10 @@ Public Class ClsRiscRaffTit_Cost
         Punto2.AggiungePortata(Punto2(True))
 
         DatoErrore = If(_DatoErrore, "")
+        ' Etichetta del verso e potenze della riga (C_Dati_Potenze, come ClsRiscaldamentoTit_Cost):
+        ' a titolo costante la potenza è tutta sensibile, la latente è 0.
+        TracciaBreve(True) = If(Riscaldamento, " Riscaldamento Titolo costante", " Raffreddamento Titolo costante")
+        If PotTot > ValoreErrato Then C_Dati_Potenze.PotenzaTotale(False) = PotTot : C_Dati_Potenze.PotenzaLatente(True) = 0
         AggiornaValoriTrasformazioneDatasetCor()
         Return True
 

@@ -264,10 +264,10 @@ Public Class ClsRiscaldamentoTit_Cost
         DatoErrore = If(_DatoErrore Is Nothing, "", _DatoErrore)
 
         C_Dati_Potenze.PotenzaTotale(False) = PotTot
-        ' This uses moist-air specific heat per kg of dry air, 1.006 + 1.875·x. T1 − T2 is
-        ' negative for heating. Example: flow 1, T1 20, T2 30, x 0.008 gives 1.021 × (−10) =
-        ' −10.21.
-        C_Dati_Potenze.PotenzaSensibile(True) = Punto1.Portata.Massica_Unitaria * (Punto1.T - Punto2.T) * (1.006! + 1.875! * Punto2.x)
+        ' This uses moist-air specific heat per kg of dry air, 1.006 + 1.875·x. T2 − T1 is
+        ' positive for heating, as the total power. Example: flow 1, T1 20, T2 30, x 0.008 gives
+        ' 1.021 × 10 = 10.21, and the latent power is 0.
+        C_Dati_Potenze.PotenzaSensibile(True) = Punto1.Portata.Massica_Unitaria * (Punto2.T - Punto1.T) * (1.006! + 1.875! * Punto2.x)
 
         AggiornaValoriTrasformazioneDatasetCor()
 

@@ -359,11 +359,13 @@ A:
     End Sub
 
 
-    Private Sub AbakCmdCalcolaValori_Punto_Click(sender As Object, e As EventArgs)
+    Private Sub AbakCmdCalcolaValori_Punto_Click(sender As Object, e As EventArgs) Handles CmdCalcolaPunto1.Click
 
 
         ' The reset-points button is enabled only while the dialog is open for this form.
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
+        ' Senza Salva il quadro mostra Scegli, come quando lo apre FrmMiscela.
+        FrmCalcoliValoriPunto.CmdSalva.Visible = False
         FrmCalcoliValoriPunto.ShowDialog()
 
         ' Values are copied only when the user picked a point in the dialog.
@@ -371,7 +373,10 @@ A:
 
             Select Case sender.name
                 Case "CmdCalcolaPunto1", "TxtTemperatura1", "TxtUR1"
+                    ' Ogni casella prende prima il fuoco, come quando si scrive, perché il valore arrivi al calcolo.
+                    TxtTemperatura1.Focus()
                     TxtTemperatura1.Text = FrmCalcoliValoriPunto.Temperatura
+                    TxtUR1.Focus()
                     TxtUR1.Text = FrmCalcoliValoriPunto.Umidita
 
                     'Punti diversi per trasformazioni

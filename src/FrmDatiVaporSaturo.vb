@@ -2,6 +2,10 @@ Public Class FrmDatiVaporSaturo
     Dim BdsDatiVaporSaturo As New BindingSource
 
     Private Sub FrmDatiVaporSaturo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono: la casella del filtro prende la larghezza dal testo (vuota sarebbe larga 0) e non
+        ' riporta alla voce il clic sulla sua casella.
+        TxtFiltroTemperatura.Control.MinimumSize = New Size(150, 0)
+        AddHandler TxtFiltroTemperatura.Control.Click, AddressOf TxtFiltroTemperatura_Click
         Try
 
             BdsDatiVaporSaturo.DataSource = DsMat.Tables("DatiVaporSaturo")
@@ -44,6 +48,15 @@ Public Class FrmDatiVaporSaturo
             ' Empty or non-numeric text ends up here and clears the filter, so every row shows
             ' again.
             BdsDatiVaporSaturo.Filter = ""
+        End Try
+    End Sub
+
+    Private Sub TxtTemperatura_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTemperatura.TextChanged
+        Try
+            Dim ft As Single = CType(TxtTemperatura.Text, Single)
+            Dim ris As Single = PressioneSaturazione_Tab(ft, 3, True)
+            EtiPressione.Text = ris.ToString(Format("N3", ""))
+        Catch ex As Exception
         End Try
     End Sub
 

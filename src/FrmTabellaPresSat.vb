@@ -3,6 +3,10 @@ Public Class FrmTabellaPresSat
     Dim BdsPressioneSturazione As New BindingSource
 
     Private Sub FrmTabellaPresSat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono: la casella del filtro prende la larghezza dal testo (vuota sarebbe larga 0) e non
+        ' riporta alla voce il clic sulla sua casella.
+        TxtFiltroTemperatura.Control.MinimumSize = New Size(150, 0)
+        AddHandler TxtFiltroTemperatura.Control.Click, AddressOf TxtFiltroTemperatura_Click
         Try
             BdsPressioneSturazione.DataSource = DsMat.PvSatFornita
             BdsPressioneSturazione.Sort = "Temperatura ASC"
@@ -34,7 +38,7 @@ Public Class FrmTabellaPresSat
         Try
             Dim stringa As Single = CType(TxtFiltroTemperatura.Text, Single)
             BdsPressioneSturazione.Filter = ""
-            BdsPressioneSturazione.Filter = "Temperatura = '" & stringa & "%'"
+            BdsPressioneSturazione.Filter = "Temperatura = " & stringa.ToString(System.Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
             ' Text that is not a number clears the filter, so every row is shown again.
             BdsPressioneSturazione.Filter = ""

@@ -489,12 +489,12 @@ DatiNuovoLavoro:
 
         C_Portate.C_Totale = C_ImpiantoBase.C_PortataTotale
         C_Portate.C_Ricambio = C_ImpiantoBase.C_PortataRicambio
-        ' NumeriRicircolo and PercentualeRicambiOrario setters never call CalcolaLavoro, and must
-        ' not: CalcolaLavoro writes its results back through them here, so a recalculating setter
-        ' would loop.
-        Me.NumeriRicircolo() = C_ImpiantoBase.NumRiciOra
-        Me.PercentualeRicambiOrario() = C_ImpiantoBase.PercRicaOra
+        ' I risultati vanno nei dati calcolati, non nei dati forniti: il ricalcolo seguente non li
+        ' riprende come dati dell'utente.
+        NumRiciOra = C_ImpiantoBase.NumRiciOra
+        PercRicaOra = C_ImpiantoBase.PercRicaOra
         VolAmb = C_ImpiantoBase.VolAmb
+        If C_ImpiantoBase.Ck_RettaAmbiente Then TempIm = C_ImpiantoBase.C_RettaAmbiente.Punto2.T Else TempIm = ValoreErrato
         If Not C_ImpiantoBase.CalcoloEffettuato Then
             ' Only DatoErrore is set here; the error table is not written.
             DatoErrore = C_ImpiantoBase.DatoErrore

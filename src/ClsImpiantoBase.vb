@@ -125,6 +125,8 @@ Public Class ClsImpiantoBase
 
         ' Supplied flows are applied only when given; otherwise the room line derives the total
         ' flow.
+        ' Data la percentuale di ricambio (in massa), la portata totale viene da quella di ricambio.
+        If PortAria <= ValoreErrato And PercRicaOra > 0 And PortAriaRica > ValoreErrato Then PortAria = 100 * PortAriaRica / PercRicaOra
         If PortAriaRica > ValoreErrato Then C_PortataRicambio.Valore_Massico() = PortAriaRica
         If PortAria > ValoreErrato Then C_PortataTotale.Valore_Massico() = PortAria
 
@@ -139,7 +141,7 @@ Public Class ClsImpiantoBase
         C_RettaAmbiente.PotenzaLatenteP = PotLat
         If TempIm > ValoreErrato Then C_RettaAmbiente.TemperaturaP2 = TempIm
 
-        C_RettaAmbiente.C_PortataTotale = C_PortataTotale
+        If PortAria > ValoreErrato Then C_RettaAmbiente.PortataP2(False) = PortAria
         C_RettaAmbiente.RicalcolaTrasformazione()
 
         If C_RettaAmbiente.CalcoloEffettuato = False Then

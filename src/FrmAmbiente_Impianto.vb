@@ -283,7 +283,7 @@ Errore:
     ''' guard keeps those loads from being written back and recalculated box by box, so only typing
     ''' by the user updates C_LavoroCor. Each keystroke triggers a full recalculation.
     ''' </summary>
-    Private Sub Valore_Cambiato(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNumeriRicircolo.TextChanged, TxtEtichettaI.TextChanged, TxtTemperaturaIm.TextChanged, TxtTemperaturaI.TextChanged, TxtURI.TextChanged, TxtTemperaturaE.TextChanged, TxtURE.TextChanged, TxtEtichettaE.TextChanged, TxtPercentualeRicambiOrario.TextChanged, TxtVolumeAmbiente.TextChanged, TxtPotenzaSensibile.TextChanged, TxtPotenzaLatente.TextChanged, TxtPortataRicambioAria.TextChanged
+    Private Sub Valore_Cambiato(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNumeriRicircolo.TextChanged, TxtEtichettaI.TextChanged, TxtTemperaturaIm.TextChanged, TxtTemperaturaI.TextChanged, TxtURI.TextChanged, TxtTemperaturaE.TextChanged, TxtURE.TextChanged, TxtEtichettaE.TextChanged, TxtPercentualeRicambiOrario.TextChanged, TxtVolumeAmbiente.TextChanged, TxtPotenzaSensibile.TextChanged, TxtPotenzaLatente.TextChanged, TxtPortataRicambioAria.TextChanged, TxtPortataAria.TextChanged
         If sender.focused = False Then Exit Sub
 
         AggiornaValore_CaselleTesto_Trasformazioni_Punto(sender, C_LavoroCor, False)
@@ -755,8 +755,8 @@ Errore:
 
             AggiornaEtichetta(C_LavoroCor.TempIm, EtiTemperaturaIm, -1000)
             AggiornaEtichetta(C_LavoroCor.VolAmb, EtiVolumeAmbiente, -1000)
-            AggiornaEtichetta(C_LavoroCor.PercentualeRicambiOrario(True), EtiPercentualeRicambiOrario, -1000)
-            AggiornaEtichetta(C_LavoroCor.NumeriRicircolo(True), EtiNumeriRicircolo, -1000)
+            AggiornaEtichetta(C_LavoroCor.PercRicaOra, EtiPercentualeRicambiOrario, -1000)
+            AggiornaEtichetta(C_LavoroCor.NumRiciOra, EtiNumeriRicircolo, -1000)
             EtiEstivo_Inverno.Text = C_LavoroCor.Estivo_Invernale
         Catch ex As Exception
             MostraErrore(ex, "Etichette parzialmente aggiornate", "")

@@ -171,7 +171,7 @@ Module VbGeneraliPsicrometriche
                     ClasseCorrente.PortataAriaP = Single.Parse(sender.Text)
 
                 Case "TxtPercentualeRicambiOrario"
-                    ClasseCorrente.RicambioOrario = Single.Parse(sender.Text)
+                    ClasseCorrente.PercentualeRicambiOrario = Single.Parse(sender.Text)
 
                 Case "TxtNumeriRicircolo"
                     ClasseCorrente.NumeriRicircolo = Single.Parse(sender.Text)
@@ -321,9 +321,9 @@ Module VbGeneraliPsicrometriche
            Case "TxtVolumeAmbiente"
                 ClasseCorrente.VolumeAmbiente = (ClasseCorrente.ValoreErrato)
             Case "TxtPercentualeRicambiOrario"
-                ClasseCorrente.RicambioOrario = (ClasseCorrente.ValoreErrato)
+                ClasseCorrente.PercentualeRicambiOrario = (ClasseCorrente.ValoreErrato)
             Case "TxtNumeriRicircolo"
-                ClasseCorrente.PercentualeRicircolo = (ClasseCorrente.ValoreErrato)
+                ClasseCorrente.NumeriRicircolo = (ClasseCorrente.ValoreErrato)
             Case "TxtPortataRicambioAria"
                 ClasseCorrente.PortataRicambioAriaP = (ClasseCorrente.ValoreErrato)
 

@@ -123,8 +123,8 @@ Module VbGestisciArchivi
     ''' Returns True only when both PINT and PEST are present. A lookup that throws is reported and
     ''' counts as missing.
     ''' </summary>
-    Friend Function ControllaMemorizzazionePuntiAmbiente(Optional ByVal _FlagInt As Boolean = False, _
-                                                    Optional ByVal _FlagEst As Boolean = False) As Boolean
+    Friend Function ControllaMemorizzazionePuntiAmbiente(Optional ByRef _FlagInt As Boolean = False, _
+                                                    Optional ByRef _FlagEst As Boolean = False) As Boolean
         _FlagInt = False
         _FlagEst = False
         Dim Dr As DataRow

@@ -397,7 +397,7 @@ Public Class ModelliTest
                 Assert.True(Math.Abs(.C_Miscela.Punto3.h - hm) < 0.3)
                 Assert.True(Math.Abs(.C_RettaEsercizio.C_Dati_Potenze.PotTot - m * (hm - hs)) < 0.3)
             End With
-            Assert.True(Math.Abs(L.PercentualeRicambiOrario - 100 * 0.3 / m) < 0.5)
+            Assert.True(Math.Abs(L.PercRicaOra - 100 * 0.3 / m) < 0.5)
         Finally
             CancellaTrasformazioneLavororCor("NUOVO")
             Ambientali()

@@ -1,0 +1,227 @@
+Imports DiagrammaPsicrometrico.VbAvvioPsicrometrico
+
+''' <summary>
+''' Bilancio Ambiente - Impianto nei modi che danno la portata d'aria (inverno con la temperatura
+''' d'immissione, portata totale, percentuale di ricambio con i ricircoli) scritti come un utente e
+''' confrontati con bilanci calcolati qui; il controllo di Trattamenti - UTA nomina il punto che manca.
+''' </summary>
+Public Class AmbienteImpiantoTest
+
+#Region "Come un utente"
+    ' I messaggi si chiudono col tasto OK (o l'ultimo) e restano in Messaggi.
+    Private WithEvents Risponditore As New Timer With {.Interval = 150}
+    Private ReadOnly Messaggi As New List(Of String)
+
+    Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
+        For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name.Contains("MessageBox")).ToList
+            Messaggi.Add(CStr(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F)))
+            F.Controls.OfType(Of Button).Last.PerformClick()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Il quadro dal menu nel modo scelto, nuovo (Load), senza punti, trattamenti e portate collegate
+    ''' di altri test: i punti INT ed EST della sua classe stanno nelle tabelle svuotate qui.
+    ''' </summary>
+    Private Function Apre(Modo As Integer) As FrmAmbiente_Impianto
+        AvviaProgramma()
+        Programma.Forms.FrmAmbiente_Impianto.Close()
+        DsCalcoli.PuntiTrattamentoCor.Clear() : DsCalcoli.TrasformazioneCor.Clear() : DsCalcoli.LavoroCor.Clear()
+        DsCalcoli.AcceptChanges()
+        CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
+        Messaggi.Clear()
+        Risponditore.Start()
+        Programma.Forms.MdiInizio.MnuAmbienteImpianto.PerformClick() : Application.DoEvents()
+        Dim F = Programma.Forms.FrmAmbiente_Impianto
+        Dim Cmb = F.CmbDatiIngresso
+        Cmb.Focus() : Application.DoEvents()
+        Cmb.SelectedIndex = If(Modo = 0, 1, 0) : Cmb.SelectedIndex = Modo
+        Assert.True(F.C_LavoroCor.CK_Dati_Calcolo = Cmb.SelectedValue.ToString, Cmb.Text)
+        Return F
+    End Function
+
+    ''' <summary>Chiudi, poi chiuso davvero: il quadro nascosto terrebbe punti che altri test tolgono dalle tabelle.</summary>
+    Private Sub Chiude(F As Form)
+        CType(F.Controls.Find("CmdChiudi", True)(0), Button).PerformClick()
+        F.Close() : Application.DoEvents()
+        Risponditore.Stop()
+    End Sub
+
+    ''' <summary>Come l'utente che scrive: il quadro legge solo la casella che ha il fuoco.</summary>
+    Private Shared Sub Scrive(F As Control, Nome As String, Testo As String)
+        Dim C = F.Controls.Find(Nome, True)(0)
+        C.Focus() : C.Text = Testo
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Ambienti(F As Control, ti As String, URi As String, te As String, URe As String, Qs As String, Ql As String)
+        Scrive(F, "TxtTemperaturaI", ti) : Scrive(F, "TxtURI", URi)
+        Scrive(F, "TxtTemperaturaE", te) : Scrive(F, "TxtURE", URe)
+        Scrive(F, "TxtPotenzaSensibile", Qs) : Scrive(F, "TxtPotenzaLatente", Ql)
+    End Sub
+
+    ' Esegue Azione sulla finestra modale T appena è visibile (il ciclo di ShowDialog fa girare il timer).
+    Private Shared Sub Modale(Of T As Form)(Apri As Action, Azione As Action(Of T))
+        Dim Fatto = False
+        Dim Orologio As New Timer With {.Interval = 150}
+        AddHandler Orologio.Tick, Sub()
+                                      Dim F = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                      If Fatto OrElse F Is Nothing Then Return
+                                      Fatto = True
+                                      Orologio.Stop()
+                                      F.Activate() : Application.DoEvents()
+                                      Azione(F)
+                                      If F.Visible Then F.Close()
+                                  End Sub
+        Orologio.Start()
+        Apri()
+        Orologio.Stop()
+        Assert.True(Fatto, GetType(T).Name & " non aperta")
+    End Sub
+#End Region
+
+#Region "Bilanci indipendenti"
+    Private Shared Function Pressione() As Double
+        Return PressioneAtmosfericaCorrente * If(PressioneAtmosfericaCorrente < 200, 1000, 1)
+    End Function
+
+    ''' <summary>Titolo [kg/kg] da t [°C] e UR [%], pressione di saturazione di Magnus.</summary>
+    Private Shared Function Xdi(T As Double, UR As Double) As Double
+        Dim Pv = UR / 100 * 610.94 * Math.Exp(17.625 * T / (T + 243.04))
+        Return 0.622 * Pv / (Pressione() - Pv)
+    End Function
+
+    Private Shared Function Hdi(T As Double, X As Double) As Double
+        Return 1.006 * T + X * (2501 + 1.86 * T)
+    End Function
+
+    ''' <summary>Volume specifico [m³/kg d'aria secca].</summary>
+    Private Shared Function Vdi(T As Double, X As Double) As Double
+        Return 287.055 * (273.15 + T) * (1 + 1.6078 * X) / Pressione()
+    End Function
+
+    ''' <summary>Immissione data la portata m [kg/s]: Qt = m (hi - hs), Ql = m (xi - xs)(2501 + 1.86 ti).</summary>
+    Private Shared Function Immissione(ti As Double, URi As Double, Qs As Double, Ql As Double, m As Double) As (T As Double, X As Double)
+        Dim xi = Xdi(ti, URi)
+        Dim xs = xi - Ql / (m * (2501 + 1.86 * ti))
+        Dim hs = Hdi(ti, xi) - (Qs + Ql) / m
+        Return ((hs - 2501 * xs) / (1.006 + 1.86 * xs), xs)
+    End Function
+
+    Private Shared Sub Vicino(Atteso As Double, Trovato As Double, Tolleranza As Double, Cosa As String)
+        Assert.True(Math.Abs(Atteso - Trovato) <= Tolleranza, Cosa & ": atteso " & Atteso & ", trovato " & Trovato)
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' Inverno, temperatura d'immissione: Qs = m (1.006 + 1.86 xs)(ti - tim) e Qt = m (hi - h(tim, xs))
+    ''' danno m e xs; l'aria di ricambio (m³/h sul volume specifico esterno) pesa nella miscela, e la
+    ''' retta di esercizio porta m (hm - hs) = Qt + mr (he - hi).
+    ''' </summary>
+    <Fact>
+    Public Sub InvernoConTemperaturaDiImmissione()
+        Dim F = Apre(0)
+        Try
+            Ambienti(F, "20", "50", "0", "80", "-12", "1")
+            Scrive(F, "TxtTemperaturaIm", "32") : Scrive(F, "TxtVolumeAmbiente", "300")
+            Scrive(F, "TxtPortataRicambioAria", "400")
+            Dim xi = Xdi(20, 50), hi = Hdi(20, xi), xe = Xdi(0, 80), r = -11 / -12
+            Dim xs = (hi - 1.006 * 32 - r * 1.006 * (20 - 32)) / (2501 + 1.86 * 32 + r * 1.86 * (20 - 32))
+            Dim m = -12 / ((1.006 + 1.86 * xs) * (20 - 32)), mr = 400 / 3600 / Vdi(0, xe)
+            Assert.True(F.C_LavoroCor.CalcoloEffettuato, F.C_LavoroCor.DatoErrore)
+            Vicino(3600 * m, F.C_LavoroCor.PortataTotale, 10, "portata [kg/h]")
+            Vicino(100 * mr / m, F.C_LavoroCor.PercRicaOra, 0.2, "ricambio [%]")
+            Vicino(-11 + mr * (Hdi(0, xe) - hi), F.C_LavoroCor.C_ImpiantoBase.C_RettaEsercizio.C_Dati_Potenze.PotTot, 0.1, "retta di esercizio [kW]")
+            Assert.Empty(Messaggi)
+        Finally
+            Chiude(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Portata totale data (kg/h): il punto d'immissione viene dai carichi, i ricircoli orari dal
+    ''' volume d'aria immessa sul volume dell'ambiente; scritta di nuovo dopo il primo calcolo, conta
+    ''' ancora (i risultati non tornano fra i dati forniti).
+    ''' </summary>
+    <Fact>
+    Public Sub PortataTotaleData()
+        Dim F = Apre(2)
+        Try
+            Ambienti(F, "24", "50", "32", "45", "9", "2")
+            Scrive(F, "TxtVolumeAmbiente", "250") : Scrive(F, "TxtPortataAria", "4000")
+            Scrive(F, "TxtPortataRicambioAria", "500")
+            Assert.True(F.C_LavoroCor.CalcoloEffettuato, F.C_LavoroCor.DatoErrore)
+            Scrive(F, "TxtPortataAria", "3600")
+            Dim s = Immissione(24, 50, 9, 2, 1)
+            Assert.True(F.C_LavoroCor.CalcoloEffettuato, F.C_LavoroCor.DatoErrore)
+            Vicino(s.T, F.C_LavoroCor.TempIm, 0.1, "t immissione [°C]")
+            Vicino(s.X, F.C_LavoroCor.C_ImpiantoBase.C_RettaAmbiente.Punto2.x, 0.0001, "x immissione")
+            Vicino(3600 * Vdi(s.T, s.X) / 250, F.C_LavoroCor.NumRiciOra, 0.05, "ricircoli [1/h]")
+            Assert.Empty(Messaggi)
+        Finally
+            Chiude(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Ricircoli, percentuale e portata di ricambio: la portata totale è quella di ricambio sulla
+    ''' percentuale, il volume dell'ambiente il volume d'aria immessa sui ricircoli; cancellati e
+    ''' riscritti i ricircoli, nessun messaggio.
+    ''' </summary>
+    <Fact>
+    Public Sub PercentualeENumeroRicircoli()
+        Dim F = Apre(4)
+        Try
+            Ambienti(F, "24", "50", "32", "45", "9", "2")
+            Scrive(F, "TxtNumeriRicircolo", "12") : Scrive(F, "TxtPercentualeRicambiOrario", "20")
+            Scrive(F, "TxtPortataRicambioAria", "500")
+            Scrive(F, "TxtNumeriRicircolo", "") : Scrive(F, "TxtNumeriRicircolo", "10")
+            Dim m = 500 / 3600 / Vdi(32, Xdi(32, 45)) / 0.2
+            Dim s = Immissione(24, 50, 9, 2, m)
+            Assert.True(F.C_LavoroCor.CalcoloEffettuato, F.C_LavoroCor.DatoErrore)
+            Vicino(3600 * m, F.C_LavoroCor.PortataTotale, 5, "portata [kg/h]")
+            Vicino(3600 * m * Vdi(s.T, s.X) / 10, F.C_LavoroCor.VolAmb, 1, "volume [m³]")
+            Assert.Empty(Messaggi)
+        Finally
+            Chiude(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Con il solo punto esterno memorizzato (Punti Ambienti, Salva EST), Trattamenti - UTA dice che
+    ''' manca il punto interno e riapre Punti Ambienti.
+    ''' </summary>
+    <Fact>
+    Public Sub UtaNominaIlPuntoMancante()
+        AvviaProgramma()
+        Dim M = Programma.Forms.MdiInizio
+        DsCalcoli.PuntiTrattamentoCor.Clear() : DsCalcoli.AcceptChanges()
+        DsProgettoCor.Clear()
+        CAV_ProgettoCor = New ClsProgetto("")
+        CAV_ProgettoCor.ZonaCor.TabTrasformazione_Multipla = DsProgettoCor.TabTrasformazione_Multipla
+        CAV_ProgettoCor.MemorizzaProgettoCorrente()
+        Dim Z As New ClsZona(CAV_ProgettoCor.CodiceProgetto, "NUOVA")
+        Z.MemorizzaZonaCorrente()
+        CAV_ProgettoCor.CodiceZonaCorrente = Z.CodiceZona
+        Messaggi.Clear()
+        Risponditore.Start()
+        Try
+            Modale(Of FrmPuntiAmbienti)(Sub() M.MnuPuntiAmbienti.PerformClick(),
+                                        Sub(D)
+                                            Scrive(D, "TxtT_Bs_Est", "32") : Scrive(D, "Txt_UR100_Est", "50")
+                                            D.CmdSalvaEST.PerformClick()
+                                        End Sub)
+            Modale(Of FrmPuntiAmbienti)(Sub() M.mnuTrattamenti_UTA.PerformClick(),
+                                        Sub(D)
+                                            Scrive(D, "TxtT_Bs_Int", "26") : Scrive(D, "Txt_UR100_Int", "50")
+                                            D.CmdSalvaINT.PerformClick()
+                                        End Sub)
+            Assert.Equal("Manca il punto ambiente interno, necessario inserirlo", Messaggi.First)
+        Finally
+            Risponditore.Stop()
+            DsCalcoli.PuntiTrattamentoCor.Clear() : DsCalcoli.AcceptChanges()
+            ' Senza ambienti nella zona il quadro UTA si chiude nel suo Load: qui si libera, non dal finalizzatore.
+            Programma.Forms.FrmTrattamentiLavoro_Scelta.Dispose()
+        End Try
+    End Sub
+End Class

@@ -1496,10 +1496,11 @@ Public Class ClsTrasformazioneBase
       If IsDBNull(Riga("PotenzaSensibile")) = False Then _PotSens = Riga("PotenzaSensibile")
       If IsDBNull(Riga("FattoreDicarico")) = False Then _FatCar = Riga("FattoreDicarico")
 
+      ' L'unità prima dei punti, che la riscrivono nelle loro righe quando si ricalcolano.
+      If IsDBNull(Riga("CodiceUnitaMisura")) = False Then PortataCodiceUM() = Riga("CodiceUnitaMisura")
       Punto1.LeggeDatiPunto(Riga("CodicePuntoIn"))
       Punto2.LeggeDatiPunto(Riga("CodicePuntoFIN"))
       Punto3.LeggeDatiPunto(Riga("CodicePunto3"))
-      If IsDBNull(Riga("CodiceUnitaMisura")) = False Then PortataCodiceUM() = Riga("CodiceUnitaMisura")
 
       If Punto2.Bloccato Or Punto1.Bloccato Or Punto3.Bloccato Then Collegata = True
 

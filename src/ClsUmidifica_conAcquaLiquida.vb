@@ -879,7 +879,9 @@ Public Class ClsUmidifica_conAcquaLiquida
             End If
             Dim _CodiceLavoro As String = _Row("CodiceLavoro")
             Call LeggeDatiTasformazioneBase(_Row)
-            '
+            ' La portata d'aria calcolata è nella riga (Q_m): ai punti come alla fine del calcolo, che senza i dati dell'acqua non si rifà.
+            If Not _Row.IsNull("Q_m") Then Punto2.Portata.Valore_Massico(True) = _Row("Q_m") : Punto2.AggiungePortata(Punto2(True))
+            If Not _Row.IsNull("Q_m") And Punto1.Portata(True) = ValoreErrato Then Punto1.Portata.Valore_Massico(True) = _Row("Q_m") : Punto1.AggiungePortata(Punto1(True))
         Catch ex As Exception
             Return False
         End Try

@@ -753,6 +753,9 @@ Imports DiagrammaPsicrometrico.VbFunzioniPsicrometriche
 
             '' legge dati 
             LeggeDatiTasformazioneBase(row)
+            ' La portata d'aria calcolata è nella riga (Q_m): ai punti come alla fine del calcolo, che senza i dati del vapore non si rifà.
+            If Not row.IsNull("Q_m") Then Punto2.Portata.Valore_Massico(True) = row("Q_m") : Punto2.AggiungePortata(Punto2(True))
+            If Not row.IsNull("Q_m") And Punto1.Portata(True) = ValoreErrato Then Punto1.Portata.Valore_Massico(True) = row("Q_m") : Punto1.AggiungePortata(Punto1(True))
 
         Catch ex As Exception
             Return False

@@ -157,8 +157,8 @@ Errore: ShowError()
         Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
         AggiornaCaselleTesto(True)
         ' The process is recalculated after the boxes are filled, so the results match the shown
-        ' inputs.
-        Ricalcola(False)
+        ' inputs. Una trasformazione riletta mostra le righe salvate (LeggeTrasformazione).
+        If CodiceTrasDacaricare = "" Then Ricalcola(False)
         MsgBar("", 0)
     End Sub
 

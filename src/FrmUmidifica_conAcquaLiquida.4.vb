@@ -468,6 +468,12 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
 
             ' Seleziona le caselle in base alla trasformazione scelta
             CkBloccatoPunto1.Checked = C_Umidifica.Punto1.Bloccato(True)
+            ' La modalità mostrata segue i valori salvati del punto 2 (i dati dell'acqua non si salvano).
+            Dim Modo As String = If(C_Umidifica.TemperaturaP2(True) > ValoriErrati, If(C_Umidifica.UmiditaRelativaP2(False) > ValoriErrati, "CkP2_PoI", "CkT2_TAI_PtI"),
+                If(C_Umidifica.UmiditaRelativaP2(False) > ValoriErrati, "CkU2_TAI_PtI", If(C_Umidifica.TitoloP2(False) > ValoriErrati, "CkX2_TAI_PtI", "CkP1_PoA")))
+            MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
+            C_Umidifica.CK_Dati_Calcolo(False) = Modo
+            AggiornaVibilitaTesti(Modo)
         Catch ex As Exception
             ' If setting the lock checkbox fails, False is returned before the boxes, the
             ' recalculation and the chart are updated.
@@ -477,8 +483,8 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
         ' aggiorno le txtBox
         AggiornaCaselleTesto()
 
-        ' Ricalcola
-        Ricalcola(False)
+        ' Mostra i risultati salvati senza ricalcolo: senza i dati dell'acqua il calcolo fallirebbe e svuoterebbe le righe.
+        AggiornaEtichetteFormCor()
 
         FrmGrafico.Grafico.Refresh()
 

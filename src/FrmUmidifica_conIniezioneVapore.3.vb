@@ -90,7 +90,8 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
         Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
         AggiornaCaselleTesto(True)
 
-        Ricalcola()
+        ' Una trasformazione riletta mostra le righe salvate (LeggeTrasformazione).
+        If CodiceTrasDacaricare = "" Then Ricalcola()
 
         MsgBar("", 0)
     End Sub
@@ -312,7 +313,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
         Select Case sender.name
 
             Case "CmbUnitaMisuraAria"
-                C_Umidifica.Punto1.CodiceUMP = CmbUnitaMisuraAria.SelectedItem("CodiceUM").ToString
+                C_Umidifica.PortataCodiceUM(False) = CmbUnitaMisuraAria.SelectedItem("CodiceUM").ToString
 
             Case "CmbUnitaMisuraPortataVapore"
                 C_Umidifica.PortataCodiceUMVapore(True) = CmbUnitaMisuraPortataVapore.SelectedItem("CodiceUM").ToString
@@ -345,7 +346,8 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
     ''' <summary>
     ''' Each hidden text box is replaced by its label. For the outlet and steam fields, hiding also
     ''' blanks the text and marks the value as ValoreErrato, so a field left out of the chosen input
-    ''' mode is never used as an input.
+    ''' mode is never used as an input. Senza ricalcolo, come UR2 e Titolo2: ricalcola chi ha cambiato
+    ''' la voce o la casella (una trasformazione riletta non perde così le sue righe).
     ''' </summary>
     Private Sub CambiaVisibilità_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles _
@@ -368,13 +370,13 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
 
             Case "TxtPortata1"
                 EtiPortata1.Visible = Not TxtPortata1.Visible
-                If TxtPortata1.Visible = False Then C_Umidifica.PortataP1(True) = C_Umidifica.ValoreErrato
+                If TxtPortata1.Visible = False Then C_Umidifica.PortataP1(False) = C_Umidifica.ValoreErrato
                 If TxtPortata1.Visible = False Then TxtPortata1.Text = ""
                 If TxtPortata1.Visible = False Then EtiPortata1.Text = ""
 
             Case "TxtTemperatura2"
                 EtiTemperatura2.Visible = Not sender.visible
-                If TxtTemperatura2.Visible = False Then C_Umidifica.TemperaturaP2(True) = C_Umidifica.ValoreErrato
+                If TxtTemperatura2.Visible = False Then C_Umidifica.TemperaturaP2(False) = C_Umidifica.ValoreErrato
                 If TxtTemperatura2.Visible = False Then TxtTemperatura2.Text = ""
                 If TxtTemperatura2.Visible = False Then EtiTemperatura2.Text = ""
 
@@ -392,25 +394,25 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
 
             Case "TxtTemperaturaVapore"
                 EtiTemperaturaVapore.Visible = Not sender.visible
-                If TxtTemperaturaVapore.Visible = False Then C_Umidifica.TemperaturaVapore(True) = C_Umidifica.ValoreErrato
+                If TxtTemperaturaVapore.Visible = False Then C_Umidifica.TemperaturaVapore(False) = C_Umidifica.ValoreErrato
                 If TxtTemperaturaVapore.Visible = False Then TxtTemperaturaVapore.Text = ""
                 If TxtTemperaturaVapore.Visible = False Then EtiTemperaturaVapore.Text = ""
 
             Case "TxtPotenzaScambiata"
                 EtiPotenzaScambiata.Visible = Not sender.visible
-                If TxtPotenzaScambiata.Visible = False Then C_Umidifica.PotenzaScambiata(True) = C_Umidifica.ValoreErrato
+                If TxtPotenzaScambiata.Visible = False Then C_Umidifica.PotenzaScambiata(False) = C_Umidifica.ValoreErrato
                 If TxtPotenzaScambiata.Visible = False Then TxtPotenzaScambiata.Text = ""
                 If TxtPotenzaScambiata.Visible = False Then EtiPotenzaScambiata.Text = ""
 
             Case "TxtPortataVapore"
                 EtiPortataVapore.Visible = Not sender.visible
-                If TxtPortataVapore.Visible = False Then C_Umidifica.PortataVaporePV(True) = C_Umidifica.ValoreErrato
+                If TxtPortataVapore.Visible = False Then C_Umidifica.PortataVaporePV(False) = C_Umidifica.ValoreErrato
                 If TxtPortataVapore.Visible = False Then TxtPortataVapore.Text = ""
                 If TxtPortataVapore.Visible = False Then EtiPortataVapore.Text = ""
 
             Case "TxtEntalpiaVapore"
                 EtiEntalpiaVapore.Visible = Not sender.visible
-                If TxtEntalpiaVapore.Visible = False Then C_Umidifica.EntalpiaVapore(True) = C_Umidifica.ValoreErrato
+                If TxtEntalpiaVapore.Visible = False Then C_Umidifica.EntalpiaVapore(False) = C_Umidifica.ValoreErrato
                 If TxtEntalpiaVapore.Visible = False Then TxtEntalpiaVapore.Text = ""
                 If TxtEntalpiaVapore.Visible = False Then EtiEntalpiaVapore.Text = ""
 

@@ -287,12 +287,19 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
       Dim ErroreR As Single
       ErroreR = Me.C_Umidifica.ValoreErrato
       Me.CkBloccatoPunto1.Checked = Me.C_Umidifica.Punto1.Bloccato(True)
+      ' La modalità mostrata segue i valori salvati del punto 2 (i dati del vapore non si salvano).
+      Dim Modo As String = If(C_Umidifica.TemperaturaP2(True) > ErroreR, If(C_Umidifica.UmiditaRelativaP2(False) > ErroreR, "CkP2_PrA", "CkT2_PrVPrA"),
+        If(C_Umidifica.UmiditaRelativaP2(False) > ErroreR, "CkUR2_PrA", If(C_Umidifica.TitoloP2(False) > ErroreR, "CkX2_PtPrA", "CkP1_PA")))
+      MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
+      C_Umidifica.CK_Dati_Calcolo(False) = Modo
+      AggiornaVibilitaTesti(Modo)
     Catch ex As Exception
       Return False
     End Try
 
     Me.AggiornaCaselleTesto(True)
-    Me.Ricalcola()
+    ' Mostra i risultati salvati senza ricalcolo: senza i dati del vapore il calcolo fallirebbe e svuoterebbe le righe.
+    Me.AggiornaEtichetteFormCor()
     FrmGrafico.Grafico.Refresh()
     Return True
   End Function

@@ -494,7 +494,7 @@ Public Class ClsRettaAmbiente
             ' This is the only way out of the loop: two successive titles must agree within 0.01
             ' g/kg. Their mean becomes the title of point 2.
             If 1000 * System.Math.Abs(tm - tl) < 0.01 Then
-                Punto2.Titolo(True) = 1000 * (tm + tl) / 2
+                Punto2.TitoloCalcolato(True) = 1000 * (tm + tl) / 2
                 Exit Do
             End If
         Loop

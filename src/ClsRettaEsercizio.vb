@@ -240,7 +240,7 @@ Public Class ClsRettaEsercizio
             ' Tolerance of 0.01 g/kg between the two estimates.
             If 1000 * Abs(T2 - Hz2) < 0.01 Then
 
-                Punto2.Titolo(True) = 1000 * (T2 + Hz2) / 2
+                Punto2.TitoloCalcolato(True) = 1000 * (T2 + Hz2) / 2
                 Exit Do
             End If
 

@@ -174,4 +174,36 @@ Public Class RiaperturaTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Umidifica con iniezione di vapore, 5 kg/h a 105 °C in 1000 kg/h d'aria a 20 °C, 40 % (x2 = x1 +
+    ''' 5 / 1000). I dati del vapore non si salvano: riaperta torna con l'unità, la portata e una
+    ''' modalità scelta, senza ricalcolo che svuoti le righe salvate.
+    ''' </summary>
+    <Fact>
+    Public Sub VaporeSalvatoRiapertoDallaLista()
+        Dim F = Apre(Of FrmUmidifica_conIniezioneVapore)(Programma.Forms.MdiInizio.MnuUmidifica_conIniezioneVapore)
+        Try
+            Sceglie(F.CmbDatiIngresso, "Port. Aria, Port. Vapore, Temper. Vapore")
+            Scrive(F, "TxtTemperatura1", "20") : Scrive(F, "TxtUR1", "40")
+            Sceglie(F.CmbUnitaMisuraAria, "kg/h") : Scrive(F, "TxtPortata1", "1000")
+            Sceglie(F.CmbUnitaMisuraPortataVapore, "kg/h") : Scrive(F, "TxtPortataVapore", "5") : Scrive(F, "TxtTemperaturaVapore", "105")
+            Dim C = Classe(Of ClsUmidifica_conIniezioneVapore)(F, "C_Umidifica")
+            Vicino(Titolo(20, 40) + 5 / 1000, C.Punto2.x, 0.0001)
+            Clic(F, "CmdSalva")
+            Dim Codice = C.CodiceTrasformazione
+            Chiude(F)
+            Dim Prima = Righe(Codice)
+
+            F = Riapre(Of FrmUmidifica_conIniezioneVapore)(Codice)
+            Assert.Equal(Codice, Classe(Of ClsUmidifica_conIniezioneVapore)(F, "C_Umidifica").CodiceTrasformazione)
+            Assert.NotEqual(-1, F.CmbDatiIngresso.SelectedIndex)
+            Assert.Equal({"kg/h", "1000"}, {F.CmbUnitaMisuraAria.Text, F.TxtPortata1.Text})
+            Assert.Equal(Prima, Righe(Codice))
+            Assert.Empty(Errori)
+        Finally
+            Chiude(F)
+            Risponditore.Stop()
+        End Try
+    End Sub
+
 End Class

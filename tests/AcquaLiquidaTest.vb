@@ -36,67 +36,15 @@ Public Class AcquaLiquidaTest
         Risponditore.Stop()
     End Sub
 
-    Private Shared Function Ctl(F As Control, Nome As String) As Control
-        Return F.Controls.Find(Nome, True)(0)
-    End Function
-
-    Private Shared Sub Clic(F As Control, Nome As String)
-        CType(Ctl(F, Nome), Button).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    ' Come l'utente che scrive: il quadro legge solo la casella che ha il fuoco.
-    Private Shared Sub Scrive(F As Control, Nome As String, Testo As String)
-        Dim C = Ctl(F, Nome)
-        C.Focus()
-        C.Text = Testo
-    End Sub
-
-    Private Shared Sub Sceglie(F As Control, Nome As String, Testo As String)
-        Dim Cmb = CType(Ctl(F, Nome), ComboBox)
-        Cmb.Focus()
-        Cmb.SelectedIndex = Cmb.FindStringExact(Testo)
-    End Sub
-
-    Private Shared Function Valore(F As Control, Nome As String) As Double
-        Return Double.Parse(Ctl(F, Nome).Text)
-    End Function
-
-    Private Shared Function Campo(O As Object, Nome As String) As Object
-        Return O.GetType().GetField(Nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(O)
-    End Function
-
-    ' Psicrometria indipendente dal programma (Magnus): x [kg/kg], h [kJ/kg], v [m³/kg aria secca].
-    Private Shared Function Pressione() As Double
-        Return PressioneAtmosfericaCorrente * If(PressioneAtmosfericaCorrente < 200, 1000, 1)
-    End Function
-
-    Private Shared Function Titolo(t As Double, UR As Double) As Double
-        Dim pv = UR / 100 * 610.94 * Math.Exp(17.625 * t / (t + 243.04))
-        Return 0.622 * pv / (Pressione() - pv)
-    End Function
-
-    Private Shared Function Entalpia(t As Double, x As Double) As Double
-        Return 1.006 * t + x * (2501 + 1.86 * t)
-    End Function
-
-    Private Shared Function Volume(t As Double, x As Double) As Double
-        Return 287.055 * (t + 273.15) * (1 + 1.6078 * x) / Pressione()
-    End Function
-
     ' Temperatura di saturazione adiabatica (bulbo umido): h1 + (xs - x1) 4.187 t = hs(t), per bisezione.
     Private Shared Function BulboUmido(t1 As Double, x1 As Double) As Double
         Dim Basso = 0.0, Alto = t1
         For I = 1 To 40
-            Dim t = (Basso + Alto) / 2, xs = Titolo(t, 100)
+            Dim t = (Basso + Alto) / 2, xs = Xdi(t, 100)
             If Entalpia(t, xs) - (xs - x1) * 4.187 * t > Entalpia(t1, x1) Then Alto = t Else Basso = t
         Next
         Return Basso
     End Function
-
-    Private Shared Sub Vicino(Atteso As Double, Trovato As Double, Tolleranza As Double, Cosa As String)
-        Assert.True(Math.Abs(Atteso - Trovato) <= Tolleranza, Cosa & ": atteso " & Atteso & ", trovato " & Trovato)
-    End Sub
 
     ''' <summary>
     ''' Punto 2 e temperatura dell'acqua iniettata, portata d'aria in m³/h (al volume specifico
@@ -110,15 +58,15 @@ Public Class AcquaLiquidaTest
             Sceglie(F, "CmbDatiIngresso", "Punto 2, Temperatura Acqua Iniettata")
             Scrive(F, "TxtTemperatura1", "30") : Scrive(F, "TxtUR1", "30") : Scrive(F, "TxtTemperatura2", "24")
             Scrive(F, "TxtTemperaturaAcquaReintegro", "12") : Scrive(F, "TxtTemperaturaAcquaIniettata", "40")
-            Dim X1 = Titolo(30, 30), Tbu = BulboUmido(30, X1)
-            For Each Caso In {Tuple.Create("m³/h", "3000", 3000 / 3600 / Volume(30, X1)), Tuple.Create("kg/s", "0.958", 0.958)}
+            Dim X1 = Xdi(30, 30), Tbu = BulboUmido(30, X1)
+            For Each Caso In {Tuple.Create("m³/h", "3000", 3000 / 3600 / Vdi(30, X1)), Tuple.Create("kg/s", "0.958", 0.958)}
                 Sceglie(F, "CmbUnitaMisuraAria", Caso.Item1)
                 Scrive(F, "TxtPortata1", Caso.Item2)
                 For Each UR2 In {60, 65}
                     Scrive(F, "TxtUR2", UR2.ToString)
                     Dim C As ClsUmidifica_conAcquaLiquida = Campo(F, "C_Umidifica")
                     Assert.True(C.CalcoloEffettuato, C.DatoErrore)
-                    Dim Ma = Caso.Item3, X2 = Titolo(24, UR2)
+                    Dim Ma = Caso.Item3, X2 = Xdi(24, UR2)
                     Dim Mr = Ma * (X2 - X1)
                     Dim Mi = (Ma * (Entalpia(24, X2) - Entalpia(30, X1)) - Mr * 4.187 * 12) / (4.187 * (40 - Tbu))
                     Vicino(Ma, C.Punto1.Portata.Massica_Unitaria, Ma / 200, Caso.Item1 & " aria [kg/s]")

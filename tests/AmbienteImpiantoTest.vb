@@ -42,7 +42,7 @@ Public Class AmbienteImpiantoTest
 
     ''' <summary>Chiudi, poi chiuso davvero: il quadro nascosto terrebbe punti che altri test tolgono dalle tabelle.</summary>
     Private Sub Chiude(F As Form)
-        CType(F.Controls.Find("CmdChiudi", True)(0), Button).PerformClick()
+        Premi(F, "CmdChiudi")
         F.Close() : Application.DoEvents()
         Risponditore.Stop()
     End Sub
@@ -81,36 +81,13 @@ Public Class AmbienteImpiantoTest
 #End Region
 
 #Region "Bilanci indipendenti"
-    Private Shared Function Pressione() As Double
-        Return PressioneAtmosfericaCorrente * If(PressioneAtmosfericaCorrente < 200, 1000, 1)
-    End Function
-
-    ''' <summary>Titolo [kg/kg] da t [°C] e UR [%], pressione di saturazione di Magnus.</summary>
-    Private Shared Function Xdi(T As Double, UR As Double) As Double
-        Dim Pv = UR / 100 * 610.94 * Math.Exp(17.625 * T / (T + 243.04))
-        Return 0.622 * Pv / (Pressione() - Pv)
-    End Function
-
-    Private Shared Function Hdi(T As Double, X As Double) As Double
-        Return 1.006 * T + X * (2501 + 1.86 * T)
-    End Function
-
-    ''' <summary>Volume specifico [m³/kg d'aria secca].</summary>
-    Private Shared Function Vdi(T As Double, X As Double) As Double
-        Return 287.055 * (273.15 + T) * (1 + 1.6078 * X) / Pressione()
-    End Function
-
     ''' <summary>Immissione data la portata m [kg/s]: Qt = m (hi - hs), Ql = m (xi - xs)(2501 + 1.86 ti).</summary>
     Private Shared Function Immissione(ti As Double, URi As Double, Qs As Double, Ql As Double, m As Double) As (T As Double, X As Double)
         Dim xi = Xdi(ti, URi)
         Dim xs = xi - Ql / (m * (2501 + 1.86 * ti))
-        Dim hs = Hdi(ti, xi) - (Qs + Ql) / m
+        Dim hs = Entalpia(ti, xi) - (Qs + Ql) / m
         Return ((hs - 2501 * xs) / (1.006 + 1.86 * xs), xs)
     End Function
-
-    Private Shared Sub Vicino(Atteso As Double, Trovato As Double, Tolleranza As Double, Cosa As String)
-        Assert.True(Math.Abs(Atteso - Trovato) <= Tolleranza, Cosa & ": atteso " & Atteso & ", trovato " & Trovato)
-    End Sub
 #End Region
 
     ''' <summary>
@@ -125,13 +102,13 @@ Public Class AmbienteImpiantoTest
             Ambienti(F, "20", "50", "0", "80", "-12", "1")
             Scrive(F, "TxtTemperaturaIm", "32") : Scrive(F, "TxtVolumeAmbiente", "300")
             Scrive(F, "TxtPortataRicambioAria", "400")
-            Dim xi = Xdi(20, 50), hi = Hdi(20, xi), xe = Xdi(0, 80), r = -11 / -12
+            Dim xi = Xdi(20, 50), hi = Entalpia(20, xi), xe = Xdi(0, 80), r = -11 / -12
             Dim xs = (hi - 1.006 * 32 - r * 1.006 * (20 - 32)) / (2501 + 1.86 * 32 + r * 1.86 * (20 - 32))
             Dim m = -12 / ((1.006 + 1.86 * xs) * (20 - 32)), mr = 400 / 3600 / Vdi(0, xe)
             Assert.True(F.C_LavoroCor.CalcoloEffettuato, F.C_LavoroCor.DatoErrore)
             Vicino(3600 * m, F.C_LavoroCor.PortataTotale, 10, "portata [kg/h]")
             Vicino(100 * mr / m, F.C_LavoroCor.PercRicaOra, 0.2, "ricambio [%]")
-            Vicino(-11 + mr * (Hdi(0, xe) - hi), F.C_LavoroCor.C_ImpiantoBase.C_RettaEsercizio.C_Dati_Potenze.PotTot, 0.1, "retta di esercizio [kW]")
+            Vicino(-11 + mr * (Entalpia(0, xe) - hi), F.C_LavoroCor.C_ImpiantoBase.C_RettaEsercizio.C_Dati_Potenze.PotTot, 0.1, "retta di esercizio [kW]")
             Assert.Empty(Messaggi)
         Finally
             Chiude(F)
@@ -196,9 +173,7 @@ Public Class AmbienteImpiantoTest
         AvviaProgramma()
         Dim M = Programma.Forms.MdiInizio
         DsCalcoli.PuntiTrattamentoCor.Clear() : DsCalcoli.AcceptChanges()
-        DsProgettoCor.Clear()
-        CAV_ProgettoCor = New ClsProgetto("")
-        CAV_ProgettoCor.ZonaCor.TabTrasformazione_Multipla = DsProgettoCor.TabTrasformazione_Multipla
+        ProgettoNuovo()
         CAV_ProgettoCor.MemorizzaProgettoCorrente()
         Dim Z As New ClsZona(CAV_ProgettoCor.CodiceProgetto, "NUOVA")
         Z.MemorizzaZonaCorrente()

@@ -8,11 +8,6 @@ Imports DiagrammaPsicrometrico.VbGestisciArchivi
 ''' </summary>
 Public Class CalcoliTest
 
-    ''' <summary>Entalpia dell'aria umida, calcolata qui a parte: h = 1.006 t + x (2501 + 1.86 t).</summary>
-    Private Shared Function Entalpia(t As Double, x As Double) As Double
-        Return 1.006 * t + x * (2501 + 1.86 * t)
-    End Function
-
     ''' <summary>Riscaldamento a titolo costante (Salva del suo quadro): codice della trasformazione salvata.</summary>
     Private Shared Function SalvaRiscaldamento(t1 As Single, ur1 As Single, t2 As Single, portata As Single) As String
         CancellaTrasformazioneDatasetCor("")
@@ -91,15 +86,6 @@ Public Class CalcoliTest
             CancellaTrasformazioneDatasetCor(Codice)
         End Try
     End Sub
-
-    Private Shared Sub Mouse(G As PictureBox, Metodo As String, e As MouseEventArgs)
-        GetType(Control).GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(G, {e})
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function PuntiSing() As DataRow()
-        Return DsCalcoli.PuntiTrattamentoCor.Select("EtichettaPredefinita = 'SING'")
-    End Function
 
     <Fact>
     Public Sub ClicSulDiagrammaAggiungePunto_RotellaZoom()

@@ -16,20 +16,6 @@ Public Class GraficoTest
         Return G
     End Function
 
-    Private Shared Sub Mouse(G As PictureBox, Metodo As String, Tasto As MouseButtons, P As Point, Optional Rotella As Integer = 0)
-        GetType(Control).GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(G, {New MouseEventArgs(Tasto, 1, P.X, P.Y, Rotella)})
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function PuntiSing() As DataRow()
-        Return DsCalcoli.PuntiTrattamentoCor.Select("EtichettaPredefinita = 'SING'")
-    End Function
-
-    ' Psicrometria indipendente dal programma: h [kJ/kg] da t [°C] e x [kg/kg].
-    Private Shared Function Entalpia(t As Double, x As Double) As Double
-        Return 1.006 * t + x * (2501 + 1.86 * t)
-    End Function
-
     ' Pixel del punto (t, x [g/kg]) sugli assi del diagramma: x sale in linea da Xmin a Xmax sull'altezza
     ' YGMax; l'entalpia va di traverso sulla larghezza XGMax, DHXmin per tutta la riga, con l'isoterma
     ' Tmax sul bordo destro; l'origine sta DeltaX a destra e DeltaY sopra l'angolo in basso a sinistra.
@@ -49,10 +35,6 @@ Public Class GraficoTest
         Assert.InRange(CDbl(P("x")) * 1000, x - 0.12, x + 0.12)
         Return P
     End Function
-
-    Private Shared Sub Tasto(F As Form, Nome As String)
-        CType(F.Controls.Find(Nome, True)(0), Button).PerformClick()
-    End Sub
 
     ' Il tasto centrale rimette lo zoom; il punto SING si toglie.
     Private Shared Sub Pulisce(G As PictureBox)
@@ -101,7 +83,7 @@ Public Class GraficoTest
         Dim F = Programma.Forms.FrmMiscela
         Dim T = DsCalcoli.TrasformazioneCor.Rows.Find("NUOVA")
         Try
-            Tasto(F, "CmdDatiProva")
+            Premi(F, "CmdDatiProva")
             Dim P = Clic(G, 30, 10)
             Programma.Forms.MdiInizio.MnuAggiungePunto1.PerformClick()
             ' Nelle caselle del punto 1 la temperatura e l'umidità relativa del punto cliccato
@@ -121,9 +103,9 @@ Public Class GraficoTest
             Assert.Equal(Quota, (PM("h") - P2("h")) / (P1("h") - P2("h")), 2)
         Finally
             ' Salvata, si chiude senza domande; poi si toglie.
-            Tasto(F, "CmdSalva")
+            Premi(F, "CmdSalva")
             Dim Codice As String = T("CodiceTrasformazione")
-            Tasto(F, "CmdChiudi")
+            Premi(F, "CmdChiudi")
             CancellaTrasformazioneDatasetCor(Codice)
             Pulisce(G)
         End Try

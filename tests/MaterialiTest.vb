@@ -10,10 +10,6 @@ Public Class MaterialiTest
     Private ReadOnly TabellePunti() As String = {"DatiPunti_Temperatura", "DatiPunti_Titolo", "DatiPunti_UR",
                                                  "DatiPunti_Entalpia", "DatiPunti_VolumeSpecifico", "DatiPunti_TBU"}
 
-    Private Shared Function Pulsante(ByVal F As Form, ByVal Nome As String) As Button
-        Return CType(F.Controls.Find(Nome, True)(0), Button)
-    End Function
-
     ' Saturation pressure (Magnus, Pa), independent of the program's tables.
     Private Shared Function PressioneSat(ByVal T As Double) As Double
         Return 611.2 * Math.Exp(17.62 * T / (243.12 + T))
@@ -70,7 +66,7 @@ Public Class MaterialiTest
             F.Show()
             Assert.Equal(DsMat.TipoDiagramma.Rows.Count, F.LstTipoDiagramma.Items.Count)
             F.LstTipoDiagramma.SelectedValue = "03"
-            Pulsante(F, "CmdScegli").PerformClick()
+            Premi(F, "CmdScegli")
             F.Close()
             Assert.Equal("03", CodiceDiagramma)
             Assert.Equal(10, DatiLimitiDiagramma.Tmin)
@@ -98,13 +94,13 @@ Public Class MaterialiTest
         Try
             Dim F = Programma.Forms.FrmDatiDiagrammi
             F.Show()
-            Pulsante(F, "BtnNuovo").PerformClick()
+            Premi(F, "BtnNuovo")
             F.TxtCodice.Text = "97"
             F.TxtTipo.Text = "Prova MaterialiTest"
             F.TxtTMin.Text = "-10"
             F.TxtTMax.Text = "40"
             F.TxtXmax.Text = "20"
-            Pulsante(F, "CmdCrea").PerformClick()
+            Premi(F, "CmdCrea")
             F.Close()
 
             Dim Righe = DsMat.TipoDiagramma.Select("CodiceDiagramma = '97'")
@@ -127,7 +123,7 @@ Public Class MaterialiTest
             Dim S = Programma.Forms.FrmScegliDiagramma
             S.Show()
             S.LstTipoDiagramma.SelectedValue = "97"
-            Pulsante(S, "CmdScegli").PerformClick()
+            Premi(S, "CmdScegli")
             S.Close()
             Assert.Equal("97", CodiceDiagramma)
             Assert.Equal(40, DatiLimitiDiagramma.Tmax)

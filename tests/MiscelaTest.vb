@@ -10,21 +10,15 @@ Public Class MiscelaTest
     ' Le finestre di messaggio ricevono la Risposta come dall'utente; quelle con il solo OK sono errori.
     Private WithEvents Risponditore As New Timer With {.Interval = 200}
     Private Risposta As String = "No"
-    Private ErroriMostrati As Integer
+    Private Errori As New List(Of String)
 
     Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
-        For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name.Contains("MessageBox")).ToList
-            Dim Tasti = F.Controls.OfType(Of Button).ToList
-            If Tasti.Count = 1 Then ErroriMostrati += 1
-            Dim Tasto = Tasti.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Risposta)
-            If Tasto Is Nothing Then Tasto = Tasti.Last
-            Tasto.PerformClick()
-        Next
+        Risponde(Risposta, Errori)
     End Sub
 
     Private Function Apre() As FrmMiscela
         AvviaProgramma()
-        ErroriMostrati = 0
+        Errori.Clear()
         Risponditore.Start()
         Programma.Forms.MdiInizio.MnuMiscela.PerformClick()
         Return Programma.Forms.FrmMiscela
@@ -33,21 +27,11 @@ Public Class MiscelaTest
     ' Chiude il quadro senza salvare e torna FrmDati nella sua cella; nessun errore mostrato.
     Private Sub Chiude(F As FrmMiscela)
         Risposta = "No"
-        Clic(F, "CmdChiudi")
+        Premi(F, "CmdChiudi")
         Risponditore.Stop()
         Assert.True(F.IsDisposed)
         Assert.InRange(Programma.Forms.FrmDati.Width, 1, Programma.Forms.MdiInizio.TlpTrasformazioni.Width)
-        Assert.Equal(0, ErroriMostrati)
-    End Sub
-
-    Private Shared Sub Clic(F As Form, Nome As String)
-        CType(F.Controls.Find(Nome, True)(0), Button).PerformClick()
-    End Sub
-
-    ' Come l'utente che scrive: il quadro legge solo la casella che ha il fuoco.
-    Private Shared Sub Scrive(C As Control, Testo As String)
-        C.Focus()
-        C.Text = Testo
+        Assert.Empty(Errori)
     End Sub
 
     Private Shared Sub Sceglie(F As FrmMiscela, Codice As String)
@@ -57,24 +41,10 @@ Public Class MiscelaTest
         Cmb.SelectedValue = Codice
     End Sub
 
-    Private Shared Function Valore(Eti As Label) As Double
-        Return Double.Parse(Eti.Text)
-    End Function
-
     ' Punto della trasformazione corrente (non salvata) come lo mostrano griglia e diagramma.
     Private Shared Function Punto(Colonna As String) As DataRow
         Dim Codice = DsCalcoli.TrasformazioneCor.Rows.Find("NUOVA")(Colonna)
         Return DsCalcoli.PuntiTrattamentoCor.Rows.Find(Codice)
-    End Function
-
-    ' Psicrometria indipendente dal programma (Magnus, 101325 Pa): x [kg/kg], h [kJ/kg].
-    Private Shared Function Titolo(t As Double, UR As Double) As Double
-        Dim pv = UR / 100 * 610.94 * Math.Exp(17.625 * t / (t + 243.04))
-        Return 0.622 * pv / (101325 - pv)
-    End Function
-
-    Private Shared Function Entalpia(t As Double, x As Double) As Double
-        Return 1.006 * t + x * (2501 + 1.86 * t)
     End Function
 
     ' Bilancio delle due portate: x e h della miscela pesati sulle portate, la temperatura da h e x.
@@ -92,7 +62,7 @@ Public Class MiscelaTest
     <Fact>
     Public Sub MiscelaDiDuePunti_ScrittiOPresiDalDiagramma_SalvataNelleGriglie()
         Dim F = Apre()
-        Clic(F, "CmdDatiProva")
+        Premi(F, "CmdDatiProva")
         Assert.NotEqual("", F.EtiTemperaturaM.Text)
         Sceglie(F, "CkP1_P2")
         Assert.True(F.TxtPortata1.Visible And F.TxtPortata2.Visible And F.TxtTemperatura2.Visible And Not F.TxtPortataM.Visible)
@@ -109,7 +79,7 @@ Public Class MiscelaTest
 
         ' Salva: la trasformazione prende un codice MISCnn con i suoi tre punti, nelle griglie e nell'elenco.
         Dim PuntoM = Punto("CodicePunto3")
-        Clic(F, "CmdSalva")
+        Premi(F, "CmdSalva")
         Dim Codice As String = PuntoM("CodiceTrasformazione")
         Assert.StartsWith("MISC", Codice)
         Assert.Equal(3, DsCalcoli.PuntiTrattamentoCor.Select("CodiceTrasformazione = '" & Codice & "'").Length)
@@ -128,13 +98,13 @@ Public Class MiscelaTest
         Dim Nuovi = DsCalcoli.PuntiTrattamentoCor.Rows.Find("PINT") Is Nothing
         Dim PA = Programma.Forms.FrmPuntiAmbienti
         PA.Show()
-        Clic(PA, "CmdSalvaINT") : Clic(PA, "CmdSalvaEST")
+        Premi(PA, "CmdSalvaINT") : Premi(PA, "CmdSalvaEST")
         PA.Close()
         Dim PInt = DsCalcoli.PuntiTrattamentoCor.Rows.Find("PINT"), PEst = DsCalcoli.PuntiTrattamentoCor.Rows.Find("PEST")
 
         Dim F = Apre()
         Risposta = "Yes"
-        Clic(F, "CmdCollega")
+        Premi(F, "CmdCollega")
         Assert.True(F.CkBloccatoPunto1.Checked And F.CkBloccatoPunto2.Checked)
         Assert.False(F.TxtTemperatura1.Visible Or F.CkPortata1.Enabled)
         Assert.Equal(CDbl(PInt("t_bs")), Valore(F.EtiTemperatura1))

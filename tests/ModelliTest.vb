@@ -18,9 +18,6 @@ Public Class ModelliTest
         Dim pv = ur * Pvs(t)
         Return 0.62198 * pv / (P - pv)
     End Function
-    Private Shared Function Hdi(ByVal t As Double, ByVal x As Double) As Double
-        Return 1.006 * t + x * (2501 + 1.86 * t)
-    End Function
     Private Shared Function TdaHX(ByVal h As Double, ByVal x As Double) As Double
         Return (h - 2501 * x) / (1.006 + 1.86 * x)
     End Function
@@ -37,37 +34,11 @@ Public Class ModelliTest
     End Function
     ''' <summary>Temperatura di saturazione alla stessa entalpia: il bulbo umido del programma (saturazione adiabatica).</summary>
     Private Shared Function Tsat_h(ByVal h As Double) As Double
-        Return Radice(Function(w) Hdi(w, Xdi(w, 1)) - h, -20, 60)
+        Return Radice(Function(w) Entalpia(w, Xdi(w, 1)) - h, -20, 60)
     End Function
 #End Region
 
 #Region "Aiuti"
-    ''' <summary>Esegue l'azione chiudendo le finestre di messaggio che apre (ne restituisce i testi).</summary>
-    Private Shared Function Messaggi(ByVal Azione As Action) As List(Of String)
-        Dim Visti As New List(Of String)
-        Dim Tm As New Timer With {.Interval = 200}
-        AddHandler Tm.Tick, Sub()
-                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                    If F.GetType.Name.Contains("MessageBox") Then Visti.Add(F.Text) : F.Close()
-                                Next
-                            End Sub
-        Tm.Start()
-        Try
-            Azione()
-        Finally
-            Tm.Stop() : Tm.Dispose()
-        End Try
-        Return Visti
-    End Function
-    ''' <summary>Scrive in una casella come l'utente: le form leggono solo la casella che ha il fuoco.</summary>
-    Private Shared Sub Digita(ByVal Casella As Control, ByVal Testo As String)
-        Casella.FindForm.Activate()
-        Casella.Focus() : Application.DoEvents()
-        Casella.Text = Testo : Application.DoEvents()
-    End Sub
-    Private Shared Function Valore(ByVal Etichetta As Label) As Double
-        Return Double.Parse(Etichetta.Text, Globalization.CultureInfo.CurrentCulture)
-    End Function
     ''' <summary>Portata massica memorizzata nella riga del punto (AggiungePortata).</summary>
     Private Shared Function Qm(ByVal Punto As ClsPuntoDiagramma) As Double
         Dim Riga As DataRow = DsCalcoli.PuntiTrattamentoCor.Rows.Find(Punto.CodicePunto)
@@ -114,7 +85,7 @@ Public Class ModelliTest
     Public Sub PuntoDaDueGrandezze()
         AvviaProgramma()
         Dim t0 = 30.0, ur0 = 0.4
-        Dim x0 = Xdi(t0, ur0), h0 = Hdi(t0, x0), tbu0 = Tsat_h(h0)
+        Dim x0 = Xdi(t0, ur0), h0 = Entalpia(t0, x0), tbu0 = Tsat_h(h0)
         Dim Nuovo = Function() As ClsPuntoDiagramma
                         Dim Pt As New ClsPuntoDiagramma()
                         Pt.Etichetta(True) = "X"
@@ -163,7 +134,7 @@ Public Class ModelliTest
     Public Sub CalcoloValoriPuntoESalvataggio()
         AvviaProgramma()
         Dim t0 = 30.0, ur0 = 0.4
-        Dim x0 = Xdi(t0, ur0), h0 = Hdi(t0, x0), tbu0 = Tsat_h(h0)
+        Dim x0 = Xdi(t0, ur0), h0 = Entalpia(t0, x0), tbu0 = Tsat_h(h0)
         Dim F = Programma.Forms.FrmCalcoliValoriPunto
         Dim Coppie As New List(Of Tuple(Of RadioButton, Double, Double)) From {
             Tuple.Create(F.CkTemperaturaUmidita, t0, ur0 * 100), Tuple.Create(F.CkTBS_TBU, t0, tbu0),
@@ -191,7 +162,7 @@ Public Class ModelliTest
                                                            For Each S In Application.OpenForms.OfType(Of FrmSalvaPunto).ToList()
                                                                Tm.Stop()
                                                                Digita(S.TxtEtichetta, "P9")
-                                                               CType(S.Controls.Find("CmdSalva", True)(0), Button).PerformClick()
+                                                               Premi(S, "CmdSalva")
                                                            Next
                                                        End Sub
                                    Tm.Start()
@@ -226,12 +197,12 @@ Public Class ModelliTest
                        Sub(Tr)
                            Assert.Equal(30, Tr.Punto2.T, 1)
                            Assert.True(Math.Abs(Tr.Punto2.x - x1) < 0.0001)
-                           Assert.True(Math.Abs(Tr.PotTot - 2 * (Hdi(30, x1) - Hdi(10, x1))) < 0.3, "Q=" & Tr.PotTot)
+                           Assert.True(Math.Abs(Tr.PotTot - 2 * (Entalpia(30, x1) - Entalpia(10, x1))) < 0.3, "Q=" & Tr.PotTot)
                            Assert.Equal(2, Qm(Tr.Punto1), 3)
                            Assert.Equal(2, Qm(Tr.Punto2), 3)
                            Assert.True(Math.Abs(Tr.Punto3.T - Trugiada(x1)) < 0.3)
                        End Sub)
-        Dim x2 = Xdi(30, 0.3), h2 = Hdi(30, x2) - 10 / 2.0
+        Dim x2 = Xdi(30, 0.3), h2 = Entalpia(30, x2) - 10 / 2.0
         Trasformazione(Function() New ClsRiscRaffTit_Cost("NUOVA", "NESSUNO_"),
                        Sub(Tr)
                            Tr.TemperaturaP1(False) = 30 : Tr.UmiditaRelativaP1(False) = 30
@@ -253,7 +224,7 @@ Public Class ModelliTest
     ''' </summary>
     <Fact>
     Public Sub RaffreddamentoConDeumidificazione()
-        Dim x1 = Xdi(30, 0.5), x2 = Xdi(14, 0.9), h1 = Hdi(30, x1), h2 = Hdi(14, x2)
+        Dim x1 = Xdi(30, 0.5), x2 = Xdi(14, 0.9), h1 = Entalpia(30, x1), h2 = Entalpia(14, x2)
         Trasformazione(Function() New ClsRaffConDeumidificazione("NUOVA", "NESSUNO_"),
                        Sub(Tr)
                            Tr.TemperaturaP1(False) = 30 : Tr.UmiditaRelativaP1(False) = 50 : Tr.PortataP1(False) = 1
@@ -279,7 +250,7 @@ Public Class ModelliTest
     ''' </summary>
     <Fact>
     Public Sub Umidificazioni()
-        Dim x1 = Xdi(30, 0.2), h1 = Hdi(30, x1)
+        Dim x1 = Xdi(30, 0.2), h1 = Entalpia(30, x1)
         Trasformazione(Function() New ClsUmidifica_SaturazioneAdiabatica("NUOVA", "NESSUNO_"),
                        Sub(Tr)
                            Tr.TemperaturaP1(False) = 30 : Tr.UmiditaRelativaP1(False) = 20 : Tr.PortataP1(False) = 1
@@ -313,7 +284,7 @@ Public Class ModelliTest
                            Tr.TemperaturaVapore(False) = 100 : Tr.TitoloP2(False) = 10
                        End Sub,
                        Sub(Tr)
-                           Dim h2 = Hdi(20, x3) + 2675.6 * (0.01 - x3)
+                           Dim h2 = Entalpia(20, x3) + 2675.6 * (0.01 - x3)
                            Assert.True(Math.Abs(Tr.Punto2.T - TdaHX(h2, 0.01)) < 0.2, "T2=" & Tr.Punto2.T)
                            Assert.True(Math.Abs(Tr.C_PortataVapore.Massica_Unitaria - (0.01 - x3)) < 0.00002)
                            Assert.Equal(1, Qm(Tr.Punto1), 3)
@@ -327,7 +298,7 @@ Public Class ModelliTest
     ''' </summary>
     <Fact>
     Public Sub RetteAmbienteEdEsercizio()
-        Dim x1 = Xdi(26, 0.5), h1 = Hdi(26, x1)
+        Dim x1 = Xdi(26, 0.5), h1 = Entalpia(26, x1)
         Trasformazione(Function() New ClsRettaAmbiente("NUOVA", "NESSUNO_"),
                        Sub(Tr)
                            Tr.TemperaturaP1(False) = 26 : Tr.UmiditaRelativaP1(False) = 50 : Tr.TemperaturaP2(False) = 16
@@ -335,12 +306,12 @@ Public Class ModelliTest
                        End Sub,
                        Sub(Tr)
                            Dim m = Tr.Punto2.Portata.Massica_Unitaria
-                           Assert.True(Math.Abs(m * (h1 - Hdi(16, Tr.Punto2.x)) - 14) < 0.2, "Qt")
+                           Assert.True(Math.Abs(m * (h1 - Entalpia(16, Tr.Punto2.x)) - 14) < 0.2, "Qt")
                            Assert.True(Math.Abs(m * 10 * (1.006 + 1.86 * Tr.Punto2.x) - 10) < 0.1, "Qs")
                            Assert.Equal(m, Qm(Tr.Punto1), 3)
                            Assert.Equal(m, Qm(Tr.Punto2), 3)
                        End Sub)
-        Dim x2 = Xdi(16, 0.8), h2 = Hdi(16, x2)
+        Dim x2 = Xdi(16, 0.8), h2 = Entalpia(16, x2)
         Trasformazione(Function() New ClsRettaEsercizio("NUOVA", "NESSUNO_"),
                        Sub(Tr)
                            Tr.TemperaturaP1(False) = 26 : Tr.UmiditaRelativaP1(False) = 50
@@ -385,10 +356,10 @@ Public Class ModelliTest
             Assert.True(L.CalcoloEffettuato, L.DatoErrore)
             Assert.Equal(26, CSng(DsCalcoli.PuntiTrattamentoCor.Rows.Find("PINT")("t_bs")))
             Assert.Equal(32, CSng(DsCalcoli.PuntiTrattamentoCor.Rows.Find("PEST")("t_bs")))
-            Dim xi = Xdi(26, 0.5), hi = Hdi(26, xi), xe = Xdi(32, 0.5), he = Hdi(32, xe)
+            Dim xi = Xdi(26, 0.5), hi = Entalpia(26, xi), xe = Xdi(32, 0.5), he = Entalpia(32, xe)
             ' Immissione a 16 °C: Qs = m 10 (1.006 + 1.86 xs) e Qt = m (hi - h(16, xs)) danno xs e m.
             Dim xs = (hi - 1.006 * 16 - 1.3 * 10 * 1.006) / (2501 + 1.86 * 16 + 1.3 * 10 * 1.86)
-            Dim m = 10 / (10 * (1.006 + 1.86 * xs)), hs = Hdi(16, xs)
+            Dim m = 10 / (10 * (1.006 + 1.86 * xs)), hs = Entalpia(16, xs)
             With L.C_ImpiantoBase
                 Assert.True(Math.Abs(.C_RettaAmbiente.Punto2.x - xs) < 0.0001)
                 Assert.True(Math.Abs(.C_RettaAmbiente.Punto2.Portata.Massica_Unitaria - m) < 0.01)

@@ -5,43 +5,6 @@ Imports DiagrammaPsicrometrico.VbAvvioPsicrometrico
 ''' </summary>
 Public Class ProgettoTest
 
-    ''' <summary>Runs the action and closes any message box it opens, returning their captions
-    ''' (a dialog would otherwise block the run).</summary>
-    Private Shared Function Messaggi(ByVal Azione As Action) As List(Of String)
-        Dim Visti As New List(Of String)
-        Dim T As New Timer With {.Interval = 200}
-        AddHandler T.Tick, Sub()
-                               For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If F.GetType.Name.Contains("MessageBox") Then Visti.Add(F.Text) : F.Close()
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            Azione()
-        Finally
-            T.Stop() : T.Dispose()
-        End Try
-        Return Visti
-    End Function
-
-    ''' <summary>Types into a box as the user does: the forms write only what a focused box gets.</summary>
-    Private Shared Sub Digita(ByVal Casella As Control, ByVal Testo As String)
-        Casella.FindForm.Activate()
-        Casella.Focus() : Application.DoEvents()
-        Casella.Text = Testo : Application.DoEvents()
-    End Sub
-
-    Private Shared Function Bottone(ByVal F As Form, ByVal Nome As String) As Button
-        Return CType(F.Controls.Find(Nome, True)(0), Button)
-    End Function
-
-    ''' <summary>A new, empty current project, as Nuovo Progetto leaves it (DsCalcoli untouched).</summary>
-    Private Shared Sub ProgettoNuovo()
-        DsProgettoCor.Clear()
-        CAV_ProgettoCor = New ClsProgetto("")
-        CAV_ProgettoCor.ZonaCor.TabTrasformazione_Multipla = DsProgettoCor.TabTrasformazione_Multipla
-    End Sub
-
     <Fact>
     Public Sub DatiProgettoMemorizzatiERilettiDaDatiProgettoCorXml()
         AvviaProgramma()
@@ -86,11 +49,11 @@ Public Class ProgettoTest
                                CAV_ProgettoCor.MemorizzaProgettoCorrente()
                                Dim FZ = Programma.Forms.FrmDatiZone
                                FZ.Show() : Application.DoEvents()
-                               Bottone(FZ, "CmdNuovo").PerformClick()
+                               Premi(FZ, "CmdNuovo")
                                CodiceZona = FZ.EtiCodiceZona.Text
                                Digita(FZ.TxtDescrizione, "Zona prova 4")
                                FZ.CmdMemorizza.PerformClick()
-                               Bottone(FZ, "CmdScegli").PerformClick()
+                               Premi(FZ, "CmdScegli")
                                Dim FA = Programma.Forms.FrmDatiAmbienti
                                FA.Show() : Application.DoEvents()
                                Digita(FA.TxtDescrizione, "Sala prova 4")

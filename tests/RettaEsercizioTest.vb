@@ -60,34 +60,6 @@ Public Class RettaEsercizioTest
         Clicca(F, "CmdChiudi")
     End Sub
 
-    Private Shared Sub Attendi(Optional ByVal N As Integer = 10)
-        For I = 1 To N : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-    End Sub
-
-    Private Shared Function Ctl(ByVal F As Control, ByVal Nome As String) As Control
-        Return F.Controls.Find(Nome, True)(0)
-    End Function
-
-    Private Shared Sub Clicca(ByVal F As Control, ByVal Nome As String)
-        CType(Ctl(F, Nome), Button).PerformClick()
-        Attendi()
-    End Sub
-
-    ''' <summary>La casella prende il fuoco e poi il testo, come quando si scrive.</summary>
-    Private Shared Sub Digita(ByVal F As Control, ByVal Nome As String, ByVal Testo As String)
-        Dim C = Ctl(F, Nome)
-        C.Focus() : Attendi(2)
-        C.Text = Testo : Attendi(2)
-    End Sub
-
-    ''' <summary>Sceglie i dati d'ingresso nella lista, come l'utente (passando da un'altra voce).</summary>
-    Private Shared Sub Scegli(ByVal F As Control, ByVal Indice As Integer)
-        Dim Cmb = CType(Ctl(F, "CmbDatiIngresso"), ComboBox)
-        Cmb.Focus() : Attendi(2)
-        Cmb.SelectedIndex = If(Indice = 0, 1, 0) : Attendi(2)
-        Cmb.SelectedIndex = Indice : Attendi(2)
-    End Sub
-
     ''' <summary>Il tasto C del punto: in Calcolo Valori scrive t e UR, Scegli, chiude.</summary>
     Private Shared Sub Punto(ByVal F As Control, ByVal N As Integer, ByVal T As String, ByVal UR As String)
         Azioni.Enqueue(Sub(D)
@@ -109,31 +81,6 @@ Public Class RettaEsercizioTest
         Loop
         Return String.Join(" ", Figli.Select(Function(C) C.Name).OrderBy(Function(N) N))
     End Function
-
-    ''' <summary>Il quadro aperto nella cella dei trattamenti (FrmDati quando non ce n'è).</summary>
-    Private Shared Function Quadro() As Control
-        Return Programma.Forms.MdiInizio.TlpTrasformazioni.GetControlFromPosition(0, 0)
-    End Function
-#End Region
-
-#Region "Bilanci indipendenti"
-    Private Shared Function Pressione() As Double
-        Return PressioneAtmosfericaCorrente * If(PressioneAtmosfericaCorrente < 200, 1000, 1)
-    End Function
-
-    ''' <summary>Titolo [kg/kg] da t [°C] e UR [%], pressione di saturazione di Magnus.</summary>
-    Private Shared Function Xdi(ByVal T As Double, ByVal UR As Double) As Double
-        Dim Pv = UR / 100 * 610.94 * Math.Exp(17.625 * T / (T + 243.04))
-        Return 0.622 * Pv / (Pressione() - Pv)
-    End Function
-
-    Private Shared Function Hdi(ByVal T As Double, ByVal X As Double) As Double
-        Return 1.006 * T + X * (2501 + 1.86 * T)
-    End Function
-
-    Private Shared Sub Vicino(ByVal Atteso As Double, ByVal Trovato As Double, ByVal Tolleranza As Double, Optional ByVal Cosa As String = "")
-        Assert.True(Math.Abs(Atteso - Trovato) <= Tolleranza, Cosa & ": atteso " & Atteso & ", trovato " & Trovato)
-    End Sub
 #End Region
 
     ''' <summary>
@@ -147,7 +94,7 @@ Public Class RettaEsercizioTest
         Try
             M.MnuRettaCarichiEsercizio.PerformClick() : Attendi()
             Dim F = Programma.Forms.FrmRettaEsercizio
-            Dim H1 = Hdi(26, Xdi(26, 50))
+            Dim H1 = Entalpia(26, Xdi(26, 50))
             For Each Modo In {3, 5, 8}
                 Scegli(F, Modo)
                 Punto(F, 1, "26", "50")
@@ -158,7 +105,7 @@ Public Class RettaEsercizioTest
                 If Modo = 3 Then Vicino(16, P2.T, 0.01, "T2")
                 If Modo = 5 Then Vicino(Xdi(P2.T, 80), P2.x, 0.0001, "x2")
                 If Modo = 8 Then Vicino(1, Q, 0.0001, "m")
-                Vicino(13, Q * (H1 - Hdi(P2.T, P2.x)), 0.15, Modo & " Pt")
+                Vicino(13, Q * (H1 - Entalpia(P2.T, P2.x)), 0.15, Modo & " Pt")
                 Vicino(10, Q * (1.006 + 1.86 * P2.x) * (26 - P2.T), 0.1, Modo & " Ps")
                 Vicino(10 / 13, C.C_Dati_Potenze.FatTer, 0.005, Modo & " Ps/Pt")
             Next
@@ -186,7 +133,7 @@ Public Class RettaEsercizioTest
             Digita(F, "TxtPotenzaTotale", "-12")
             Dim C = F.C_RettaEsercizio
             Assert.True(C.CalcoloEffettuato, M.EtiMessaggio.Text)
-            Dim X2 = Xdi(32, 25), Q = -12 / (Hdi(21, Xdi(21, 45)) - Hdi(32, X2)), Ps = Q * (1.006 + 1.86 * X2) * (21 - 32)
+            Dim X2 = Xdi(32, 25), Q = -12 / (Entalpia(21, Xdi(21, 45)) - Entalpia(32, X2)), Ps = Q * (1.006 + 1.86 * X2) * (21 - 32)
             Vicino(Q, C.Punto2.Portata.Massica_Unitaria, Q / 100, "m")
             Vicino(Ps, C.C_Dati_Potenze.PotSens, 0.1, "Ps")
             Vicino(Ps / -12, C.C_Dati_Potenze.FatTer, 0.01, "Ps/Pt")

@@ -13,13 +13,7 @@ Public Class RiaperturaTest
     Private Errori As New List(Of String)
 
     Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
-        For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name.Contains("MessageBox")).ToList
-            Dim Tasti = F.Controls.OfType(Of Button).ToList
-            If Tasti.Count = 1 Then Errori.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F))
-            Dim Tasto = Tasti.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Risposta)
-            If Tasto Is Nothing Then Tasto = Tasti.Last
-            Tasto.PerformClick()
-        Next
+        Risponde(Risposta, Errori)
     End Sub
 
     Private Function Apre(Of T As Form)(Voce As ToolStripMenuItem) As T
@@ -33,8 +27,7 @@ Public Class RiaperturaTest
     Private Shared Function Riapre(Of T As Form)(Codice As String) As T
         Dim L = Programma.Forms.FrmDati.LstTrattamenti
         L.SelectedIndex = Enumerable.Range(0, L.Items.Count).First(Function(I) L.Items(I)("CodiceTrasformazione") = Codice)
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(L, {EventArgs.Empty})
-        Application.DoEvents()
+        Mouse(L, "OnDoubleClick", EventArgs.Empty)
         Return Application.OpenForms.OfType(Of T).Single(Function(x) x.Visible)
     End Function
 
@@ -43,46 +36,11 @@ Public Class RiaperturaTest
         If Not F.IsDisposed AndAlso F.Visible Then Clic(F, "CmdChiudi")
     End Sub
 
-    Private Shared Sub Clic(F As Control, Nome As String)
-        CType(F.Controls.Find(Nome, True)(0), Button).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    ' Come l'utente che scrive: il quadro legge solo la casella che ha il fuoco.
-    Private Shared Sub Scrive(F As Control, Nome As String, Testo As String)
-        Dim C = F.Controls.Find(Nome, True)(0)
-        C.Focus()
-        C.Text = Testo
-    End Sub
-
-    Private Shared Sub Sceglie(Cmb As ComboBox, Voce As String)
-        Cmb.Focus()
-        Cmb.SelectedIndex = Cmb.FindStringExact(Voce)
-    End Sub
-
-    Private Shared Function Classe(Of T)(F As Form, Nome As String) As T
-        Return CType(F.GetType.GetField(Nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F), T)
-    End Function
-
     ' Le righe della trasformazione e dei suoi punti, tutte le colonne.
     Private Shared Function Righe(Codice As String) As String
         Dim Filtro = "CodiceTrasformazione = '" & Codice & "'"
         Return String.Join(vbLf, DsCalcoli.TrasformazioneCor.Select(Filtro).Concat(DsCalcoli.PuntiTrattamentoCor.Select(Filtro)).Select(Function(R) String.Join("|", R.ItemArray)))
     End Function
-
-    ' Psicrometria indipendente dal programma (Magnus, 101325 Pa): x [kg/kg], h [kJ/kg].
-    Private Shared Function Titolo(t As Double, UR As Double) As Double
-        Dim pv = UR / 100 * 610.94 * Math.Exp(17.625 * t / (t + 243.04))
-        Return 0.622 * pv / (101325 - pv)
-    End Function
-
-    Private Shared Function Entalpia(t As Double, x As Double) As Double
-        Return 1.006 * t + x * (2501 + 1.86 * t)
-    End Function
-
-    Private Shared Sub Vicino(Atteso As Double, Valore As Double, Tolleranza As Double)
-        Assert.InRange(Valore, Atteso - Tolleranza, Atteso + Tolleranza)
-    End Sub
 
     ''' <summary>
     ''' FrmMiscela aperto dal menu mostra le caselle della modalità che la lista mostra (Punto 2,

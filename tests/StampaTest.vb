@@ -124,7 +124,7 @@ Public Class StampaTest
                          F.Controls.OfType(Of ComboBox).First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown AndAlso C.Text = "").Text = File
                          F.Controls.OfType(Of Button).First(Function(B) B.Text = "Save").PerformClick()
                      End Sub)
-        CType(Programma.Forms.MdiInizio.Controls.Find("CmdSalvaImmagine", True)(0), Button).PerformClick()
+        Premi(Programma.Forms.MdiInizio, "CmdSalvaImmagine")
 
         Assert.True(IO.File.Exists(File), "immagine non salvata")
         Dim Grafico = Programma.Forms.FrmGrafico.Grafico
@@ -213,9 +213,5 @@ Friend Module Modali
                 End If
             End Sub
         Orologio.Start()
-    End Sub
-
-    Friend Sub Premi(ByVal Finestra As Control, ByVal Nome As String)
-        CType(Finestra.Controls.Find(Nome, True)(0), Button).PerformClick()
     End Sub
 End Module

@@ -14,13 +14,7 @@ Public Class TrasformazioniATest
     Private Errori As New List(Of String)
 
     Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
-        For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name.Contains("MessageBox")).ToList
-            Dim Tasti = F.Controls.OfType(Of Button).ToList
-            If Tasti.Count = 1 Then Errori.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F))
-            Dim Tasto = Tasti.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Risposta)
-            If Tasto Is Nothing Then Tasto = Tasti.Last
-            Tasto.PerformClick()
-        Next
+        Risponde(Risposta, Errori)
     End Sub
 
     Private Function Apre(Of T As Form)(Voce As ToolStripMenuItem) As T
@@ -50,66 +44,6 @@ Public Class TrasformazioniATest
         Clic(F, "CmdChiudi")
         Risposta = "Yes"
         Risponditore.Stop()
-    End Sub
-
-    Private Shared Sub Clic(F As Control, Nome As String)
-        CType(F.Controls.Find(Nome, True)(0), Button).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    ' Come l'utente che scrive: il quadro legge solo la casella che ha il fuoco.
-    Private Shared Sub Scrive(F As Control, Nome As String, Testo As String)
-        Dim C = F.Controls.Find(Nome, True)(0)
-        C.Focus()
-        C.Text = Testo
-    End Sub
-
-    Private Shared Sub Sceglie(Cmb As ComboBox, Voce As String)
-        Cmb.Focus()
-        Cmb.SelectedIndex = Cmb.FindStringExact(Voce)
-    End Sub
-
-    ' La classe di calcolo del quadro aperto.
-    Private Shared Function Classe(Of T)(F As Form, Nome As String) As T
-        Return CType(F.GetType.GetField(Nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F), T)
-    End Function
-
-    ' Esegue Azione sulla finestra modale T appena è visibile (il ciclo di ShowDialog fa girare il timer).
-    Private Shared Sub Modale(Of T As Form)(Apri As Action, Azione As Action(Of T))
-        Dim Fatto = False
-        Dim Orologio As New Timer With {.Interval = 150}
-        AddHandler Orologio.Tick, Sub()
-                                      Dim F = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                      If Fatto OrElse F Is Nothing Then Return
-                                      Fatto = True
-                                      Orologio.Stop()
-                                      ' La finestra si attiva (Activated) prima che l'utente la usi.
-                                      F.Activate()
-                                      For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-                                      Try
-                                          Azione(F)
-                                      Finally
-                                          If F.Visible Then F.Close()
-                                      End Try
-                                  End Sub
-        Orologio.Start()
-        Apri()
-        Orologio.Stop()
-        Assert.True(Fatto, GetType(T).Name & " non aperta")
-    End Sub
-
-    ' Psicrometria indipendente dal programma (Magnus, 101325 Pa): x [kg/kg], h [kJ/kg].
-    Private Shared Function Titolo(t As Double, UR As Double) As Double
-        Dim pv = UR / 100 * 610.94 * Math.Exp(17.625 * t / (t + 243.04))
-        Return 0.622 * pv / (101325 - pv)
-    End Function
-
-    Private Shared Function Entalpia(t As Double, x As Double) As Double
-        Return 1.006 * t + x * (2501 + 1.86 * t)
-    End Function
-
-    Private Shared Sub Vicino(Atteso As Double, Valore As Double, Tolleranza As Double)
-        Assert.InRange(Valore, Atteso - Tolleranza, Atteso + Tolleranza)
     End Sub
 
     ''' <summary>
@@ -243,9 +177,7 @@ Public Class TrasformazioniATest
         Errori.Clear()
         Risponditore.Start()
         Dim M = Programma.Forms.MdiInizio
-        DsProgettoCor.Clear()
-        CAV_ProgettoCor = New ClsProgetto("")
-        CAV_ProgettoCor.ZonaCor.TabTrasformazione_Multipla = DsProgettoCor.TabTrasformazione_Multipla
+        ProgettoNuovo()
         CAV_ProgettoCor.MemorizzaProgettoCorrente()
         Dim Z As New ClsZona(CAV_ProgettoCor.CodiceProgetto, "NUOVA")
         Z.MemorizzaZonaCorrente()

@@ -68,34 +68,6 @@ Public Class TrasformazioniBTest
         Orologio.Stop()
     End Sub
 
-    Private Shared Sub Attendi(Optional ByVal N As Integer = 10)
-        For I = 1 To N : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-    End Sub
-
-    Private Shared Function Ctl(ByVal F As Control, ByVal Nome As String) As Control
-        Return F.Controls.Find(Nome, True)(0)
-    End Function
-
-    Private Shared Sub Clicca(ByVal F As Control, ByVal Nome As String)
-        CType(Ctl(F, Nome), Button).PerformClick()
-        Attendi()
-    End Sub
-
-    ''' <summary>La casella prende il fuoco e poi il testo, come quando si scrive.</summary>
-    Private Shared Sub Digita(ByVal F As Control, ByVal Nome As String, ByVal Testo As String)
-        Dim C = Ctl(F, Nome)
-        C.Focus() : Attendi(2)
-        C.Text = Testo : Attendi(2)
-    End Sub
-
-    ''' <summary>Sceglie i dati d'ingresso nella lista, come l'utente (passando da un'altra voce).</summary>
-    Private Shared Sub Scegli(ByVal F As Control, ByVal Indice As Integer)
-        Dim Cmb = CType(Ctl(F, "CmbDatiIngresso"), ComboBox)
-        Cmb.Focus() : Attendi(2)
-        Cmb.SelectedIndex = If(Indice = 0, 1, 0) : Attendi(2)
-        Cmb.SelectedIndex = Indice : Attendi(2)
-    End Sub
-
     ''' <summary>Al prossimo Calcolo Valori: scrive t e UR, Scegli, chiude.</summary>
     Private Shared Sub Punto(ByVal T As String, ByVal UR As String)
         Azioni.Enqueue(Sub(D)
@@ -104,10 +76,6 @@ Public Class TrasformazioniBTest
                            D.Close()
                        End Sub)
     End Sub
-
-    Private Shared Function Campo(ByVal O As Object, ByVal Nome As String) As Object
-        Return O.GetType().GetField(Nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(O)
-    End Function
 
     Private Shared Sub Evento(ByVal C As Control, ByVal Nome As String, ByVal A As EventArgs)
         GetType(Control).GetMethod(Nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, New Object() {A})
@@ -121,31 +89,6 @@ Public Class TrasformazioniBTest
     Private Shared Function PuntiDi(ByVal Codice As String) As Integer
         Return DsCalcoli.PuntiTrattamentoCor.Select("CodiceTrasformazione = '" & Codice & "'").Length
     End Function
-
-    ''' <summary>Il quadro aperto nella cella dei trattamenti (FrmDati quando non ce n'è).</summary>
-    Private Shared Function Quadro() As Control
-        Return Programma.Forms.MdiInizio.TlpTrasformazioni.GetControlFromPosition(0, 0)
-    End Function
-#End Region
-
-#Region "Bilanci indipendenti"
-    Private Shared Function Pressione() As Double
-        Return PressioneAtmosfericaCorrente * If(PressioneAtmosfericaCorrente < 200, 1000, 1)
-    End Function
-
-    ''' <summary>Titolo [kg/kg] da t [°C] e UR [%], pressione di saturazione di Magnus.</summary>
-    Private Shared Function Xdi(ByVal T As Double, ByVal UR As Double) As Double
-        Dim Pv = UR / 100 * 610.94 * Math.Exp(17.625 * T / (T + 243.04))
-        Return 0.622 * Pv / (Pressione() - Pv)
-    End Function
-
-    Private Shared Function Hdi(ByVal T As Double, ByVal X As Double) As Double
-        Return 1.006 * T + X * (2501 + 1.86 * T)
-    End Function
-
-    Private Shared Sub Vicino(ByVal Atteso As Double, ByVal Trovato As Double, ByVal Tolleranza As Double, Optional ByVal Cosa As String = "")
-        Assert.True(Math.Abs(Atteso - Trovato) <= Tolleranza, Cosa & ": atteso " & Atteso & ", trovato " & Trovato)
-    End Sub
 #End Region
 
     ''' <summary>
@@ -218,7 +161,7 @@ Public Class TrasformazioniBTest
                 Dim X1 = Xdi(20, 40), R = C.C_PortataVapore.Massica_Unitaria / C.Punto1.Portata.Massica_Unitaria
                 Vicino(0.005, R, 0.000001, "mv/ma")
                 Vicino(X1 + R, C.Punto2.x, 0.0001, "x2")
-                Vicino(Hdi(20, X1) + 2683 * R, C.Punto2.h, 0.3, "h2")
+                Vicino(Entalpia(20, X1) + 2683 * R, C.Punto2.h, 0.3, "h2")
                 Assert.NotEqual("", CType(Ctl(F, "EtiTitolo2"), Label).Text)
 
                 Clicca(F, "CmdSalva")
@@ -253,7 +196,7 @@ Public Class TrasformazioniBTest
                 Digita(F, "TxtTemperatura2", "16") : Digita(F, "TxtUR2", "80") : Digita(F, "TxtPortata2", "1")
                 Dim C As ClsRettaAmbiente = Campo(F, "C_RettaAmbiente")
                 Dim X1 = Xdi(26, 50), X2 = Xdi(16, 80)
-                Dim Pt = Hdi(26, X1) - Hdi(16, X2), Ps = 10 * (1.006 + 1.86 * X2)
+                Dim Pt = Entalpia(26, X1) - Entalpia(16, X2), Ps = 10 * (1.006 + 1.86 * X2)
                 Vicino(Pt, CDbl(CType(Ctl(F, "EtiPotenzaTotale"), Label).Text), 0.1, "Pt")
                 Vicino(Ps, CDbl(CType(Ctl(F, "EtiPotenzaSensibile"), Label).Text), 0.1, "Ps")
                 Vicino(Pt - Ps, CDbl(CType(Ctl(F, "EtiPotenzaLatente"), Label).Text), 0.15, "Pl")
@@ -293,7 +236,7 @@ Public Class TrasformazioniBTest
                 Dim C = F.C_RettaEsercizio
                 Assert.True(C.CalcoloEffettuato, M.EtiMessaggio.Text)
                 Dim X1 = Xdi(26, 50), X2 = Xdi(16, 80)
-                Vicino(Hdi(26, X1) - Hdi(16, X2), CDbl(CType(Ctl(F, "EtiPotenzaTotale"), Label).Text), 0.1, "Pt")
+                Vicino(Entalpia(26, X1) - Entalpia(16, X2), CDbl(CType(Ctl(F, "EtiPotenzaTotale"), Label).Text), 0.1, "Pt")
                 Vicino(10 * (1.006 + 1.86 * X2), CDbl(CType(Ctl(F, "EtiPotenzaSensibile"), Label).Text), 0.1, "Ps")
 
                 Clicca(F, "CmdSalva")
@@ -329,7 +272,7 @@ Public Class TrasformazioniBTest
                 Digita(F, "TxtPotenzaSensibile", "10") : Digita(F, "TxtPotenzaLatente", "3")
                 Digita(F, "TxtTemperaturaIm", "16") : Digita(F, "TxtPortataRicambioAria", "500")
                 Dim Atteso = Function()
-                                 Dim Hi = Hdi(26, Xdi(26, 50))
+                                 Dim Hi = Entalpia(26, Xdi(26, 50))
                                  Dim Xs = (Hi - 1.006 * 16 - 1.3 * 10 * 1.006) / (2501 + 1.86 * 16 + 1.3 * 10 * 1.86)
                                  Return 3600 * 10 / (10 * (1.006 + 1.86 * Xs))
                              End Function

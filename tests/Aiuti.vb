@@ -115,6 +115,28 @@ Friend Module Aiuti
         CAV_ProgettoCor.ZonaCor.TabTrasformazione_Multipla = DsProgettoCor.TabTrasformazione_Multipla
     End Sub
 
+    ' Progetto nuovo con una zona e un ambiente (26 °C, 50 %, 10 + 2 kW) memorizzati, e i punti interno
+    ' (26 °C, 50 %) ed esterno (32 °C, 60 %) scritti in Punti Ambienti: i dati che Trattamenti - UTA chiede.
+    Friend Sub ZonaConAmbiente()
+        Dim M = Programma.Forms.MdiInizio
+        ProgettoNuovo()
+        CAV_ProgettoCor.MemorizzaProgettoCorrente()
+        Dim Z As New ClsZona(CAV_ProgettoCor.CodiceProgetto, "NUOVA")
+        Z.MemorizzaZonaCorrente()
+        CAV_ProgettoCor.CodiceZonaCorrente = Z.CodiceZona
+        CAV_ProgettoCor.ZonaCor = Z
+        Dim A As New ClsAmbiente(CAV_ProgettoCor.CodiceProgetto, Z.CodiceZona, "NUOVO")
+        A.TemperaturaPi = 26 : A.UmiditaRelativaPi = 50
+        A.PotenzaSensibileP = 10 : A.PotenzaLatenteP(True) = 2
+        A.SalvaAmbiente()
+        Modale(Of FrmPuntiAmbienti)(Sub() M.MnuPuntiAmbienti.PerformClick(),
+                                    Sub(D)
+                                        Scrive(D, "TxtT_Bs_Int", "26") : Scrive(D, "Txt_UR100_Int", "50")
+                                        Scrive(D, "TxtT_Bs_Est", "32") : Scrive(D, "Txt_UR100_Est", "60")
+                                        Clic(D, "CmdSalva")
+                                    End Sub)
+    End Sub
+
     ' Esegue Azione sulla finestra modale T appena è visibile (il ciclo di ShowDialog fa girare il timer).
     Friend Sub Modale(Of T As Form)(Apri As Action, Azione As Action(Of T))
         Dim Fatto = False

@@ -65,22 +65,7 @@ Public Class TitoloCostanteTest
         Errori.Clear()
         Risponditore.Start()
         Dim M = Programma.Forms.MdiInizio
-        ProgettoNuovo()
-        CAV_ProgettoCor.MemorizzaProgettoCorrente()
-        Dim Z As New ClsZona(CAV_ProgettoCor.CodiceProgetto, "NUOVA")
-        Z.MemorizzaZonaCorrente()
-        CAV_ProgettoCor.CodiceZonaCorrente = Z.CodiceZona
-        CAV_ProgettoCor.ZonaCor = Z
-        Dim A As New ClsAmbiente(CAV_ProgettoCor.CodiceProgetto, Z.CodiceZona, "NUOVO")
-        A.TemperaturaPi = 26 : A.UmiditaRelativaPi = 50
-        A.PotenzaSensibileP = 10 : A.PotenzaLatenteP(True) = 2
-        A.SalvaAmbiente()
-        Modale(Of FrmPuntiAmbienti)(Sub() M.MnuPuntiAmbienti.PerformClick(),
-                                    Sub(D)
-                                        Scrive(D, "TxtT_Bs_Int", "26") : Scrive(D, "Txt_UR100_Int", "50")
-                                        Scrive(D, "TxtT_Bs_Est", "32") : Scrive(D, "Txt_UR100_Est", "60")
-                                        Clic(D, "CmdSalva")
-                                    End Sub)
+        ZonaConAmbiente()
         Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
         Try
             Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() M.mnuTrattamenti_UTA.PerformClick(),

@@ -177,23 +177,7 @@ Public Class TrasformazioniATest
         Errori.Clear()
         Risponditore.Start()
         Dim M = Programma.Forms.MdiInizio
-        ProgettoNuovo()
-        CAV_ProgettoCor.MemorizzaProgettoCorrente()
-        Dim Z As New ClsZona(CAV_ProgettoCor.CodiceProgetto, "NUOVA")
-        Z.MemorizzaZonaCorrente()
-        CAV_ProgettoCor.CodiceZonaCorrente = Z.CodiceZona
-        CAV_ProgettoCor.ZonaCor = Z
-        Dim A As New ClsAmbiente(CAV_ProgettoCor.CodiceProgetto, Z.CodiceZona, "NUOVO")
-        A.TemperaturaPi = 26 : A.UmiditaRelativaPi = 50
-        A.PotenzaSensibileP = 10 : A.PotenzaLatenteP(True) = 2
-        A.SalvaAmbiente()
-
-        Modale(Of FrmPuntiAmbienti)(Sub() M.MnuPuntiAmbienti.PerformClick(),
-                                    Sub(D)
-                                        Scrive(D, "TxtT_Bs_Int", "26") : Scrive(D, "Txt_UR100_Int", "50")
-                                        Scrive(D, "TxtT_Bs_Est", "32") : Scrive(D, "Txt_UR100_Est", "60")
-                                        Clic(D, "CmdSalva")
-                                    End Sub)
+        ZonaConAmbiente()
         For Each Punto In {("PINT", 26, 50), ("PEST", 32, 60)}
             Dim Riga = DsCalcoli.PuntiTrattamentoCor.Rows.Find(Punto.Item1)
             Vicino(Punto.Item2, CDbl(Riga("T_bs")), 0.01)

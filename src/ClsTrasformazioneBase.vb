@@ -1360,7 +1360,7 @@ Public Class ClsTrasformazioneBase
       Riga("FatByPass") = System.DBNull.Value
 
       Try
-         Riga("Ck_TrasformazioneCollegata") = Collegata
+         ' La riga tiene il suo Ck_TrasformazioneCollegata: letta, Collegata è True per ogni punto bloccato e riaprire cambierebbe la riga.
          Riga("CodiceUnitaMisura") = _CodiceUM_Portata
 
          If _PotLat > ValoreErrato Then

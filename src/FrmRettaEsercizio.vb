@@ -895,7 +895,9 @@ L0:
             CkPotenzaTotale.Checked = C_RettaEsercizio.PotenzaTotaleP(False) > ValErrato
             CkPotenzaSensibile.Checked = C_RettaEsercizio.PotenzaSensibileP(False) > ValErrato
             CkFattoreDiCarico.Checked = C_RettaEsercizio.FattorediCaricoP(False) > ValErrato
-            Dim Q2 = CkPortata2.Checked, T2 = C_RettaEsercizio.TemperaturaP2(True) > ValErrato, U2 = C_RettaEsercizio.UmiditaRelativaP2(False) > ValErrato,
+            ' Il punto 2 collegato (nell'UTA al punto d'immissione) dà il punto e, senza potenza totale, la portata.
+            Dim B2 = C_RettaEsercizio.Punto2.Bloccato(True)
+            Dim Q2 = CkPortata2.Checked Or (B2 And Not CkPotenzaTotale.Checked), T2 = B2 Or C_RettaEsercizio.TemperaturaP2(True) > ValErrato, U2 = B2 Or C_RettaEsercizio.UmiditaRelativaP2(False) > ValErrato,
                 X2 = C_RettaEsercizio.TitoloP2(False) > ValErrato, PL = CkPotenzaLatente.Checked
             Dim Modo As String = If(Q2, If(T2 And U2, "CkP2_PrA", If(T2, "CkT2_PrA_PtT", If(X2, "CkX2_PrA_PtT", If(PL, "CkPrA_PS_TL", "CkP1_PA")))),
                 If(T2 And U2, "CkP2_Pt", If(T2, "CkT2_PtL_PtS", If(U2, "CkU2_PtL_PtS", "CkX2_PtL_PtS"))))

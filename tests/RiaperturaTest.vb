@@ -164,4 +164,48 @@ Public Class RiaperturaTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Trattamenti - UTA (batteria a 13 °C, post-riscaldamento, immissione a 16 °C): la retta d'esercizio riaperta dalla lista mostra i suoi
+    ''' punti, collegati a quelli dell'impianto con la loro portata (Punto P2, Portata Aria), e i carichi;
+    ''' le righe restano quelle di prima.
+    ''' </summary>
+    <Fact>
+    Public Sub RettaEsercizioUTARiapertaDallaLista()
+        AvviaProgramma()
+        Risponditore.Start()
+        ZonaConAmbiente()
+        Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
+        Dim F As FrmRettaEsercizio = Nothing
+        Try
+            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
+                Sub(D)
+                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
+                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
+                                               Sub(B)
+                                                   Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", "13")
+                                                   Clic(B, "CmdOK")
+                                               End Sub)
+                    D.OpzRiscaldamento_TitoloCostante.PerformClick()
+                    Clic(D, "CmdAggiunge")
+                    Scrive(D, "TxtTemperaturaIm", "16")
+                    Clic(D, "CmdChiudi")
+                End Sub)
+            Dim Riga = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'REES'").Single
+            Dim Prima = Righe(Riga("CodiceTrasformazione"))
+
+            F = Riapre(Of FrmRettaEsercizio)(Riga("CodiceTrasformazione"))
+            Assert.Equal("Punto P2, Portata Aria", F.CmbDatiIngresso.Text)
+            Vicino(16, Valore(F.EtiTemperatura2), 0.01)
+            Vicino(Riga("PotTot"), Valore(F.EtiPotenzaTotale), 0.01)
+            Chiude(F)
+            Assert.Equal(Prima, Righe(Riga("CodiceTrasformazione")))
+            Assert.Empty(Errori)
+        Finally
+            If F IsNot Nothing Then Chiude(F)
+            Risponditore.Stop()
+            CancellaTrasformazioneLavororCor(Lavoro)
+            CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
+        End Try
+    End Sub
+
 End Class

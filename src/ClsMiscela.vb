@@ -722,6 +722,10 @@ Public Class ClsMiscela
         If rowVAR Is Nothing Then Return False
         'Preleva delle variabili  comuni alla classe
         LeggeDatiTasformazioneBase(rowVAR)
+        'Le portate date stanno nelle righe: dei punti bloccati (il collegato dà T e UR) e della miscela (Q3 dell'UTA)
+        If Punto1.Bloccato Then PortataP1(False) = Punto1.PortataP
+        If Punto2.Bloccato Then PortataP2(False) = Punto2.PortataP
+        If Not IsDBNull(rowVAR("Portata")) Then PortataP3(False) = rowVAR("Portata")
         '
         'NUOVE PROPRIETA' VARIABILI PER MISCELA ARIA
         _Ck_PortateInPercentuale = CBool(rowVAR("Ck_PortateInPercentuale")) ' As Boolean

@@ -162,7 +162,7 @@ Public Class ClsPortateAria_Trasformazioni
     ''' </summary>
     Friend Function AggiornaPortata(ByVal _Punto As ClsPuntoDiagramma, ByVal _Tipo As String) As Boolean
         Dim _CodicePunto As String = _Punto.CodicePunto
-        Dim _Bloccato As String = _Punto.Bloccato(True)
+        Dim _Bloccato As Boolean = _Punto.Bloccato(True)
         Dim _PortataInt As Integer = CInt(_Punto.Portata.Massica_Unitaria)
         If _Tipo = "TOT" Then
             ' The first point claims a free total slot and its flow is copied in.

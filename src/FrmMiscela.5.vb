@@ -277,6 +277,8 @@ Partial Public Class FrmMiscela
                 CkPortata1.Checked = False
                 CkPortata2.Checked = False
         End Select
+        'Portata miscela presa dalla portata totale collegata (CaricaDatiIniziali): non è un dato
+        If Not CkPortataM.Enabled Then CkPortataM.Checked = False
 
     End Sub
 

@@ -93,6 +93,49 @@ Public Class RiaperturaTest
     End Sub
 
     ''' <summary>
+    ''' La miscela di Trattamenti - UTA (punti collegati a INT ed EST, portata esterna data, totale dell'UTA)
+    ''' riaperta dalla lista mostra la portata esterna e il punto miscela, senza errori; le righe restano.
+    ''' </summary>
+    <Fact>
+    Public Sub MiscelaUTARiapertaDallaLista()
+        AvviaProgramma()
+        Risponditore.Start()
+        ZonaConAmbiente()
+        Dim Lavoro = CAV_ProgettoCor.CodiceProgetto, Zona = CAV_ProgettoCor.CodiceZonaCorrente
+        ' Aria esterna 0.2 kg/s nell'ambiente: l'UTA miscela.
+        Dim A As New ClsAmbiente(Lavoro, Zona, DsProgettoCor.Ambienti.Select("CodiceZona = '" & Zona & "'").Single()("CodiceAmbiente"))
+        A.PortataRicambioAriaP(True) = 0.2 : A.SalvaAmbiente()
+        Dim F As FrmMiscela = Nothing
+        Try
+            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
+                Sub(D)
+                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
+                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"), Sub(B) Clic(B, "CmdOK"))
+                    D.OpzRiscaldamento_TitoloCostante.PerformClick()
+                    Clic(D, "CmdAggiunge")
+                    Scrive(D, "TxtTemperaturaIm", "16")
+                    Clic(D, "CmdChiudi")
+                End Sub)
+            Dim Codice As String = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'MISC'").Single()("CodiceTrasformazione")
+            Dim Prima = Righe(Codice), P = Function(Col As String) DsCalcoli.PuntiTrattamentoCor.Rows.Find(DsCalcoli.TrasformazioneCor.Rows.Find(Codice)(Col))
+
+            F = Riapre(Of FrmMiscela)(Codice)
+            Assert.Equal("Punto 2, Portata 2, Portata Miscela", F.CmbDatiIngresso.Text)
+            Vicino(P("CodicePuntoFin")("Portata"), Valore(F.TxtPortata2), 0.0001)
+            Vicino(P("CodicePunto3")("t_bs"), Valore(F.EtiTemperaturaM), 0.01)
+            Assert.True(F.EtiPortataM.Visible) : Vicino(P("CodicePunto3")("Q_m"), Valore(F.EtiPortataM), 0.01)
+            Chiude(F)
+            Assert.Equal(Prima, Righe(Codice))
+            Assert.Empty(Errori)
+        Finally
+            If F IsNot Nothing Then Chiude(F)
+            Risponditore.Stop()
+            CancellaTrasformazioneLavororCor(Lavoro)
+            CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Riscaldamento Titolo Costante, Potenza, Portata: 25 kW su 4500 kg/h a 12 °C, 70 % danno h2 = h1 +
     ''' 25 / 1.25. Riaperto torna con la modalità, il verso, l'unità e le righe salvate; dopo, il menu
     ''' Raffreddamento Titolo Costante apre una trasformazione nuova.

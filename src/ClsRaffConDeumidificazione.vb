@@ -691,6 +691,11 @@ Public Class ClsRaffConDeumidificazione
 
             Dim _CodLavoro As String = _TrovatoDatiTrasf("CodiceLavoro")
             LeggeDatiTasformazioneBase(_TrovatoDatiTrasf)
+            ' Portata d'aria e potenza totale calcolate sono nella riga, la batteria nel punto TS: come alla fine del calcolo, che senza i dati della batteria non si rifà.
+            If Not _TrovatoDatiTrasf.IsNull("Q_m") Then Punto2.Portata.Valore_Massico(True) = _TrovatoDatiTrasf("Q_m") : Punto2.AggiungePortata(Punto2(True))
+            If Not _TrovatoDatiTrasf.IsNull("Q_m") And Punto1.Portata(True) = ValoreErrato Then Punto1.Portata.Valore_Massico(True) = _TrovatoDatiTrasf("Q_m") : Punto1.AggiungePortata(Punto1(True))
+            If Not _TrovatoDatiTrasf.IsNull("PotTot") Then PotTot = _TrovatoDatiTrasf("PotTot")
+            If Punto3.Etichetta(True) = "TS" Then TempBatt = Punto3.T
 
         Catch
 

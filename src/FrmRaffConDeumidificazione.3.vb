@@ -43,7 +43,8 @@ Partial Public Class FrmRaffConDeumidificazione
             Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
             AggiornaCaselleTesto(True)
 
-            Ricalcola()
+            ' Una trasformazione riletta mostra le righe salvate (LeggeTrasformazione).
+            If CodiceTrasDacaricare = "" Then Ricalcola()
             MsgBar("", 0)
 
         Catch ex As Exception
@@ -507,8 +508,9 @@ A:
 
             ' A hidden field is first marked in the object as having no valid value, then emptied.
             ' It cannot have focus, so the TextChanged caused by clearing it never writes back.
+            ' Senza ricalcolo: ricalcola chi ha cambiato voce o casella (una trasformazione riletta non perde così le sue righe).
             If sender.visible = False Then
-                AssegnaValoreErratoCasellaTesto_Punto(sender, C_RaffConDeumidificazione, True)
+                AssegnaValoreErratoCasellaTesto_Punto(sender, C_RaffConDeumidificazione, False)
                 sender.text = ""
             End If
         Catch ex As Exception

@@ -79,7 +79,7 @@ Partial Public Class FrmRaffConDeumidificazione
             End If
         End If
         AggiornaCaselleTesto(True)
-        Ricalcola()
+        If Not Rilettura Then Ricalcola()
     End Sub
 
     Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkPortata1.CheckedChanged, CkTemperatura2.CheckedChanged, CkUR2.CheckedChanged, CkTitolo2.CheckedChanged, CkPotenzaTotale.CheckedChanged, CkPotenzaTermicaBatteria.CheckedChanged, CkFattoreByPass.CheckedChanged, CkTemperaturaBat.CheckedChanged

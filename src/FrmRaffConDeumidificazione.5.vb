@@ -328,6 +328,9 @@ Partial Public Class FrmRaffConDeumidificazione
     End Sub
 
 
+    ' Vero mentre LeggeTrasformazione mostra il collegamento del punto 1 letto.
+    Private Rilettura As Boolean
+
     ''' <summary>
     ''' Returns False with a message when the read fails, and False without a message when the lock
     ''' state of point 1 cannot be read. Boxes, calculation and chart are refreshed only on success.
@@ -340,19 +343,32 @@ Partial Public Class FrmRaffConDeumidificazione
 
         Try
             Dim ValoreErrato As Single = C_RaffConDeumidificazione.ValoreErrato
-            CkBloccatoPunto1.Checked = C_RaffConDeumidificazione.Punto1.Bloccato(True)
-            ' La modalità mostrata è quella dei valori salvati (i dati della batteria non si salvano).
-            Dim Modo As String = If(C_RaffConDeumidificazione.TemperaturaP2(True) > ValoreErrato And C_RaffConDeumidificazione.UmiditaRelativaP2(False) > ValoreErrato, "CkP2_Por", "CkP1_PA")
-            MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
-            C_RaffConDeumidificazione.CK_Dati_Calcolo(False) = Modo
-            AggiornaVibilitaTesti(Modo)
+            ' La modalità mostrata è quella dei valori salvati (i dati della batteria non si salvano):
+            ' T2 o X2 dati, portata data, potenza totale data, punto TS dato dalla temperatura della batteria.
+            With C_RaffConDeumidificazione
+                Dim Portata As Boolean = .PortataP1(True) > ValoreErrato
+                Dim Modo As String = If(.TemperaturaP2(True) > ValoreErrato, If(.UmiditaRelativaP2(False) > ValoreErrato, "CkP2_Por", If(Portata, "CkT2_Po_Fb", "CkT2_PB_PT")),
+                    If(.TitoloP2(False) = ValoreErrato, "CkP1_PA", If(Not Portata, "CkX2_Tb_PT", If(.PotenzaTotaleP > ValoreErrato, "CkPo_PB_PT", If(.Punto3.Temperatura > ValoreErrato, "CkPo_Tb_Fb", "CkX2_Po_Fb")))))
+                MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
+                .CK_Dati_Calcolo(False) = Modo
+                AggiornaVibilitaTesti(Modo)
+                ' I dati della batteria della modalità vengono dai punti salvati.
+                If CkTemperaturaBat.Checked Then .TemperaturaBatteria = .Punto3.T
+                If CkFattoreByPass.Checked Then .FattoreByPass = .FattByPass_B
+                If CkPotenzaTermicaBatteria.Checked Then .PotenzaBatteriaP = Math.Round(.PotenzaTermicaBatteria_B, 2)
+                ' Potenza totale non data (UTA): si mostra quella calcolata.
+                If .PotenzaTotaleP = ValoreErrato Then CkPotenzaTotale.Checked = False
+                ' Un punto 1 collegato mostra le sue caselle (CkBloccato_CheckedChanged) senza ricalcolo.
+                Rilettura = True : CkBloccatoPunto1.Checked = .Punto1.Bloccato(True) : Rilettura = False
+            End With
         Catch ex As Exception
             Return False
         End Try
 
 
         AggiornaCaselleTesto()
-        Ricalcola()
+        ' Mostra i risultati salvati senza ricalcolo: senza i dati della batteria il calcolo svuoterebbe le righe.
+        AggiornaEtichetteFormCor()
         ' Redraws the chart so it shows the transformation just read.
         FrmGrafico.Grafico.Refresh()
         Return True

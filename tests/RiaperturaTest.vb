@@ -164,4 +164,38 @@ Public Class RiaperturaTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Raffreddamento con deumidificazione, Portata, Temper. Batteria, Fattore ByPass: 5400 kg/h a
+    ''' 28 °C, 60 % con la batteria a 9 °C e by-pass 12 % (x2 = 0.12 x1 + 0.88 xTS). Batteria e by-pass
+    ''' non si salvano: riaperta torna con la modalità, i dati presi dai punti salvati, T2 e le righe.
+    ''' </summary>
+    <Fact>
+    Public Sub RaffreddamentoBatteriaSalvatoRiapertoDallaLista()
+        Dim F = Apre(Of FrmRaffConDeumidificazione)(Programma.Forms.MdiInizio.MnuRaffreddaeDeumidifica)
+        Try
+            Sceglie(F.CmbDatiIngresso, "Portata, Temper. Batteria, Fattore ByPass")
+            Scrive(F, "TxtTemperatura1", "28") : Scrive(F, "TxtUR1", "60")
+            Sceglie(F.CmbUnitaMisura, "kg/h") : Scrive(F, "TxtPortata1", "5400")
+            Scrive(F, "TxtFattoreByPass", "12") : Scrive(F, "TxtTemperaturaBat", "9")
+            Dim C = Classe(Of ClsRaffConDeumidificazione)(F, "C_RaffConDeumidificazione")
+            Vicino(0.12 * Titolo(28, 60) + 0.88 * Titolo(9, 100), C.Punto2.x, 0.0001)
+            Dim T2 = F.EtiTemperatura2.Text
+            Clic(F, "CmdSalva")
+            Dim Codice = C.CodiceTrasformazione
+            Chiude(F)
+            Dim Prima = Righe(Codice)
+
+            F = Riapre(Of FrmRaffConDeumidificazione)(Codice)
+            Assert.Equal("Portata, Temper. Batteria, Fattore ByPass", F.CmbDatiIngresso.Text)
+            Assert.Equal({"5400", "9", "12"}, {F.TxtPortata1.Text, F.TxtTemperaturaBat.Text, F.TxtFattoreByPass.Text})
+            Assert.Equal(T2, F.EtiTemperatura2.Text)
+            Vicino(11.31, Classe(Of ClsRaffConDeumidificazione)(F, "C_RaffConDeumidificazione").Punto2.T, 0.01)
+            Assert.Equal(Prima, Righe(Codice))
+            Assert.Empty(Errori)
+        Finally
+            Chiude(F)
+            Risponditore.Stop()
+        End Try
+    End Sub
+
 End Class

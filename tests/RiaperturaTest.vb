@@ -251,4 +251,130 @@ Public Class RiaperturaTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Raffreddamento con deumidificazione, Portata, Temper. Batteria, Fattore ByPass: 5400 kg/h a
+    ''' 28 °C, 60 % con la batteria a 9 °C e by-pass 12 % (x2 = 0.12 x1 + 0.88 xTS). Batteria e by-pass
+    ''' non si salvano: riaperta torna con la modalità, i dati presi dai punti salvati, T2 e le righe.
+    ''' </summary>
+    <Fact>
+    Public Sub RaffreddamentoBatteriaSalvatoRiapertoDallaLista()
+        Dim F = Apre(Of FrmRaffConDeumidificazione)(Programma.Forms.MdiInizio.MnuRaffreddaeDeumidifica)
+        Try
+            Sceglie(F.CmbDatiIngresso, "Portata, Temper. Batteria, Fattore ByPass")
+            Scrive(F, "TxtTemperatura1", "28") : Scrive(F, "TxtUR1", "60")
+            Sceglie(F.CmbUnitaMisura, "kg/h") : Scrive(F, "TxtPortata1", "5400")
+            Scrive(F, "TxtFattoreByPass", "12") : Scrive(F, "TxtTemperaturaBat", "9")
+            Dim C = Classe(Of ClsRaffConDeumidificazione)(F, "C_RaffConDeumidificazione")
+            Vicino(0.12 * Titolo(28, 60) + 0.88 * Titolo(9, 100), C.Punto2.x, 0.0001)
+            Dim T2 = F.EtiTemperatura2.Text
+            Clic(F, "CmdSalva")
+            Dim Codice = C.CodiceTrasformazione
+            Chiude(F)
+            Dim Prima = Righe(Codice)
+
+            F = Riapre(Of FrmRaffConDeumidificazione)(Codice)
+            Assert.Equal("Portata, Temper. Batteria, Fattore ByPass", F.CmbDatiIngresso.Text)
+            Assert.Equal({"5400", "9", "12"}, {F.TxtPortata1.Text, F.TxtTemperaturaBat.Text, F.TxtFattoreByPass.Text})
+            Assert.Equal(T2, F.EtiTemperatura2.Text)
+            Vicino(11.31, Classe(Of ClsRaffConDeumidificazione)(F, "C_RaffConDeumidificazione").Punto2.T, 0.01)
+            Assert.Equal(Prima, Righe(Codice))
+            Assert.Empty(Errori)
+        Finally
+            Chiude(F)
+            Risponditore.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Trattamenti - UTA (batteria a 8 °C, Riscaldamento titolo costante fino all'immissione a 16 °C): il
+    ''' riscaldamento riaperto dalla lista si chiama Riscaldamento e mostra T2 e la potenza salvate; le righe
+    ''' restano quelle di prima.
+    ''' </summary>
+    <Fact>
+    Public Sub RiscaldamentoUTARiapertoDallaLista()
+        AvviaProgramma()
+        Risponditore.Start()
+        ZonaConAmbiente()
+        Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
+        Dim F As FrmRiscRaffTit_cost = Nothing
+        Try
+            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
+                Sub(D)
+                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
+                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
+                                               Sub(B)
+                                                   Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", "8")
+                                                   Clic(B, "CmdOK")
+                                               End Sub)
+                    D.OpzRiscaldamento_TitoloCostante.PerformClick()
+                    Clic(D, "CmdAggiunge")
+                    Digita(D.TxtTemperaturaIm, "16")
+                    Clic(D, "CmdChiudi")
+                End Sub)
+            Dim Riga = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'RITC'").Single
+            Dim Codice As String = Riga("CodiceTrasformazione"), Potenza As Double = Riga("PotTot"), Prima = Righe(Codice)
+
+            F = Riapre(Of FrmRiscRaffTit_cost)(Codice)
+            Assert.Contains("Riscaldamento", F.EtiTracciaBreve.Text)
+            Assert.True(F.CkRiscaldamento.Checked)
+            Vicino(16, Valore(F.EtiTemperatura2), 0.01)
+            Vicino(Potenza, Valore(F.EtiPotenzaTotale), 0.01)
+            Chiude(F)
+            Assert.Equal(Prima, Righe(Codice))
+            Assert.Empty(Errori)
+        Finally
+            If F IsNot Nothing Then Chiude(F)
+            Risponditore.Stop()
+            CancellaTrasformazioneLavororCor(Lavoro)
+            CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Trattamenti - UTA con aria esterna secca (40 °C, 15 %), saturazione adiabatica poi raffreddamento
+    ''' (batteria a 8 °C, dato sulla seconda riga):
+    ''' le due trasformazioni sono salvate e collegate (l'uscita della saturazione, a entalpia costante, è
+    ''' l'ingresso della batteria); la saturazione riaperta dalla lista lascia le righe come prima.
+    ''' </summary>
+    <Fact>
+    Public Sub SaturazionePoiRaffreddamentoUTASalvateRiaperte()
+        AvviaProgramma()
+        Risponditore.Start()
+        ZonaConAmbiente()
+        Modale(Of FrmPuntiAmbienti)(Sub() Programma.Forms.MdiInizio.MnuPuntiAmbienti.PerformClick(),
+                                    Sub(D)
+                                        Scrive(D, "TxtT_Bs_Est", "40") : Scrive(D, "Txt_UR100_Est", "15")
+                                        Clic(D, "CmdSalva")
+                                    End Sub)
+        Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
+        Try
+            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
+                Sub(D)
+                    D.OpzUmdifica_Saturazione_Adiabatica.PerformClick()
+                    Clic(D, "CmdAggiunge")
+                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
+                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
+                                               Sub(B)
+                                                   Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", "8")
+                                                   Clic(B, "CmdOK")
+                                               End Sub)
+                    Scrive(D, "TxtTemperaturaIm", "16")
+                    Clic(D, "CmdChiudi")
+                End Sub)
+            Dim Sa = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'UMSA'").Single
+            Dim Ra = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'RADE'").Single
+            Assert.Equal(Ra("CodicePuntoIn"), DsCalcoli.PuntiTrattamentoCor.Rows.Find(Sa("CodicePuntoFin"))("CodicePuntoCollegato"))
+            Vicino(0, Sa("D_h"), 0.01)
+            Assert.True(Sa("d_x") > 0 And Ra("d_x") < 0)
+            Dim Prima = Righe(Sa("CodiceTrasformazione"))
+            Chiude(Riapre(Of frmUmidificaSaturazioneAdiabatica)(Sa("CodiceTrasformazione")))
+            Assert.Equal(Prima, Righe(Sa("CodiceTrasformazione")))
+            Assert.Empty(Errori)
+        Finally
+            Risponditore.Stop()
+            CancellaTrasformazioneLavororCor(Lavoro)
+            CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
+        End Try
+    End Sub
+
 End Class

@@ -55,8 +55,9 @@ Public Class ClsRiscRaffTit_Cost
         Try
             _CodiceTrasf = Me.CodiceTrasformazione
 
-            ' A code outside 5 to 6 characters skips the cooling label and the blue line colour.
-            If CodiceTrasformazione.Length < 5 Or CodiceTrasformazione.Length > 6 Then Exit Sub
+            ' Only a new transformation takes the cooling label and the blue line colour; a saved one
+            ' keeps those of its row (LeggeDatiTasformazione).
+            If CodiceTrasformazione <> "NUOVA" Then Exit Sub
 
             TracciaBreve(True) = " Raffreddamento Titolo costante"
             Me.ColoreLinea(True) = Color.Blue.ToArgb
@@ -95,6 +96,10 @@ Public Class ClsRiscRaffTit_Cost
     Friend Overrides Function CalcolaTrasformazione() As Boolean
 
         Dim RetVal As Boolean = False
+
+        ' Il punto 2 collegato è quello della catena di Trattamenti - UTA, che calcola questa
+        ' trasformazione: il quadro mostra la riga salvata (LeggeDatiTasformazione) senza ricalcolarla.
+        If Punto2.Bloccato(True) Then Return True
 
         ' Errors are rebuilt on every run. Each failing check adds its message and returns False
         ' at once.
@@ -260,7 +265,9 @@ Public Class ClsRiscRaffTit_Cost
         LeggeDatiTasformazioneBase(dr)
         ' La portata è data al punto 1; il verso di Potenza, Portata è quello del salto di entalpia salvato.
         If Not dr.IsNull("Portata") Then PortataP1(False) = dr("Portata")
-        If Not dr.IsNull("D_h") Then _Riscaldamento = dr("D_h") > 0
+        If Not dr.IsNull("D_h") Then _Riscaldamento = dr("D_h") > 0 : Raffreddamento = Not _Riscaldamento
+        ' La potenza calcolata, mostrata anche senza ricalcolo.
+        If Not dr.IsNull("PotTot") Then PotTot = dr("PotTot")
         Try
             Call LeggeDatiPunto(Me.Punto3, "")
             If LeggeDatiPunto(Me.Punto2, "") = True Then

@@ -106,6 +106,8 @@ L0:
             Else
                 C_RiscRaffTit_Cost = New ClsRiscRaffTit_Cost("NUOVA", "NESSUNO_")
                 C_RiscRaffTit_Cost.CK_Dati_Calcolo(True) = Me.CmbDatiIngresso.SelectedItem("Codice").ToString
+                ' Una nuova ha il punto 1 libero, anche dopo una riaperta col punto 1 collegato.
+                Me.CkBloccatoPunto1.Checked = False
             End If
             CaricaDatiIniziali()
 
@@ -703,7 +705,6 @@ L0:
                 CkUR2.Checked = False
                 CkTemperatura2.Checked = True
                 CkPotenzaTotale.Checked = False
-                CkPortata1.Checked = True
                 CkRaffreddamento.Enabled = False
                 CkRiscaldamento.Enabled = False
 
@@ -963,12 +964,15 @@ L0:
             Dim ValoreErrato As Single = C_RiscRaffTit_Cost.ValoreErrato
 
             Me.CkBloccatoPunto1.Checked = C_RiscRaffTit_Cost.Punto1.Bloccato(True)
-            ' La modalità e il verso mostrati seguono i valori salvati, che la scelta da codice non azzera.
-            Dim Modo As String = If(C_RiscRaffTit_Cost.TemperaturaP2(True) > ValoreErrato, "CkT2_", If(C_RiscRaffTit_Cost.UmiditaRelativaP2(False) > ValoreErrato, "CkUR2_", "CkPot_")) _
-                & If(C_RiscRaffTit_Cost.PortataP1(True) > ValoreErrato, "Port", "Pot")
+            ' La modalità e il verso mostrati seguono i valori salvati, che la scelta da codice non azzera;
+            ' il punto 2 collegato (Trattamenti - UTA) dà T2, il punto 1 collegato la portata.
+            Dim Modo As String = If(C_RiscRaffTit_Cost.Punto2.Bloccato(True), "CkT2_Port", If(C_RiscRaffTit_Cost.TemperaturaP2(True) > ValoreErrato, "CkT2_", If(C_RiscRaffTit_Cost.UmiditaRelativaP2(False) > ValoreErrato, "CkUR2_", "CkPot_")) _
+                & If(C_RiscRaffTit_Cost.PortataP1(True) > ValoreErrato, "Port", "Pot"))
             MostraModalitaSalvata(CmbDatiIngresso, Modo, AddressOf CmbDatiIngresso_SelectedIndexChanged)
             C_RiscRaffTit_Cost.CK_Dati_Calcolo(False) = Modo
             AggiornaVibilitaTesti(Modo)
+            ' Come quelli del punto 1 collegato, i valori del punto 2 collegato si leggono nelle etichette.
+            If C_RiscRaffTit_Cost.Punto2.Bloccato(True) Then CkTemperatura2.Checked = False
             CkRiscaldamento.Checked = C_RiscRaffTit_Cost.Ck_Riscaldamento : CkRaffreddamento.Checked = Not CkRiscaldamento.Checked
         Catch ex As Exception
             Return False

@@ -40,8 +40,11 @@ Partial Public Class MdiInizio
                         FrmRiscRaffTit_cost.Show()
                         ' Heating or cooling is the user's choice only with Potenza, Portata; the
                         ' other modes derive it from the end point.
-                        FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedIndex = FrmRiscRaffTit_cost.CmbDatiIngresso.FindStringExact("Potenza, Portata")
-                        FrmRiscRaffTit_cost.CkRiscaldamento.PerformClick()
+                        ' Solo per una nuova: una riaperta dalla lista tiene modalità e verso salvati.
+                        If _CodiceTrasf = "" Then
+                            FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedIndex = FrmRiscRaffTit_cost.CmbDatiIngresso.FindStringExact("Potenza, Portata")
+                            FrmRiscRaffTit_cost.CkRiscaldamento.PerformClick()
+                        End If
                     End If
                 Case "MnuRaffTitoloCost"
                     If Not VerificaTrasformazioneAperta("FrmRiscRaffTit_cost") Then
@@ -51,8 +54,10 @@ Partial Public Class MdiInizio
                         FrmGraficoSchema_Trasformazione.FlagSchema = "RiscRaffTitoloCost"
                         FrmRiscRaffTit_cost.CodiceTrasDacaricare = _CodiceTrasf
                         FrmRiscRaffTit_cost.Show()
-                        FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedIndex = FrmRiscRaffTit_cost.CmbDatiIngresso.FindStringExact("Potenza, Portata")
-                        FrmRiscRaffTit_cost.CkRaffreddamento.PerformClick()
+                        If _CodiceTrasf = "" Then
+                            FrmRiscRaffTit_cost.CmbDatiIngresso.SelectedIndex = FrmRiscRaffTit_cost.CmbDatiIngresso.FindStringExact("Potenza, Portata")
+                            FrmRiscRaffTit_cost.CkRaffreddamento.PerformClick()
+                        End If
                     End If
                 Case "MnuLavoro", "MnuAmbienteImpianto"
                     If Not VerificaTrasformazioneAperta("MnuLavoro") Then

@@ -164,4 +164,49 @@ Public Class RiaperturaTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Trattamenti - UTA (batteria a 8 °C, Riscaldamento titolo costante fino all'immissione a 16 °C): il
+    ''' riscaldamento riaperto dalla lista si chiama Riscaldamento e mostra T2 e la potenza salvate; le righe
+    ''' restano quelle di prima.
+    ''' </summary>
+    <Fact>
+    Public Sub RiscaldamentoUTARiapertoDallaLista()
+        AvviaProgramma()
+        Risponditore.Start()
+        ZonaConAmbiente()
+        Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
+        Dim F As FrmRiscRaffTit_cost = Nothing
+        Try
+            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
+                Sub(D)
+                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
+                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
+                                               Sub(B)
+                                                   Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", "8")
+                                                   Clic(B, "CmdOK")
+                                               End Sub)
+                    D.OpzRiscaldamento_TitoloCostante.PerformClick()
+                    Clic(D, "CmdAggiunge")
+                    Digita(D.TxtTemperaturaIm, "16")
+                    Clic(D, "CmdChiudi")
+                End Sub)
+            Dim Riga = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'RITC'").Single
+            Dim Codice As String = Riga("CodiceTrasformazione"), Potenza As Double = Riga("PotTot"), Prima = Righe(Codice)
+
+            F = Riapre(Of FrmRiscRaffTit_cost)(Codice)
+            Assert.Contains("Riscaldamento", F.EtiTracciaBreve.Text)
+            Assert.True(F.CkRiscaldamento.Checked)
+            Vicino(16, Valore(F.EtiTemperatura2), 0.01)
+            Vicino(Potenza, Valore(F.EtiPotenzaTotale), 0.01)
+            Chiude(F)
+            Assert.Equal(Prima, Righe(Codice))
+            Assert.Empty(Errori)
+        Finally
+            If F IsNot Nothing Then Chiude(F)
+            Risponditore.Stop()
+            CancellaTrasformazioneLavororCor(Lavoro)
+            CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
+        End Try
+    End Sub
+
 End Class

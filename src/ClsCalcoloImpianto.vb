@@ -163,14 +163,10 @@ Public Class ClsCalcoloImpianto
         'secondo riscalda a titlo co fino alla T ambiente
         Try
             Dim nuovoPuntoTras As New ClsPuntoDiagramma
-            C_RiscaldamentoTit_Cost = New ClsRiscaldamentoTit_Cost("NUOVA", CodiceImpianto)
+            ' Il raffreddamento si calcola e salva per primo: il suo Punto1 fa da Punto2 al riscaldamento.
             C_RaffConDeumidificazione = New ClsRaffConDeumidificazione("NUOVA", CodiceImpianto)
-            C_RiscaldamentoTit_Cost.Punto1.CodicePuntoCollegato = PuntoIniziale.CodicePuntoCollegato
 
             C_RaffConDeumidificazione.Punto2.CodicePuntoCollegato = PuntoFinale.CodicePuntoCollegato
-            ' Heating outlet and cooling inlet share one linked point, read from the freshly
-            ' created cooling object.
-            C_RiscaldamentoTit_Cost.Punto2.CodicePuntoCollegato = C_RaffConDeumidificazione.Punto1.CodicePuntoCollegato
 
             Dim Sequenza1 As String = TabTrasformazioni.Rows(0)("CodiceTipoTrasformazione")
             TrovaValore_Parametro(nuovoPuntoTras, "RITC", "IN")
@@ -183,16 +179,17 @@ Public Class ClsCalcoloImpianto
             Else
                 C_RaffConDeumidificazione.TitoloP1 = CType(nuovoPuntoTras.Titolo(True).ToString, Single)
                 C_RaffConDeumidificazione.RicalcolaTrasformazione()
-                If Not C_RaffConDeumidificazione.CalcoloEffettuato Then
-                    MsgBox("Raffreddamento con Deumidificazione non calcolata - Cambiare dato Batteria", MsgBoxStyle.Critical, "Attenzione")
-                    Exit Sub
-
-
-                End If
-                ' Heating is recalculated only on this fallback path, after the cooling has
-                ' succeeded.
-                C_RiscaldamentoTit_Cost.RicalcolaTrasformazione()
             End If
+            If Not C_RaffConDeumidificazione.CalcoloEffettuato Then
+                MsgBox("Raffreddamento con Deumidificazione non calcolata - Cambiare dato Batteria", MsgBoxStyle.Critical, "Attenzione")
+                Exit Sub
+            End If
+            VbGestisciArchivi.SalvaTrasformazione(C_RaffConDeumidificazione.CodiceTrasformazione, C_RaffConDeumidificazione)
+
+            C_RiscaldamentoTit_Cost = New ClsRiscaldamentoTit_Cost("NUOVA", CodiceImpianto)
+            C_RiscaldamentoTit_Cost.Punto1.CodicePuntoCollegato = PuntoIniziale.CodicePuntoCollegato
+            C_RiscaldamentoTit_Cost.Punto2.CodicePuntoCollegato = C_RaffConDeumidificazione.Punto1.CodicePunto
+            If C_RiscaldamentoTit_Cost.RicalcolaTrasformazione() Then VbGestisciArchivi.SalvaTrasformazione(C_RiscaldamentoTit_Cost.CodiceTrasformazione, C_RiscaldamentoTit_Cost)
 
         Catch ex As Exception
             VBFunzioniGenerali.MostraErrore(ex, "Raffredda con deumidificazione - Riscalda Titolo Costante ", "Calcolo Impianto")
@@ -211,13 +208,10 @@ Public Class ClsCalcoloImpianto
         Try
             Dim nuovoPuntoTras As New ClsPuntoDiagramma
 
-            C_Umidifica_SaturazioneAdiabatica = New ClsUmidifica_SaturazioneAdiabatica("NUOVA", CodiceImpianto)
+            ' Il raffreddamento si calcola e salva per primo: il suo Punto1 fa da Punto2 alla saturazione.
             C_RaffConDeumidificazione = New ClsRaffConDeumidificazione("NUOVA", CodiceImpianto)
 
-            C_Umidifica_SaturazioneAdiabatica.Punto1.CodicePuntoCollegato = PuntoIniziale.CodicePuntoCollegato
-
             C_RaffConDeumidificazione.Punto2.CodicePuntoCollegato = PuntoFinale.CodicePuntoCollegato
-            C_Umidifica_SaturazioneAdiabatica.Punto2.CodicePuntoCollegato = C_RaffConDeumidificazione.Punto1.CodicePuntoCollegato
 
             Dim Sequenza1 As String = TabTrasformazioni.Rows(0)("CodiceTipoTrasformazione")
             TrovaValore_Parametro(nuovoPuntoTras, "UMSA", "IN")
@@ -227,17 +221,22 @@ Public Class ClsCalcoloImpianto
             If C_RaffConDeumidificazione.FattoreByPass > ValoreErrato And C_RaffConDeumidificazione.TemperaturaBatteria > ValoreErrato Then
                 C_RaffConDeumidificazione.RicalcolaTrasformazione()
             Else
-                ' Sets the cooling inlet enthalpy to the initial point's h held in nuovoPuntoTras.
+                ' Sets the cooling inlet enthalpy to the initial point's h held in nuovoPuntoTras
+                ' (ClsRaffConDeumidificazione legge l'entalpia fornita solo con ParametroCollegato "h").
+                C_RaffConDeumidificazione.Punto1.ParametroCollegato = "h"
                 C_RaffConDeumidificazione.Punto1.Entalpia(True) = nuovoPuntoTras.h
                 C_RaffConDeumidificazione.RicalcolaTrasformazione()
-                If Not C_RaffConDeumidificazione.CalcoloEffettuato Then
-                    MsgBox("Raffreddamento con Deumidificazione non calcolata - Cambiare dato Batteria", MsgBoxStyle.Critical, "Attenzione")
-                    Exit Sub
-
-
-                End If
-                C_Umidifica_SaturazioneAdiabatica.RicalcolaTrasformazione()
             End If
+            If Not C_RaffConDeumidificazione.CalcoloEffettuato Then
+                MsgBox("Raffreddamento con Deumidificazione non calcolata - Cambiare dato Batteria", MsgBoxStyle.Critical, "Attenzione")
+                Exit Sub
+            End If
+            VbGestisciArchivi.SalvaTrasformazione(C_RaffConDeumidificazione.CodiceTrasformazione, C_RaffConDeumidificazione)
+
+            C_Umidifica_SaturazioneAdiabatica = New ClsUmidifica_SaturazioneAdiabatica("NUOVA", CodiceImpianto)
+            C_Umidifica_SaturazioneAdiabatica.Punto1.CodicePuntoCollegato = PuntoIniziale.CodicePuntoCollegato
+            C_Umidifica_SaturazioneAdiabatica.Punto2.CodicePuntoCollegato = C_RaffConDeumidificazione.Punto1.CodicePunto
+            If C_Umidifica_SaturazioneAdiabatica.RicalcolaTrasformazione() Then VbGestisciArchivi.SalvaTrasformazione(C_Umidifica_SaturazioneAdiabatica.CodiceTrasformazione, C_Umidifica_SaturazioneAdiabatica)
 
         Catch ex As Exception
             VBFunzioniGenerali.MostraErrore(ex, "Raffredda con deumidificazione - Riscalda Titolo Costante ", "Calcolo Impianto")
@@ -253,13 +252,9 @@ Public Class ClsCalcoloImpianto
         'secondo saturazione adiabatica
         Try
             Dim nuovoPuntoTras As New ClsPuntoDiagramma
-            C_Umidifica_SaturazioneAdiabatica = New ClsUmidifica_SaturazioneAdiabatica("NUOVA", CodiceImpianto)
             C_RaffConDeumidificazione = New ClsRaffConDeumidificazione("NUOVA", CodiceImpianto)
 
             C_RaffConDeumidificazione.Punto1.CodicePuntoCollegato = PuntoIniziale.CodicePuntoCollegato
-
-            C_Umidifica_SaturazioneAdiabatica.Punto2.CodicePuntoCollegato = PuntoFinale.CodicePuntoCollegato
-            C_Umidifica_SaturazioneAdiabatica.Punto1.CodicePuntoCollegato = C_RaffConDeumidificazione.Punto2.CodicePuntoCollegato
 
             Dim Sequenza1 As String = TabTrasformazioni.Rows(0)("CodiceTipoTrasformazione")
             TrovaValore_Parametro(nuovoPuntoTras, "UMSA", "FIN")
@@ -270,16 +265,20 @@ Public Class ClsCalcoloImpianto
                 C_RaffConDeumidificazione.RicalcolaTrasformazione()
             Else
                 ' Sets the cooling outlet enthalpy to the final point's h held in nuovoPuntoTras.
+                C_RaffConDeumidificazione.Punto2.ParametroCollegato = "h"
                 C_RaffConDeumidificazione.Punto2.Entalpia(True) = nuovoPuntoTras.h
                 C_RaffConDeumidificazione.RicalcolaTrasformazione()
-                If Not C_RaffConDeumidificazione.CalcoloEffettuato Then
-                    MsgBox("Raffreddamento con Deumidificazione non calcolata - Cambiare dato Batteria", MsgBoxStyle.Critical, "Attenzione")
-                    Exit Sub
-
-
-                End If
-                C_Umidifica_SaturazioneAdiabatica.RicalcolaTrasformazione()
             End If
+            If Not C_RaffConDeumidificazione.CalcoloEffettuato Then
+                MsgBox("Raffreddamento con Deumidificazione non calcolata - Cambiare dato Batteria", MsgBoxStyle.Critical, "Attenzione")
+                Exit Sub
+            End If
+            VbGestisciArchivi.SalvaTrasformazione(C_RaffConDeumidificazione.CodiceTrasformazione, C_RaffConDeumidificazione)
+
+            C_Umidifica_SaturazioneAdiabatica = New ClsUmidifica_SaturazioneAdiabatica("NUOVA", CodiceImpianto)
+            C_Umidifica_SaturazioneAdiabatica.Punto1.CodicePuntoCollegato = C_RaffConDeumidificazione.Punto2.CodicePunto
+            C_Umidifica_SaturazioneAdiabatica.Punto2.CodicePuntoCollegato = PuntoFinale.CodicePuntoCollegato
+            If C_Umidifica_SaturazioneAdiabatica.RicalcolaTrasformazione() Then VbGestisciArchivi.SalvaTrasformazione(C_Umidifica_SaturazioneAdiabatica.CodiceTrasformazione, C_Umidifica_SaturazioneAdiabatica)
 
         Catch ex As Exception
             VBFunzioniGenerali.MostraErrore(ex, "Raffredda con deumidificazione - Riscalda Titolo Costante ", "Calcolo Impianto")

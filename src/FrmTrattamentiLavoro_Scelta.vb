@@ -231,6 +231,8 @@ L0:
                 ' writes to whatever row is current in the binding source.
                 If _CodiceCor = "RADE" Then
                     Try
+                        ' I dati batteria vanno nella riga appena aggiunta, anche se è la seconda.
+                        _BdsTrasformazione_Multipla.MoveLast()
                         ApreQuadroDatiBatteria()
                     Catch ex As Exception
                         MostraErrore(ex, "Apre quadro Batteria", "")

@@ -208,4 +208,51 @@ Public Class RiaperturaTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Trattamenti - UTA con aria esterna secca (40 °C, 15 %), saturazione adiabatica poi raffreddamento
+    ''' (batteria a 8 °C, dato sulla seconda riga):
+    ''' le due trasformazioni sono salvate e collegate (l'uscita della saturazione, a entalpia costante, è
+    ''' l'ingresso della batteria); la saturazione riaperta dalla lista lascia le righe come prima.
+    ''' </summary>
+    <Fact>
+    Public Sub SaturazionePoiRaffreddamentoUTASalvateRiaperte()
+        AvviaProgramma()
+        Risponditore.Start()
+        ZonaConAmbiente()
+        Modale(Of FrmPuntiAmbienti)(Sub() Programma.Forms.MdiInizio.MnuPuntiAmbienti.PerformClick(),
+                                    Sub(D)
+                                        Scrive(D, "TxtT_Bs_Est", "40") : Scrive(D, "Txt_UR100_Est", "15")
+                                        Clic(D, "CmdSalva")
+                                    End Sub)
+        Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
+        Try
+            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
+                Sub(D)
+                    D.OpzUmdifica_Saturazione_Adiabatica.PerformClick()
+                    Clic(D, "CmdAggiunge")
+                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
+                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
+                                               Sub(B)
+                                                   Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", "8")
+                                                   Clic(B, "CmdOK")
+                                               End Sub)
+                    Scrive(D, "TxtTemperaturaIm", "16")
+                    Clic(D, "CmdChiudi")
+                End Sub)
+            Dim Sa = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'UMSA'").Single
+            Dim Ra = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'RADE'").Single
+            Assert.Equal(Ra("CodicePuntoIn"), DsCalcoli.PuntiTrattamentoCor.Rows.Find(Sa("CodicePuntoFin"))("CodicePuntoCollegato"))
+            Vicino(0, Sa("D_h"), 0.01)
+            Assert.True(Sa("d_x") > 0 And Ra("d_x") < 0)
+            Dim Prima = Righe(Sa("CodiceTrasformazione"))
+            Chiude(Riapre(Of frmUmidificaSaturazioneAdiabatica)(Sa("CodiceTrasformazione")))
+            Assert.Equal(Prima, Righe(Sa("CodiceTrasformazione")))
+            Assert.Empty(Errori)
+        Finally
+            Risponditore.Stop()
+            CancellaTrasformazioneLavororCor(Lavoro)
+            CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
+        End Try
+    End Sub
+
 End Class

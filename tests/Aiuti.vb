@@ -30,11 +30,18 @@ Friend Module Aiuti
         For I = 1 To N : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
     End Sub
 
-    ' Come l'utente che scrive: il quadro legge solo la casella che ha il fuoco.
+    ' Come l'utente che scrive: il quadro legge solo la casella che ha il fuoco, quindi si scrive quando l'ha preso.
     Friend Sub Scrive(C As Control, Testo As String)
-        C.Focus()
+        Aspetta(Function() C.Focus() OrElse Not C.CanFocus)
         C.Text = Testo
     End Sub
+
+    ''' <summary>Fa girare i messaggi finché Pronto è vera (al più 20 s); restituisce Pronto.</summary>
+    Friend Function Aspetta(Pronto As Func(Of Boolean)) As Boolean
+        Dim Fine = Now.AddSeconds(20)
+        Do Until Pronto() OrElse Now > Fine : Application.DoEvents() : Loop
+        Return Pronto()
+    End Function
 
     Friend Sub Scrive(F As Control, Nome As String, Testo As String)
         Scrive(Ctl(F, Nome), Testo)
@@ -56,7 +63,7 @@ Friend Module Aiuti
 
     ' La voce della lista col testo Voce.
     Friend Sub Sceglie(Cmb As ComboBox, Voce As String)
-        Cmb.Focus()
+        Aspetta(Function() Cmb.Focus() OrElse Not Cmb.CanFocus)
         Cmb.SelectedIndex = Cmb.FindStringExact(Voce)
     End Sub
 
@@ -137,27 +144,31 @@ Friend Module Aiuti
                                     End Sub)
     End Sub
 
-    ' Esegue Azione sulla finestra modale T appena è visibile (il ciclo di ShowDialog fa girare il timer).
+    ' Esegue Azione sulla finestra modale T appena è visibile (il ciclo di ShowDialog fa girare il timer);
+    ' Load e VisibleChanged del quadro sono già passati. Un errore dell'Azione esce da qui, non dal quadro.
     Friend Sub Modale(Of T As Form)(Apri As Action, Azione As Action(Of T))
-        Dim Fatto = False
-        Dim Orologio As New Timer With {.Interval = 150}
+        Dim Fatto = False, Errore As Exception = Nothing
+        Dim Orologio As New Timer With {.Interval = 50}
         AddHandler Orologio.Tick, Sub()
                                       Dim F = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
                                       If Fatto OrElse F Is Nothing Then Return
                                       Fatto = True
                                       Orologio.Stop()
-                                      ' La finestra si attiva (Activated) prima che l'utente la usi.
-                                      F.Activate()
-                                      For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
                                       Try
                                           Azione(F)
+                                      Catch ex As Exception
+                                          Errore = ex
                                       Finally
                                           If F.Visible Then F.Close()
                                       End Try
                                   End Sub
         Orologio.Start()
-        Apri()
-        Orologio.Stop()
+        Try
+            Apri()
+        Finally
+            Orologio.Dispose()
+        End Try
+        If Errore IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Errore).Throw()
         Assert.True(Fatto, GetType(T).Name & " non aperta")
     End Sub
 

@@ -107,6 +107,8 @@ Gesterr:
                 ' Only a new step takes its input-data choice from the combo; a saved step keeps
                 ' its own.
                 C_Umidifica.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
+                ' Una nuova ha il punto 1 libero, anche dopo una riaperta col punto 1 collegato.
+                CkBloccatoPunto1.Checked = False
             End If
             CaricaDatiIniziali()
             ' The linked flow is updated only when the total flow has no point code yet.

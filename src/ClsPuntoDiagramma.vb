@@ -747,10 +747,12 @@ Public Class ClsPuntoDiagramma
             _ScriveValoriPunto = CBool(Riga.Item("ScriveValoriPunto"))
             ColoreLinea = CInt(Riga.Item("ColoreLinea"))
             If Not Riga.IsNull("EtichettaPuntoCollegato") Then EtichettaPuntoCollegato = CStr(Riga.Item("EtichettaPuntoCollegato")) Else EtichettaPuntoCollegato = ""
+            ' Il parametro si legge prima: il setter del collegamento lo riscrive nella riga (XX, TU).
+            Dim Parametro As Object = Riga.Item("ParametroCollegato")
             ' This goes through the setter so the link is checked again; a linked code with no row
             ' clears the link.
             If Not Riga.IsNull("CodicePuntoCollegato") Then CodicePuntoCollegato = CStr(Riga.Item("CodicePuntoCollegato")) Else CodicePuntoCollegato = ""
-            If Not Riga.IsNull("ParametroCollegato") Then _ParametroCollegato = CStr(Riga.Item("ParametroCollegato")) Else _ParametroCollegato = "XX"
+            If Not IsDBNull(Parametro) Then ParametroCollegato = CStr(Parametro) Else _ParametroCollegato = "XX"
         Catch ex As Exception
             VBFunzioniGenerali.MostraErrore(ex, "Crea Codice", "")
         End Try

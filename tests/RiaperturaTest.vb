@@ -366,9 +366,11 @@ Public Class RiaperturaTest
             Assert.Equal(Ra("CodicePuntoIn"), DsCalcoli.PuntiTrattamentoCor.Rows.Find(Sa("CodicePuntoFin"))("CodicePuntoCollegato"))
             Vicino(0, Sa("D_h"), 0.01)
             Assert.True(Sa("d_x") > 0 And Ra("d_x") < 0)
-            Dim Prima = Righe(Sa("CodiceTrasformazione"))
+            Dim Prima = Righe(Sa("CodiceTrasformazione")) & Righe(Ra("CodiceTrasformazione"))
             Chiude(Riapre(Of frmUmidificaSaturazioneAdiabatica)(Sa("CodiceTrasformazione")))
-            Assert.Equal(Prima, Righe(Sa("CodiceTrasformazione")))
+            ' La batteria riaperta tiene l'entalpia data al suo punto (ParametroCollegato h).
+            Chiude(Riapre(Of FrmRaffConDeumidificazione)(Ra("CodiceTrasformazione")))
+            Assert.Equal(Prima, Righe(Sa("CodiceTrasformazione")) & Righe(Ra("CodiceTrasformazione")))
             Assert.Empty(Errori)
         Finally
             Risponditore.Stop()

@@ -93,11 +93,12 @@ Public Class RiaperturaTest
     End Sub
 
     ''' <summary>
-    ''' La miscela di Trattamenti - UTA (punti collegati a INT ed EST, portata esterna data, totale dell'UTA)
-    ''' riaperta dalla lista mostra la portata esterna e il punto miscela, senza errori; le righe restano.
+    ''' Trattamenti - UTA (aria esterna 0.2 kg/s, batteria a 13 °C, post-riscaldamento, immissione a 16 °C): miscela,
+    ''' retta d'esercizio e riscaldamento riaperti uno dopo l'altro dalla lista mostrano i punti collegati con le
+    ''' portate, il punto miscela, i carichi, T2 e il verso Riscaldamento, senza errori; le righe restano quelle di prima.
     ''' </summary>
     <Fact>
-    Public Sub MiscelaUTARiapertaDallaLista()
+    Public Sub TrattamentiUTARiapertiDallaLista()
         AvviaProgramma()
         Risponditore.Start()
         ZonaConAmbiente()
@@ -105,27 +106,45 @@ Public Class RiaperturaTest
         ' Aria esterna 0.2 kg/s nell'ambiente: l'UTA miscela.
         Dim A As New ClsAmbiente(Lavoro, Zona, DsProgettoCor.Ambienti.Select("CodiceZona = '" & Zona & "'").Single()("CodiceAmbiente"))
         A.PortataRicambioAriaP(True) = 0.2 : A.SalvaAmbiente()
-        Dim F As FrmMiscela = Nothing
+        Dim F As Form = Nothing
         Try
             Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
                 Sub(D)
                     D.OpzRaffreddamento_Deumidificazione.PerformClick()
-                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"), Sub(B) Clic(B, "CmdOK"))
+                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
+                                               Sub(B)
+                                                   Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", "13")
+                                                   Clic(B, "CmdOK")
+                                               End Sub)
                     D.OpzRiscaldamento_TitoloCostante.PerformClick()
                     Clic(D, "CmdAggiunge")
-                    Scrive(D, "TxtTemperaturaIm", "16")
+                    Digita(D.TxtTemperaturaIm, "16")
                     Clic(D, "CmdChiudi")
                 End Sub)
-            Dim Codice As String = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'MISC'").Single()("CodiceTrasformazione")
-            Dim Prima = Righe(Codice), P = Function(Col As String) DsCalcoli.PuntiTrattamentoCor.Rows.Find(DsCalcoli.TrasformazioneCor.Rows.Find(Codice)(Col))
+            Dim Riga = Function(Tipo As String) DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = '" & Tipo & "'").Single
+            Dim Prima = String.Join(vbLf, {"MISC", "REES", "RITC"}.Select(Function(T) Righe(Riga(T)("CodiceTrasformazione"))))
+            Dim P = Function(Col As String) DsCalcoli.PuntiTrattamentoCor.Rows.Find(Riga("MISC")(Col))
 
-            F = Riapre(Of FrmMiscela)(Codice)
-            Assert.Equal("Punto 2, Portata 2, Portata Miscela", F.CmbDatiIngresso.Text)
-            Vicino(P("CodicePuntoFin")("Portata"), Valore(F.TxtPortata2), 0.0001)
-            Vicino(P("CodicePunto3")("t_bs"), Valore(F.EtiTemperaturaM), 0.01)
-            Assert.True(F.EtiPortataM.Visible) : Vicino(P("CodicePunto3")("Q_m"), Valore(F.EtiPortataM), 0.01)
-            Chiude(F)
-            Assert.Equal(Prima, Righe(Codice))
+            Dim M = Riapre(Of FrmMiscela)(Riga("MISC")("CodiceTrasformazione")) : F = M
+            Assert.Equal("Punto 2, Portata 2, Portata Miscela", M.CmbDatiIngresso.Text)
+            Vicino(P("CodicePuntoFin")("Portata"), Valore(M.TxtPortata2), 0.0001)
+            Vicino(P("CodicePunto3")("t_bs"), Valore(M.EtiTemperaturaM), 0.01)
+            Assert.True(M.EtiPortataM.Visible) : Vicino(P("CodicePunto3")("Q_m"), Valore(M.EtiPortataM), 0.01)
+            Chiude(M) : F = Nothing
+
+            Dim E = Riapre(Of FrmRettaEsercizio)(Riga("REES")("CodiceTrasformazione")) : F = E
+            Assert.Equal("Punto P2, Portata Aria", E.CmbDatiIngresso.Text)
+            Vicino(16, Valore(E.EtiTemperatura2), 0.01)
+            Vicino(Riga("REES")("PotTot"), Valore(E.EtiPotenzaTotale), 0.01)
+            Chiude(E) : F = Nothing
+
+            Dim R = Riapre(Of FrmRiscRaffTit_cost)(Riga("RITC")("CodiceTrasformazione")) : F = R
+            Assert.Contains("Riscaldamento", R.EtiTracciaBreve.Text)
+            Assert.True(R.CkRiscaldamento.Checked)
+            Vicino(16, Valore(R.EtiTemperatura2), 0.01)
+            Vicino(Riga("RITC")("PotTot"), Valore(R.EtiPotenzaTotale), 0.01)
+            Chiude(R) : F = Nothing
+            Assert.Equal(Prima, String.Join(vbLf, {"MISC", "REES", "RITC"}.Select(Function(T) Righe(Riga(T)("CodiceTrasformazione")))))
             Assert.Empty(Errori)
         Finally
             If F IsNot Nothing Then Chiude(F)
@@ -208,50 +227,6 @@ Public Class RiaperturaTest
     End Sub
 
     ''' <summary>
-    ''' Trattamenti - UTA (batteria a 13 °C, post-riscaldamento, immissione a 16 °C): la retta d'esercizio riaperta dalla lista mostra i suoi
-    ''' punti, collegati a quelli dell'impianto con la loro portata (Punto P2, Portata Aria), e i carichi;
-    ''' le righe restano quelle di prima.
-    ''' </summary>
-    <Fact>
-    Public Sub RettaEsercizioUTARiapertaDallaLista()
-        AvviaProgramma()
-        Risponditore.Start()
-        ZonaConAmbiente()
-        Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
-        Dim F As FrmRettaEsercizio = Nothing
-        Try
-            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
-                Sub(D)
-                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
-                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
-                                               Sub(B)
-                                                   Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", "13")
-                                                   Clic(B, "CmdOK")
-                                               End Sub)
-                    D.OpzRiscaldamento_TitoloCostante.PerformClick()
-                    Clic(D, "CmdAggiunge")
-                    Scrive(D, "TxtTemperaturaIm", "16")
-                    Clic(D, "CmdChiudi")
-                End Sub)
-            Dim Riga = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'REES'").Single
-            Dim Prima = Righe(Riga("CodiceTrasformazione"))
-
-            F = Riapre(Of FrmRettaEsercizio)(Riga("CodiceTrasformazione"))
-            Assert.Equal("Punto P2, Portata Aria", F.CmbDatiIngresso.Text)
-            Vicino(16, Valore(F.EtiTemperatura2), 0.01)
-            Vicino(Riga("PotTot"), Valore(F.EtiPotenzaTotale), 0.01)
-            Chiude(F)
-            Assert.Equal(Prima, Righe(Riga("CodiceTrasformazione")))
-            Assert.Empty(Errori)
-        Finally
-            If F IsNot Nothing Then Chiude(F)
-            Risponditore.Stop()
-            CancellaTrasformazioneLavororCor(Lavoro)
-            CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
-        End Try
-    End Sub
-
-    ''' <summary>
     ''' Raffreddamento con deumidificazione, Portata, Temper. Batteria, Fattore ByPass: 5400 kg/h a
     ''' 28 °C, 60 % con la batteria a 9 °C e by-pass 12 % (x2 = 0.12 x1 + 0.88 xTS). Batteria e by-pass
     ''' non si salvano: riaperta torna con la modalità, i dati presi dai punti salvati, T2 e le righe.
@@ -282,51 +257,6 @@ Public Class RiaperturaTest
         Finally
             Chiude(F)
             Risponditore.Stop()
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Trattamenti - UTA (batteria a 8 °C, Riscaldamento titolo costante fino all'immissione a 16 °C): il
-    ''' riscaldamento riaperto dalla lista si chiama Riscaldamento e mostra T2 e la potenza salvate; le righe
-    ''' restano quelle di prima.
-    ''' </summary>
-    <Fact>
-    Public Sub RiscaldamentoUTARiapertoDallaLista()
-        AvviaProgramma()
-        Risponditore.Start()
-        ZonaConAmbiente()
-        Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
-        Dim F As FrmRiscRaffTit_cost = Nothing
-        Try
-            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
-                Sub(D)
-                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
-                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
-                                               Sub(B)
-                                                   Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", "8")
-                                                   Clic(B, "CmdOK")
-                                               End Sub)
-                    D.OpzRiscaldamento_TitoloCostante.PerformClick()
-                    Clic(D, "CmdAggiunge")
-                    Digita(D.TxtTemperaturaIm, "16")
-                    Clic(D, "CmdChiudi")
-                End Sub)
-            Dim Riga = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'RITC'").Single
-            Dim Codice As String = Riga("CodiceTrasformazione"), Potenza As Double = Riga("PotTot"), Prima = Righe(Codice)
-
-            F = Riapre(Of FrmRiscRaffTit_cost)(Codice)
-            Assert.Contains("Riscaldamento", F.EtiTracciaBreve.Text)
-            Assert.True(F.CkRiscaldamento.Checked)
-            Vicino(16, Valore(F.EtiTemperatura2), 0.01)
-            Vicino(Potenza, Valore(F.EtiPotenzaTotale), 0.01)
-            Chiude(F)
-            Assert.Equal(Prima, Righe(Codice))
-            Assert.Empty(Errori)
-        Finally
-            If F IsNot Nothing Then Chiude(F)
-            Risponditore.Stop()
-            CancellaTrasformazioneLavororCor(Lavoro)
-            CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
         End Try
     End Sub
 

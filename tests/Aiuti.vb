@@ -120,6 +120,8 @@ Friend Module Aiuti
         DsProgettoCor.Clear()
         CAV_ProgettoCor = New ClsProgetto("")
         CAV_ProgettoCor.ZonaCor.TabTrasformazione_Multipla = DsProgettoCor.TabTrasformazione_Multipla
+        ' Come CreaNuovoProgetto: le portate condivise del progetto di prima (Bilancio, UTA) non restano.
+        CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
     End Sub
 
     ' Progetto nuovo con una zona e un ambiente (26 °C, 50 %, 10 + 2 kW) memorizzati, e i punti interno

@@ -106,8 +106,10 @@ L0:
             Else
                 C_RiscRaffTit_Cost = New ClsRiscRaffTit_Cost("NUOVA", "NESSUNO_")
                 C_RiscRaffTit_Cost.CK_Dati_Calcolo(True) = Me.CmbDatiIngresso.SelectedItem("Codice").ToString
-                ' Una nuova ha il punto 1 libero, anche dopo una riaperta col punto 1 collegato.
+                ' Una nuova ha il punto 1 libero e le caselle della sua modalità, anche dopo una riaperta
+                ' collegata nella stessa modalità (l'indice non cambia e SelectedIndexChanged non scatta).
                 Me.CkBloccatoPunto1.Checked = False
+                AggiornaVibilitaTesti(C_RiscRaffTit_Cost.CK_Dati_Calcolo(True))
             End If
             CaricaDatiIniziali()
 

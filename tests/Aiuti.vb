@@ -146,6 +146,24 @@ Friend Module Aiuti
                                     End Sub)
     End Sub
 
+    ' Trattamenti - UTA con la batteria data dalla sola temperatura e il post-riscaldamento a titolo costante fino
+    ' all'immissione a 16 °C, calcolata e chiusa.
+    Friend Sub UTABatteriaERiscaldamento(TemperaturaBatteria As String)
+        Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
+            Sub(D)
+                D.OpzRaffreddamento_Deumidificazione.PerformClick()
+                Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
+                                           Sub(B)
+                                               Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", TemperaturaBatteria)
+                                               Clic(B, "CmdOK")
+                                           End Sub)
+                D.OpzRiscaldamento_TitoloCostante.PerformClick()
+                Clic(D, "CmdAggiunge")
+                Scrive(D, "TxtTemperaturaIm", "16")
+                Clic(D, "CmdChiudi")
+            End Sub)
+    End Sub
+
     ' Esegue Azione sulla finestra modale T appena è visibile (il ciclo di ShowDialog fa girare il timer);
     ' Load e VisibleChanged del quadro sono già passati. Un errore dell'Azione esce da qui, non dal quadro.
     Friend Sub Modale(Of T As Form)(Apri As Action, Azione As Action(Of T))

@@ -108,19 +108,7 @@ Public Class RiaperturaTest
         A.PortataRicambioAriaP(True) = 0.2 : A.SalvaAmbiente()
         Dim F As Form = Nothing
         Try
-            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
-                Sub(D)
-                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
-                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
-                                               Sub(B)
-                                                   Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", "13")
-                                                   Clic(B, "CmdOK")
-                                               End Sub)
-                    D.OpzRiscaldamento_TitoloCostante.PerformClick()
-                    Clic(D, "CmdAggiunge")
-                    Digita(D.TxtTemperaturaIm, "16")
-                    Clic(D, "CmdChiudi")
-                End Sub)
+            UTABatteriaERiscaldamento("13")
             Dim Riga = Function(Tipo As String) DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = '" & Tipo & "'").Single
             Dim Prima = String.Join(vbLf, {"MISC", "REES", "RITC"}.Select(Function(T) Righe(Riga(T)("CodiceTrasformazione"))))
             Dim P = Function(Col As String) DsCalcoli.PuntiTrattamentoCor.Rows.Find(Riga("MISC")(Col))

@@ -64,23 +64,10 @@ Public Class TitoloCostanteTest
         AvviaProgramma()
         Errori.Clear()
         Risponditore.Start()
-        Dim M = Programma.Forms.MdiInizio
         ZonaConAmbiente()
         Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
         Try
-            Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() M.mnuTrattamenti_UTA.PerformClick(),
-                Sub(D)
-                    D.OpzRaffreddamento_Deumidificazione.PerformClick()
-                    Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
-                                               Sub(B)
-                                                   Scrive(B, "TxtFattoreByPass", "") : Scrive(B, "TxtTemperaturaBat", "8")
-                                                   Clic(B, "CmdOK")
-                                               End Sub)
-                    D.OpzRiscaldamento_TitoloCostante.PerformClick()
-                    Clic(D, "CmdAggiunge")
-                    Scrive(D, "TxtTemperaturaIm", "16")
-                    Clic(D, "CmdChiudi")
-                End Sub)
+            UTABatteriaERiscaldamento("8")
             Risponditore.Stop()
             Assert.Empty(Errori)
             Dim Riga = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'RITC'").Single

@@ -541,7 +541,7 @@ Public Class ClsTabelle_Valori_UR_H
 
                 ' When the dry end passes TMax it is held at TMax, and X is solved so the enthalpy
                 ' balance still holds.
-                X_UR0 = (H_TBU_UR100 - 1.006 * T_UR0 - (4.187F * TS_UR100 * XsaturoT100)) / (2500 - 4.187F * TS_UR100)
+                X_UR0 = (H_TBU_UR100 - 1.006 * T_UR0 - (4.187F * TS_UR100 * XsaturoT100)) / (2500 + 1.875 * T_UR0 - 4.187F * TS_UR100)
 
             End If
 
@@ -568,7 +568,7 @@ Public Class ClsTabelle_Valori_UR_H
             RowNew("Entalpia_UR0") = H_UR0
             RowNew("Entalpia_UR100") = H_TBU_UR100
             RowNew("T_UR0") = T_UR0
-            RowNew("T_UR100") = TBU
+            RowNew("T_UR100") = TS_UR100
 
 
 

@@ -466,7 +466,7 @@ Public Class ClsAmbiente
         PortAriaRicaMassica = C_PortataRicambio.Massica_Unitaria
 
         'Aggiorna Variabili
-        Call Aggiorna_VolAmb_NumRicambioAriaOra_PortAriaRica()
+        If Not (VolAmb > 0 And NumRicambioAriaOra >= 0 And PortAriaRica >= 0) Then Call Aggiorna_VolAmb_NumRicambioAriaOra_PortAriaRica()
 
         CalcoloEffettuato = True
 
@@ -554,7 +554,7 @@ Public Class ClsAmbiente
         Else
             ' Without a volume, it is derived as volumetric flow × 3600 / air changes. For
             ' example, 0.1 × 3600 / 2 = 180 m³.
-            If NumRicambioAriaOra >= 0 And PortAriaRica >= 0 Then
+            If NumRicambioAriaOra > 0 And PortAriaRica >= 0 Then
                 'Calcolo volume ambiente
                 VolAmb = C_PortataRicambio.Volumetrica_Unitaria * 3600 / NumRicambioAriaOra
             End If
@@ -877,7 +877,7 @@ Public Class ClsAmbiente
                 _CodiceAmbiente = _CodicePuntoCor
 
             End If
-            Call MemorizzaAmbienteCorrente()
+            Return MemorizzaAmbienteCorrente()
 
         Catch ex As Exception
 
@@ -916,23 +916,23 @@ Public Class ClsAmbiente
                 .Item("CodiceAmbiente") = _CodiceAmbiente
                 .Item("Descrizione") = Descrizione
 
-                ' Supplied values are written only when given, so in an existing row a value that
-                ' is now missing keeps its previously stored content.
-                If _TempInt > ValoreErrato Then .Item("TemperaturaInterna") = _TempInt
-                If _URInt > ValoreErrato Then .Item("UmiditaRelativaInterna") = _URInt
-                If _PotLat > ValoreErrato Then .Item("PotenzaLatente") = _PotLat
-                If _PotSens > ValoreErrato Then .Item("PotenzaSensibile") = _PotSens
-                If _PotTot > ValoreErrato Then .Item("PotenzaTotale") = _PotTot
+                ' Supplied values are written when given; a value that is now missing is
+                ' cleared to DBNull.
+                If _TempInt > ValoreErrato Then .Item("TemperaturaInterna") = _TempInt Else .Item("TemperaturaInterna") = DBNull.Value
+                If _URInt > ValoreErrato Then .Item("UmiditaRelativaInterna") = _URInt Else .Item("UmiditaRelativaInterna") = DBNull.Value
+                If _PotLat > ValoreErrato Then .Item("PotenzaLatente") = _PotLat Else .Item("PotenzaLatente") = DBNull.Value
+                If _PotSens > ValoreErrato Then .Item("PotenzaSensibile") = _PotSens Else .Item("PotenzaSensibile") = DBNull.Value
+                If _PotTot > ValoreErrato Then .Item("PotenzaTotale") = _PotTot Else .Item("PotenzaTotale") = DBNull.Value
                 'Temperatura immissione
-                If _TempIm > ValoreErrato Then .Item("TemperaturaImmissione") = _TempIm
-                If _SupAmb > ValoreErrato Then .Item("SuperficieAmbiente") = _SupAmb
-                If _VolAmb > ValoreErrato Then .Item("VolumeAmbiente") = _VolAmb
+                If _TempIm > ValoreErrato Then .Item("TemperaturaImmissione") = _TempIm Else .Item("TemperaturaImmissione") = DBNull.Value
+                If _SupAmb > ValoreErrato Then .Item("SuperficieAmbiente") = _SupAmb Else .Item("SuperficieAmbiente") = DBNull.Value
+                If _VolAmb > ValoreErrato Then .Item("VolumeAmbiente") = _VolAmb Else .Item("VolumeAmbiente") = DBNull.Value
                 ' Air changes and change percentage are stored only when positive, so zero is
                 ' never written.
-                If _NumRicambioAriaOra > 0 Then .Item("NUmeroRicambiOrario") = _NumRicambioAriaOra
-                If _PercRicaOra > 0 Then .Item("PercentualeRicambioOrario") = _PercRicaOra
-                If _PortAriaRica > ValoreErrato Then .Item("PortataRicambioAria") = _PortAriaRica
-                If _PortAriaTot > ValoreErrato Then .Item("PortataTotaleAria") = _PortAriaTot
+                If _NumRicambioAriaOra > 0 Then .Item("NUmeroRicambiOrario") = _NumRicambioAriaOra Else .Item("NUmeroRicambiOrario") = DBNull.Value
+                If _PercRicaOra > 0 Then .Item("PercentualeRicambioOrario") = _PercRicaOra Else .Item("PercentualeRicambioOrario") = DBNull.Value
+                If _PortAriaRica > ValoreErrato Then .Item("PortataRicambioAria") = _PortAriaRica Else .Item("PortataRicambioAria") = DBNull.Value
+                If _PortAriaTot > ValoreErrato Then .Item("PortataTotaleAria") = _PortAriaTot Else .Item("PortataTotaleAria") = DBNull.Value
                 If FatTer > 0 Then .Item("FatTer") = FatTer
                 .Item("CodiceUnMisPortataTotale") = _CodiceUM_Portata
                 .Item("CodiceUnMisPortataRicambio") = _CodiceUM_PortataRicambio
@@ -956,8 +956,8 @@ Public Class ClsAmbiente
                 If TempIm > ValoreErrato Then .Item("TempIm") = TempIm
 
 
-                ' Overwritten with today's date on every store, not only when the row is created.
-                .Item("DataCreazione") = Today
+                ' Set to today's date only when the row is created.
+                If NewRow Then .Item("DataCreazione") = Today
 
                 ' A new row is added only after all fields are set. Adding a key that already
                 ' exists would raise a constraint error and land in the Catch.

@@ -142,8 +142,8 @@ Public Class ClsDatBatteria
             Else
                 'dati non compatibili
 
-                AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                 DatoErrore = "Errore nei dati inseriti Fattore ByPass "
+                AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                 Return False
 
             End If
@@ -158,15 +158,15 @@ Public Class ClsDatBatteria
                 FatByPas = Math.Round(PotBat / PotTot, 4)
             Else
                 'dati non compatibili
-                AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                 DatoErrore = "Errore nei dati inseriti Potenza Batteria"
+                AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                 Return False
             End If
 
         Else
             'dati non compatibili
-            AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
             DatoErrore = "Errore nei dati inseriti"
+            AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
             Return False
         End If
 

@@ -140,7 +140,7 @@ Public Class ClsDatiPotenze
         'Verifico prima i dati e poi li assegno---------------------------------------------------
         If _PotLat > ValoreErrato Then
 
-            ' Only the first supplied value in the order latent, sensible, total, factor is
+            ' Each supplied value in the order latent, sensible, total, factor is
             ' range-checked. The limit is ±10000 for loads and ±1000 for the factor.
             If _PotLat < -10000 Or _PotLat > 10000 Then
                 DatoErrore = "Errore: Il calore latente sembra errato"
@@ -148,21 +148,24 @@ Public Class ClsDatiPotenze
                 Return False
             End If
 
-        ElseIf _PotSens > ValoreErrato Then
+        End If
+        If _PotSens > ValoreErrato Then
 
             If _PotSens < -10000 Or _PotSens > 10000 Then
                 DatoErrore = "Errore: Il calore sensibile sembra errato"
                 AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                 Return False
             End If
-        ElseIf _PotTot > ValoreErrato Then
+        End If
+        If _PotTot > ValoreErrato Then
 
             If _PotTot < -10000 Or _PotTot > 10000 Then
                 DatoErrore = "Errore: Il calore totale sembra errato"
                 AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                 Return False
             End If
-        ElseIf _FatTer > ValoreErrato Then
+        End If
+        If _FatTer > ValoreErrato Then
 
             If _FatTer < -1000 Or _FatTer > 1000 Then
                 DatoErrore = "Errore: IL fattore di carico sembra errato"
@@ -186,8 +189,13 @@ Public Class ClsDatiPotenze
 
             ElseIf _PotLat > ValoreErrato Then
                 ' From latent and factor: PotLat 3 with FatTer 0.7 gives 3 * 0.7 / 0.3 = 7
-                ' sensible and 10 total. A FatTer of 1 makes the divisor zero, which gives
-                ' Infinity.
+                ' sensible and 10 total. A FatTer of 1 makes the divisor zero and is
+                ' rejected.
+                If FatTer = 1 Then
+                    DatoErrore = "Errore nei dati inseriti Calore Latente"
+                    AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
+                    Return False
+                End If
                 PotSens = Math.Round(PotLat * FatTer / (1 - FatTer), 2)
                 PotTot = Math.Round(PotLat + PotSens, 2)
 

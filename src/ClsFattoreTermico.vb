@@ -102,13 +102,17 @@ Public Class ClsFattoreTermico
                 Q_Sens = Math.Round(Q_Tot * Fat_Termico, 2)
                 Q_Lat = Math.Round(Q_Tot - Q_Sens, 2)
             ElseIf _Q_Lat > ValoreErrato Then
+                If Fat_Termico = 1 Then
+                    DatoErrore = "Errore nei dati inseriti Calore Latente"
+                    Return False
+                End If
                 Q_Lat = Math.Round(_Q_Lat, 2)
-                Q_Tot = Math.Round(Q_Lat + Q_Sens, 2)
+                Q_Tot = Math.Round(Q_Lat / (1 - Fat_Termico), 2)
                 Q_Sens = Math.Round(Q_Tot - Q_Lat, 2)
             ElseIf _Q_Sens > ValoreErrato Then
-                Q_Sens = Math.Round(_Q_Sens)
+                Q_Sens = Math.Round(_Q_Sens, 2)
                 Q_Tot = Math.Round(Q_Sens / Fat_Termico, 2)
-                Q_Sens = Math.Round(Q_Tot - Q_Lat, 2)
+                Q_Lat = Math.Round(Q_Tot - Q_Sens, 2)
             Else
                 DatoErrore = "Errore nei dati inseriti Calore Sensibile "
                 Return False

@@ -44,13 +44,13 @@ Public Class ClsFunzioniStampaGenerali
                 Return True
             Else
 
-                If TeSt.DisegnaRettangolo = True Then
-                    e.Graphics.DrawRectangle(TeSt.PennaRettangolo, rect1)
-                End If
-
                 If TeSt.ColoraRettangolo = True Then
                     e.Graphics.FillRectangle(TeSt.ColoreRettangolo, rect1)
 
+                End If
+
+                If TeSt.DisegnaRettangolo = True Then
+                    e.Graphics.DrawRectangle(TeSt.PennaRettangolo, rect1)
                 End If
 
                 If TeSt.Testo <> "" Then
@@ -62,6 +62,9 @@ Public Class ClsFunzioniStampaGenerali
         Catch ex As Exception
             MostraErrore(ex, Application.ProductName, "")
             RetBool = False
+        Finally
+            Formato.Dispose()
+            FormatoCorr.Dispose()
         End Try
 
         Return RetBool
@@ -114,6 +117,7 @@ Public Class ClsFunzioniStampaGenerali
                 Previewdialog.Document = DocumentoStampa
                 Previewdialog.PrintPreviewControl.Columns = 2
                 Previewdialog.ShowDialog()
+                Previewdialog.Dispose()
 
             End If
         Catch ex As Exception
@@ -291,6 +295,10 @@ Public Class ClsFunzioniStampaGenerali
 
         StampaTestoCor(DatiCorr, e)
 
+        fontTesto.Dispose()
+        fontTestoCor.Dispose()
+        Pen.Dispose()
+
         Return True
 
     End Function
@@ -327,7 +335,11 @@ Public Class ClsFunzioniStampaGenerali
 
         End With
 
-        StampaTestoCor(DatiCorr, e)
+        Dim RetBool As Boolean = StampaTestoCor(DatiCorr, e)
+        fontTesto.Dispose()
+        fontTestoCor.Dispose()
+        Pen.Dispose()
+        Return RetBool
     End Function
     '########################################################################
     Friend Structure TipoTabulatore

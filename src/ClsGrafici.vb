@@ -265,6 +265,7 @@ Public Class ClsGrafici
         End With
 
         OggettoGrafico.DrawString(Demotext, Fontok, Brushes.Black, rectangleF, StringFormat)
+        Fontok.Dispose()
 
         Call DisegnaDiagramma(OggettoGrafico, DatiDiagramma, "V")
         Call DisegnaLavoroCorrente(OggettoGrafico, DatiDiagramma, "V")
@@ -295,8 +296,8 @@ Public Class ClsGrafici
         Dim MargineInferiore As Integer = StampaDocumento.DefaultPageSettings.Margins.Bottom
 
 
-        Dim AltezzaTotale As Integer = AltezzaCarta - 2 * (MargineSuperiore + MargineInferiore)
-        Dim BaseTotale As Integer = BaseCarta - 2 * (MargineDestro + MargineSinistro)
+        Dim AltezzaTotale As Integer = AltezzaCarta - (MargineSuperiore + MargineInferiore)
+        Dim BaseTotale As Integer = BaseCarta - (MargineDestro + MargineSinistro)
 
 
         Dim RapportoB_H As Single = DatiLimitiDiagramma.RapportoB_H
@@ -815,8 +816,8 @@ Public Class ClsGrafici
             End If
 
 
-            Dim X1Grand As Single = XXcor(H_Tmax_Xmax, XMin_, TipoGraf)
-            Dim Y1Grand As Single = Ycor(XMin_, TipoGraf)
+            Dim X1Grand As Single = XXcor(H_Tmax_Xmax, CType(XMin_ / 1000, Single), TipoGraf)
+            Dim Y1Grand As Single = Ycor(CType(XMin_ / 1000, Single), TipoGraf)
             Dim x2Grand As Single = XXcor(H_Tmax_Xmax, TitoloMin, TipoGraf)
             Dim Y2Grand As Single = Ycor(TitoloMin, TipoGraf)
 
@@ -849,7 +850,7 @@ Public Class ClsGrafici
                     intH = .Item("Entalpia")
                     Entalpia = intH ' entalpia corrente
                     Dim Cx1 As Single = .Item("Titolo_UR0")
-                    If Cx1 > DatiLimitiDiagramma.Xmax Then Cx1 = DatiLimitiDiagramma.Xmax
+                    If Cx1 > CType(DatiLimitiDiagramma.Xmax / 1000, Single) Then Cx1 = CType(DatiLimitiDiagramma.Xmax / 1000, Single)
                     Dim Ch1 As Single = intH
                     Dim Cx2 As Single = .Item("Titolo_UR100")
                     If Cx2 < DatiLimitiDiagramma.Xmin Then Cx2 = DatiLimitiDiagramma.Xmin
@@ -1031,7 +1032,7 @@ Public Class ClsGrafici
 
                         Rettangoli.X = CType(XXcor(OkEnt, OkTit, TipoGraf) + Rettangoli.Width / 5, Int32)
                         Rettangoli.Y = CType(-Ycor(OkTit, TipoGraf) + Rettangoli.Height * 5 / 4, Int32)
-                        If OkTit < DatiLimitiDiagramma.Xmax Then
+                        If OkTit < DatiLimitiDiagramma.Xmax / 1000 Then
                             Rettangoli.X = CType(Rettangoli.X - Rettangoli.Width * 5 / 4, Int32)
                             Rettangoli.Y -= Rettangoli.Height
                         End If
@@ -1089,7 +1090,7 @@ Public Class ClsGrafici
 
                 ' Only lines whose upper end lies below the top edge get a label, because the
                 ' label sits at that end.
-                If Cx2 < DatiLimitiDiagramma.Xmax Then
+                If Cx2 < DatiLimitiDiagramma.Xmax / 1000 Then
                     OG.ScaleTransform(1, -1)
 
 
@@ -1303,6 +1304,7 @@ Public Class ClsGrafici
 
 
                 End If
+                Pen.Dispose()
 
             End With
 
@@ -1478,7 +1480,7 @@ Public Class ClsGrafici
                     Punti(K4).Y = Ycor(Cx, TipoGraf)
                     K4 += 1
                 Next
-                OggettoGrafico.DrawLines(Pen, Punti)
+                If Quanti4 > 0 Then e.DrawLines(Pen, Punti)
 
             End If
             Try
@@ -1859,6 +1861,11 @@ Public Class ClsGrafici
 
         End If
 
+        BrushPaint.Dispose()
+        Pen.Dispose()
+        PennaNera.Dispose()
+        PennaRossa.Dispose()
+
     End Sub
 
     Private Function Ncor(ByVal XCorrente As Int32) As Single
@@ -2051,7 +2058,9 @@ Public Class ClsGrafici
             ' AddPolygon closes the figure by itself. If there are no saturation rows, the polygon
             ' has only the three or four corners.
             Tipografico.AddPolygon(Punticostr)
+            If RegA IsNot Nothing Then RegA.Dispose()
             RegA = New Region(Tipografico)
+            Tipografico.Dispose()
 
 
         Catch ex As Exception

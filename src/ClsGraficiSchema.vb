@@ -164,6 +164,9 @@ Public Class ClsGraficiSchema
         rect.X = 275
         Contenuto = "Punto M"
         Grafico.DrawString(Contenuto, _Font09, Brushes.Black, rect, formato1)
+        blackPen.Dispose()
+        penna.Dispose()
+        formato1.Dispose()
     End Sub
     '
     Friend Sub RiscRaffTit_cost(ByRef Grafico As Graphics)

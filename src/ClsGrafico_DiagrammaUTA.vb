@@ -74,8 +74,8 @@ Public Class ClsGrafico_DiagrammaUTA
         Dim m_RectF As New RectangleF
         format.Alignment = StringAlignment.Near
         m_RectF.Height = 30
-        ' The caption is placed just below the available height H1.
-        m_RectF.Y = MargSup + H1
+        ' The caption is placed along the bottom edge, inside the available height H1.
+        m_RectF.Y = MargSup + H1 - m_RectF.Height
         m_RectF.Width = 400
         m_RectF.X = MargSx
         Dim sNomeProgetto As String = "Programma Diagramma Psicrometrico - Prof. Luca Bianchi - Disegno UTA"

@@ -653,7 +653,7 @@ Public Class ClsMiscela
         End If
         ' Evaluates to +1 when point 1 is the more humid stream and -1 otherwise. It sets which
         ' way the bisection moves.
-        Dim dirUr As Integer = Math.Abs(Punto1.UR - Punto2.UR) / (Punto1.UR - Punto2.UR)
+        Dim dirUr As Integer = If(Punto1.UR > Punto2.UR, 1, -1)
         ' PuntoMUR.UR is compared with _URM / 100, so the match is made on a 0 to 1 scale.
         Dim _M As Single = _URM / 100
         Dim Qm, UNI1, UNI2, Q1, Q2, Q3, A, B, TS, DXA, UR_3, OK, DELTAS As Single
@@ -819,7 +819,7 @@ Public Class ClsMiscela
             For n As Integer = 0 To NumDati
                 Dim newrow As DataRow = Tabella_Dati_Calcolo.NewRow
                 With newrow
-                    .Item("CodiceTipoTrasformazione") = "URCo"
+                    .Item("CodiceTipoTrasformazione") = _CodiceTipoTras
                     .Item("Dato") = DatiToSave(n)
                     .Item("Codice") = CK_Dati_Param_Calcolo(n)
                     ' Posizione starts at 1.
@@ -844,7 +844,7 @@ Public Class ClsMiscela
                     TemperaturaP1(False) = 20
                     UmiditaRelativaP1(False) = 45
                 End If
-                If Punto1.Bloccato(True) = False Then
+                If Punto2.Bloccato(True) = False Then
                     TemperaturaP2(False) = -4
                     UmiditaRelativaP2(False) = 80
                 End If
@@ -858,7 +858,7 @@ Public Class ClsMiscela
                     UmiditaRelativaP1(False) = 52
                     PortataPM(False) = 6
                 End If
-                If Punto1.Bloccato(True) = False Then
+                If Punto2.Bloccato(True) = False Then
                     TemperaturaP2(False) = 2
                     UmiditaRelativaP2(False) = 50
                 End If
@@ -870,7 +870,7 @@ Public Class ClsMiscela
                     UmiditaRelativaP1(False) = 49
                     PortataPM(False) = 5
                 End If
-                If Punto1.Bloccato(True) = False Then
+                If Punto2.Bloccato(True) = False Then
                     TemperaturaP2(False) = -2
                     UmiditaRelativaP2(False) = 49
                 End If
@@ -882,7 +882,7 @@ Public Class ClsMiscela
                     UmiditaRelativaP1(False) = 50
                     PortataPM(False) = 3500
                 End If
-                If Punto1.Bloccato(True) = False Then
+                If Punto2.Bloccato(True) = False Then
                     TemperaturaP2(False) = 32
                     UmiditaRelativaP2(False) = 50
                 End If
@@ -895,7 +895,7 @@ Public Class ClsMiscela
                     UmiditaRelativaP1(False) = 30
                     PortataPM(False) = 6
                 End If
-                If Punto1.Bloccato(True) = False Then
+                If Punto2.Bloccato(True) = False Then
                     TemperaturaP2(False) = 35
                     UmiditaRelativaP2(False) = 40
                 End If

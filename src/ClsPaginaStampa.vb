@@ -52,7 +52,6 @@ Public Class ClsPaginaStampa
                 Case Else
                     _AltezzaIntestazione = value
             End Select
-            _AltezzaIntestazione = value
             AggiornaDatiFoglio()
         End Set
     End Property

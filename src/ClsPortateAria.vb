@@ -237,7 +237,7 @@ Public Class ClsPortateAria
         If _PercRicambio > ValoreErrato Then NumeroDatiForniti += 1
 
         'Valori Numerici-------------------------------------------
-        If NumeroDatiForniti > 1 Then
+        If NumeroDatiForniti < 1 Then
             DatoErrore = _DatoErrore & "I valori forniti sono insufficienti"
             Return False
         End If
@@ -258,12 +258,12 @@ Public Class ClsPortateAria
                     PercRica = 100 - PercRici
                 ElseIf PercRici > ValoreErrato Then
                     PercRica = 100 - PercRici
-                    Rici = Tot * PercRici
-                    Rica = Tot * PercRica
+                    Rici = Tot * PercRici / 100
+                    Rica = Tot * PercRica / 100
                 ElseIf PercRica > ValoreErrato Then
                     PercRici = 100 - PercRica
-                    Rici = Tot * PercRici
-                    Rica = Tot * PercRica
+                    Rici = Tot * PercRici / 100
+                    Rica = Tot * PercRica / 100
                 End If
 
             ElseIf Rica > ValoreErrato Then
@@ -273,23 +273,23 @@ Public Class ClsPortateAria
                     PercRica = 100 - PercRici
                 ElseIf PercRici > ValoreErrato Then
                     PercRica = 100 - PercRici
-                    Tot = Rica / PercRica
-                    Rici = Tot * PercRici
+                    Tot = 100 * Rica / PercRica
+                    Rici = Tot * PercRici / 100
                 ElseIf PercRica > ValoreErrato Then
                     PercRici = 100 - PercRica
-                    Tot = Rica / PercRica
-                    Rici = Tot * PercRici
+                    Tot = 100 * Rica / PercRica
+                    Rici = Tot * PercRici / 100
                 End If
 
             ElseIf Rici > ValoreErrato Then
                 If PercRici > ValoreErrato Then
                     PercRica = 100 - PercRici
-                    Tot = Rici / PercRici
-                    Rica = Tot * PercRica
+                    Tot = 100 * Rici / PercRici
+                    Rica = Tot * PercRica / 100
                 ElseIf PercRica > ValoreErrato Then
                     PercRici = 100 - PercRica
-                    Tot = Rici / PercRici
-                    Rica = Tot * PercRica
+                    Tot = 100 * Rici / PercRici
+                    Rica = Tot * PercRica / 100
                 End If
             Else
                 DatoErrore = _DatoErrore & "Dati assegnati in numero insufficienti"

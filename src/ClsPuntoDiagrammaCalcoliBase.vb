@@ -252,6 +252,12 @@ Public Class ClsPuntoDiagrammaCalcoliBase
                 If _UR >= 100 Then T = t_Bu Else T = CalcolaTemperatura_Da_Entalpia_UR(h, UR, PresAtm, 50)
                 h_TBU = _h
                 x = CalcoloTitolo_DaEntalpia_Temperatura(T, _h, 6)
+            ElseIf _t_BU > ValoreErrato Then
+                t_Bu = _t_BU
+                xsat2 = XtitoloT_Tab(0, 1, PresAtm, t_Bu, 9)
+                h = EntalpiaAria(t_Bu, xsat2, 9)
+                If _UR >= 100 Then T = t_Bu Else T = CalcolaTemperatura_Da_Entalpia_UR(h, UR, PresAtm, 50)
+                x = CalcoloTitolo_DaEntalpia_Temperatura(T, h, 6)
             End If
         Else
             If _h > ValoreErrato Then
@@ -323,7 +329,7 @@ Public Class ClsPuntoDiagrammaCalcoliBase
             Return False
         Else
             If _T > ValoreErrato Then
-                If _T < -39 Or _T > 200 Then
+                If _T < -40 Or _T > 200 Then
                     DatoErrore = "Errore: La temperatura deve essere compresa tra -40 e 200 °C "
                     AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                     Return False

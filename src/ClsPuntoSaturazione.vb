@@ -422,11 +422,11 @@ Public Class ClsPuntoSaturazione
         Punto1.UmiditaRelativa(False) = 100
         Punto1.Entalpia(True) = _Punto2.h
         If Math.Abs(DeltaX12) < Math.Abs(m) And Math.Abs(DeltaX12) < Math.Abs(DeltaT12) Then
-            Punto1.Titolo(True) = _Punto2.x * 100
+            Punto1.Titolo(True) = _Punto2.x * 1000
         ElseIf Math.Abs(m) < Math.Abs(DeltaX12) And Math.Abs(m) < Math.Abs(DeltaT12) Then
             Punto1.Entalpia(True) = _Punto2.h
         ElseIf Math.Abs(DeltaT12) < Math.Abs(m) And Math.Abs(DeltaT12) < Math.Abs(DeltaX12) Then
-            Punto1.Temperatura(True) = Punto1.T
+            Punto1.Temperatura(True) = _Punto2.T
         End If
         Do
             Dim _Dx = Punto1.x - _Punto1.x
@@ -491,9 +491,11 @@ Public Class ClsPuntoSaturazione
         ElseIf (_Dh2) = 0 And _Dx2 < 0 Then
             _PuntoTs.Entalpia(False) = _H1
             _PuntoTs.UmiditaRelativa(True) = 100
+            Return True
         ElseIf (_Dh2) < 0 And _Dx2 = 0 Then
             _PuntoTs.Titolo(False) = _x1 * 1000
             _PuntoTs.UmiditaRelativa(True) = 100
+            Return True
         Else
             'coefficiente angolare della retta che congiunge i due punti nel piano x-h
             If (_Dh2 < 0 And _Dx2 < 0) Or (_Dh2 > 0 And _Dx2 > 0) Then
@@ -538,7 +540,7 @@ Public Class ClsPuntoSaturazione
                     Conta += 1
                     If FlagProva Then AggiungiDatoErrore("Conta = " & Conta.ToString & " -  " & _X_Inf.ToString, "Calcolo TS")
                     x_Sup = _X_Inf
-                Loop
+                Loop While Conta < 100
 
             ElseIf _Dh2 > 0 And _Dx2 < 0 Then
 
@@ -563,8 +565,8 @@ Public Class ClsPuntoSaturazione
                         Dim _EntalpiaTmin As Single = _EntalpiaItaEst / cpa
                         If _EntalpiaTmin < T_min Then
                             ' Temperatura più bassa del Range calcolato 'definita da Entalpia del punto 1 e 2
-                            Dim hTmin As Single = _Punto1.x + ((cpa * (T_min - _Punto1.h) * _Dx2) / _Dh2)
-                            Dim Den As Single = -2499 + (1.2875 * T_min)
+                            Dim hTmin As Single = _Punto1.h - (_Punto1.x * _Dh2 / _Dx2) - (cpa * T_min)
+                            Dim Den As Single = Hvs + (cpv * T_min) - (_Dh2 / _Dx2)
                             _X_Inf = hTmin / Den
                             _PuntoTs.Etichetta(True) = "TT"
                             _PuntoTs.Titolo(False) = _X_Inf * 1000
@@ -586,7 +588,7 @@ Public Class ClsPuntoSaturazione
                     ' UR is a fraction here (1 = saturated), while UmiditaRelativa and UR100 use
                     ' percent. A trial UR below the previous pass ends the search with False.
                     If Punto2.UR < _UR2 Then
-                        Dim _ht0 = (_Punto2.h * _Punto1.x - _Punto1.h * _Punto2.x) / _Dx2
+                        Dim _ht0 = (_Punto1.h * _Punto2.x - _Punto2.h * _Punto1.x) / _Dx2
                         _PuntoTs.AzzeraValoriPunto()
                         _PuntoTs.Titolo(False) = 0.0
                         _PuntoTs.Entalpia(True) = _ht0
@@ -736,8 +738,8 @@ Public Class ClsPuntoSaturazione
                 If _EntalpiaTmin < T_min Then
                     ' Temperatura più bassa del Range calcolato
                     'definito da Entalpia del punto 1 e 2
-                    Dim hTmin As Single = _Punto1.x + ((cpa * (T_min - _Punto1.h) * _Dx2) / _Dh2)
-                    Dim Den As Single = -2499 + (1.2875 * T_min)
+                    Dim hTmin As Single = _Punto1.h - (_Punto1.x * _Dh2 / _Dx2) - (cpa * T_min)
+                    Dim Den As Single = Hvs + (cpv * T_min) - (_Dh2 / _Dx2)
                     _X_Inf = hTmin / Den
                     _PuntoTs.Etichetta(True) = "TT"
                     _PuntoTs.Titolo(False) = _X_Inf * 1000
@@ -849,6 +851,8 @@ Public Class ClsPuntoSaturazione
             Dim ts As Single = (Numeratore * _Psaturazione + A1) / (PcpAsec - (Denominatore * _Psaturazione))
             Dim DiffT As Single = Math.Abs(ts - TTentativo)
             If DiffT < 0.01 Then
+                _PuntoTs.UmiditaRelativa(False) = 100
+                _PuntoTs.Temperatura(True) = ts
                 Return Not (ts = 0)
             End If
 
@@ -857,6 +861,6 @@ Public Class ClsPuntoSaturazione
             i += 1
         Loop While i < 100
 
-        Return ValoreErrato
+        Return False
     End Function
 End Class

@@ -60,7 +60,7 @@ Public Class ClsPunto_CalcoloValori
 
 
         'Verifico validitò dei dati in ingresso e li assegno-----------------------
-        If T_cor = ValoreErrato Or UR_Cor = ValoreErrato Then
+        If (T_cor = ValoreErrato And x_cor = ValoreErrato) Or (UR_Cor = ValoreErrato And x_cor = ValoreErrato) Then
             'Manca uno dei dati di  temperatura / umidità relativa
             DatoErrore = "Errore: Mancano i dati di Temperatura e/o umidità relativa " & Mittente
             AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
@@ -68,7 +68,7 @@ Public Class ClsPunto_CalcoloValori
         Else
             ' Only the first supplied value in the order T, x, UR is range-checked here.
             If T_cor > ValoreErrato Then
-                If T_cor < -39 Or T_cor > 200 Then
+                If T_cor < -40 Or T_cor > 200 Then
                     ' temperatura errata
                     DatoErrore = "Errore: La temperatura deve essere compresa tra -40 e 200 °C " & Mittente
                     AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)

@@ -367,7 +367,7 @@ Public Class ClsRaffConDeumidificazione
                             _u = Punto1.x
                             _T2_TS = VbFunzioniPsicrometriche.EntalpiaAcquaLiquida(_TempBatt, PressAtm, 9)
 
-                            _TitoloAumento = _m + PotTot / Punto1.Portata.Massica_Unitaria
+                            _TitoloAumento = _m - PotTot / Punto1.Portata.Massica_Unitaria
                             C_PortataAcquaCondensa.Valore_Massico(True) = (PotTot - PotTerBat) / _T2_TS
                             _C2 = (_u) - (C_PortataAcquaCondensa.Massica_Unitaria / Punto1.Portata.Massica_Unitaria)
                             Punto2.Titolo() = _C2 * 1000
@@ -548,15 +548,15 @@ Public Class ClsRaffConDeumidificazione
                                 End If
                             End If
                         ElseIf Punto1.Portata.Massica_Unitaria > ValoreErrato And PotTerBat > ValoreErrato And PotTot > ValoreErrato And TempBatt > ValoreErrato Then
-                            _m = Punto1.h
-                            _u = Punto1.x
+                            _m = Punto2.h
+                            _u = Punto2.x
                             _T2_TS = VbFunzioniPsicrometriche.EntalpiaAcquaLiquida(_TempBatt, PressAtm, 9)
 
                             _TitoloAumento = _m + PotTot / Punto1.Portata.Massica_Unitaria
                             C_PortataAcquaCondensa.Valore_Massico(True) = (PotTot - PotTerBat) / _T2_TS
-                            _C2 = (_u) - (C_PortataAcquaCondensa.Massica_Unitaria / Punto1.Portata.Massica_Unitaria)
-                            Punto2.Titolo() = _C2 * 1000
-                            Punto2.Entalpia(True) = _TitoloAumento
+                            _C2 = (_u) + (C_PortataAcquaCondensa.Massica_Unitaria / Punto1.Portata.Massica_Unitaria)
+                            Punto1.Titolo() = _C2 * 1000
+                            Punto1.Entalpia(True) = _TitoloAumento
                         End If
 
                     Case Else
@@ -571,7 +571,8 @@ Public Class ClsRaffConDeumidificazione
                 End If
 
             Catch ex As Exception
-
+                MostraErrore(ex, "Calcola Trasformazione", "")
+                Return False
             End Try
 
         End If
@@ -642,7 +643,7 @@ Public Class ClsRaffConDeumidificazione
     Private Function VerificaEsattezzaDatiForniti(ByVal _Contavalori1 As Integer, ByVal _Contavalori2 As Integer) As Boolean
         If Not VerificaEsattezzaDatiBase(_Contavalori1, _Contavalori2, _DatoErrore) Then Return False
 
-        If _FatByPass > ValoreErrato And _TempBatt > ValoreErrato And PotTerBat > ValoreErrato And PortataP1(True) > ValoreErrato Then
+        If _FatByPass > ValoreErrato And _TempBatt > ValoreErrato And PotenzaBatteriaP > ValoreErrato And PortataP1(True) > ValoreErrato Then
             ' 4-Verificadati
             DatoErrore = _DatoErrore & "Troppi dati assegnati: Fattore ByPass, Temperatura Batteria, Potenza Batteria, Portata"
             AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
@@ -1132,7 +1133,8 @@ Public Class ClsRaffConDeumidificazione
             End If
 
         Catch ex As Exception
-
+            MostraErrore(ex, "Calcola Trasformazione", "")
+            Return False
         End Try
 
 

@@ -340,7 +340,7 @@ Public Class ClsRaffreddamentoTit_Cost
         ' Without T2 or UR2, a flow is required. The power is then needed by the branch that uses
         ' the enthalpy balance.
         If contaParametri = 0 And
-           Me.PortataP1(True) = ValoreErrato Then
+           (Me.PortataP1(True) = ValoreErrato Or Me.PotenzaTotaleP(False) = ValoreErrato) Then
             DatoErrore = "Dati Insufficienti"
             AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
             Return False

@@ -243,7 +243,7 @@ Public Class ClsRiscRaffTit_Cost
         Punto1.AggiungePortata(Punto1(True))
         Punto2.AggiungePortata(Punto2(True))
 
-        DatoErrore = If(_DatoErrore, "")
+        DatoErrore = ""
         ' Etichetta del verso e potenze della riga (C_Dati_Potenze, come ClsRiscaldamentoTit_Cost):
         ' a titolo costante la potenza è tutta sensibile, la latente è 0.
         TracciaBreve(True) = If(Riscaldamento, " Riscaldamento Titolo costante", " Raffreddamento Titolo costante")

@@ -134,6 +134,10 @@ Public Class ClsRiscaldamentoTit_Cost
         ' When Punto2 resolves from the values it already holds, power is flow times the enthalpy
         ' difference. The input checks and the constant-x step below are then skipped.
         If Punto2.RicalcolaValoriPunto() = True Then
+            If Me.PortataP1(True) > ValoreErrato Then
+                Punto1.Portata(True) = Me.PortataP1(True)
+            End If
+            Punto1.Portata.CalcolaValoriPortata()
             Dim PortataMassica As Single = Punto1.Portata.Massica_Unitaria
 
             PotTot = Math.Abs(PortataMassica * (Punto2.h - Punto1.h))
@@ -195,6 +199,11 @@ Public Class ClsRiscaldamentoTit_Cost
                     ' Power given, flow derived as |Q/(h2−h1)|. Example: Q 10 with h1 40 and h2 50
                     ' gives a flow of 1.
                     If deltaH > 0.0! Then
+                        If .h = Punto1.h Then
+                            DatoErrore = _DatoErrore & "T2 deve essere diversa da T1"
+                            AggiungiDatoErrore(DatoErrore, "Calcola Trasformazione")
+                            Return False
+                        End If
                         PotTot = deltaH
                         Punto1.Portata.Valore_Massico(True) = Math.Abs(deltaH / (.h - Punto1.h))
 
@@ -229,6 +238,10 @@ Public Class ClsRiscaldamentoTit_Cost
                         Return False
                     End If
 
+                Else
+                    DatoErrore = _DatoErrore & "Dati Insufficienti"
+                    AggiungiDatoErrore(DatoErrore, "Calcola Trasformazione")
+                    Return False
                 End If
             End With
 
@@ -364,6 +377,7 @@ Public Class ClsRiscaldamentoTit_Cost
         End If
 
         If UmiditaRelativaP2(False) > ValoreErrato And
+           UmiditaRelativaP1(False) > ValoreErrato And
            UmiditaRelativaP2(False) > UmiditaRelativaP1(False) Then
             DatoErrore = "La UR2 deve essere minore di UR1"
             AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)

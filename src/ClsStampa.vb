@@ -99,8 +99,8 @@ Public Class ClsStampa
 
     Friend Sub cmdPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Show a PrintDialog to print the document.
-        Dim pd As PrintDialog = New PrintDialog()
-        Dim doc As PrintDocument = New PrintDocument()
+        Using pd As PrintDialog = New PrintDialog()
+        Using doc As PrintDocument = New PrintDocument()
         With pd
             ' Only whole-document printing to a printer is offered; no file output, selection or
             ' page range.
@@ -119,6 +119,8 @@ Public Class ClsStampa
             doc.DocumentName = "Grafico a torta"
             doc.Print()
         End If
+        End Using
+        End Using
     End Sub
 
     Private Sub PrintDocument_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)

@@ -196,7 +196,8 @@ Public Class ClsStampa_DatiGenerali
             End With
             Return True
         Catch ex As Exception
-
+            MostraErrore(ex, "Stampa Inizio Pagina 1 " & ex.StackTrace, "")
+            Return False
         End Try
         Return True
     End Function
@@ -508,6 +509,9 @@ Public Class ClsStampa_DatiGenerali
         Dati_Stampa.AllineamentoF = StringAlignment.Near
         Dati_Stampa.RapportoAltezzaRiga = 1
         StampaTestoCor(Dati_Stampa, e)
+        F.Dispose()
+        FCor.Dispose()
+        PennaCor.Dispose()
         Return True
 
     End Function
@@ -836,6 +840,7 @@ Public Class ClsStampa_DatiGenerali
                 End With
             End With
             .DocumentName = "Diagramma Psicrometrico - " & TipoDiagramma
+            RemoveHandler .PrintPage, AddressOf StampaGrafico_StampaPagina
             AddHandler .PrintPage, AddressOf StampaGrafico_StampaPagina
         End With
         Dim PSD As New System.Windows.Forms.PageSetupDialog
@@ -851,17 +856,20 @@ Public Class ClsStampa_DatiGenerali
             StampaGrafico.DefaultPageSettings.Margins = PSD.PageSettings.Margins
             StampaGrafico.DefaultPageSettings.PrinterSettings = PSD.PrinterSettings
         End If
+        PSD.Dispose()
         Try
             frmStampa_01.Document = StampaGrafico
             frmStampa_01.ShowDialog()
         Catch ex As Exception
             MostraErrore(ex, "Stampa", "")
+        Finally
+            frmStampa_01.Dispose()
         End Try
     End Sub
     ''' <summary>
     ''' PrintPage handler for the chart. HasMorePages is never set, so the chart always prints on a
     ''' single page. The zoom state is copied first so the printed chart matches the zoom shown on
-    ''' screen. An error here is not reported and leaves the page without the chart.
+    ''' screen. An error here is shown through MostraErrore and leaves the page without the chart.
     ''' </summary>
     Friend Sub StampaGrafico_StampaPagina(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
 
@@ -874,7 +882,7 @@ Public Class ClsStampa_DatiGenerali
             Grafico_Psico.StampaGrafico(GrafTemp, "S", StampaGrafico)
             GrafTemp.Dispose()
         Catch ex As Exception
-
+            MostraErrore(ex, "Stampa Grafico", "")
         End Try
     End Sub
 

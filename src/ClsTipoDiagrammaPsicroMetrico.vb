@@ -281,7 +281,7 @@ Public Class ClsTipoDiagrammaPsicroMetrico
         ElseIf TipoDiagramma = 2 Then
 
             'Calcolo il punto A  (come primo punto a sinistra)
-            X_puntoA = XMin : t = TMin : H_PuntoA = EntalpiaAria(t, X_puntoA, 9)
+            X_puntoA = XMin / 1000 : t = TMin : H_PuntoA = EntalpiaAria(t, X_puntoA, 9)
 
             'Calcolo il punto B (ho già la X minima e prendo come T la temperatura minima e traslo di DHXMin
             Tin = t : X_puntoB = X_puntoA : H_PuntoB = EntalpiaAria(Tin, X_puntoB, 9) - DHXmin / 15
@@ -309,7 +309,7 @@ Public Class ClsTipoDiagrammaPsicroMetrico
         Else
             X_puntoA = 0
             Dim TempIniziale As Single = TMin
-            H_PuntoD = EntalpiaAria(TempIniziale, X_puntoA, 9)
+            H_PuntoA = EntalpiaAria(TempIniziale, X_puntoA, 9)
 
         End If
     End Sub

@@ -137,7 +137,7 @@ Public Class ClsTrasformazioneComplessa
         .Item("DisegnaTrasformazione") = _DisegnaTrasf_Comp
         .Item("Tipolinea") = _TipoLinea
         .Item("ColoreLinea") = _ColoreLinea
-        .Item("SpessoreLinea") = _SpessoreLinea
+        .Item("SpessoreLinea") = SpessoreLinea
       End With
       VbAvvioPsicrometrico.DsCalcoli.TrasformazioneComplessa.Rows.Add(Riga)
       Return True

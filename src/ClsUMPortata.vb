@@ -28,7 +28,7 @@ Public Class ClsUMPortata
             _Codice = value
             ' If the code is not found, Nome, TipoPortata and the conversion factor keep their
             ' previous values.
-            TrovaDati()
+            CalcoloEffettuato = TrovaDati()
         End Set
     End Property
 

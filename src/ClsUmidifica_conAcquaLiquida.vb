@@ -312,7 +312,7 @@ Public Class ClsUmidifica_conAcquaLiquida
                     TempAcq_Iniet = _TempAcq_Iniet
                     EntAcq_Iniet = EntalpiaAcquaLiquida(TempAcq_Iniet, PressAtm, 9)
                 End If
-                EntAcq_Reint = EntalpiaAcquaLiquida(TempAcq_Reint, PressAtm, 9)
+                EntAcq_Reint = EntalpiaAcquaLiquida(_TempAcq_Reint, PressAtm, 9)
                 '
                 _Temp_bu1 = Punto1.t_Bu
                 _h_b1 = EntalpiaAcquaLiquida(_TempAcq_Reint, PressAtm, 9)
@@ -402,7 +402,7 @@ Public Class ClsUmidifica_conAcquaLiquida
                                         Call AggiungiDatoErrore(Me.DatoErrore, _DatoErrore_Routine)
                                         Return False
                                     End If
-                                ElseIf _PortAcq_Reint > ValoreErrato Then
+                                ElseIf _PortAcq_Reint > ValoreErrato And Punto1.Portata.Massica_Unitaria > ValoreErrato Then
                                     ' This is the same water mass balance as above. It needs the
                                     ' point 1 air flow.
                                     Punto2.Titolo(False) = 1000 * (Me.C_PortataAcquaReintegro.Massica_Unitaria / Punto1.Portata.Massica_Unitaria + Punto1.x)
@@ -435,7 +435,7 @@ Public Class ClsUmidifica_conAcquaLiquida
                                         ' then gives infinity or NaN rather than an exception.
                                         Me.C_PortataAcquaIniettata.Valore_Massico(True) = _PotAcq_Iniet / (_Cpa_bf - _h_bm)
                                         If _PortAcq_Reint > ValoreErrato Then
-                                            Punto2.Entalpia(False) = Me.C_PortataAcquaReintegro.Massica_Unitaria * _h_b1 + Me.C_PortataAcquaIniettata.Massica_Unitaria * (_Cpa_bf - _h_bm) + Punto1.Portata.Massica_Unitaria * Punto1.h
+                                            Punto2.Entalpia(False) = Punto1.h + Me.C_PortataAcquaReintegro.Massica_Unitaria / Punto1.Portata.Massica_Unitaria * _h_b1 + PotAcq_Iniet / Punto1.Portata.Massica_Unitaria
                                             Punto2.Titolo(False) = 1000 * (Me.C_PortataAcquaReintegro.Massica_Unitaria / Punto1.Portata.Massica_Unitaria + Punto1.x)
                                         End If
                                     End If
@@ -572,7 +572,7 @@ Public Class ClsUmidifica_conAcquaLiquida
                     ' For example, 2 kg/s × 0.005 = 0.01 kg/s.
                     If Me.C_PortataAcquaReintegro(True) = ValoreErrato And Me.C_PortataAcquaReintegro.Valore_Massico(True) = ValoreErrato Then Me.C_PortataAcquaReintegro.Valore_Massico(True) = Punto1.Portata.Massica_Unitaria * _x_b3_meno_x_b1
                     '
-                    If (_TempAcq_Iniet > ValoreErrato And _PotAcq_Iniet = ValoreErrato) And Me.C_PortataAcquaIniettata.Valore_Massico(True) Then
+                    If (_TempAcq_Iniet > ValoreErrato And _PotAcq_Iniet = ValoreErrato) And Me.C_PortataAcquaIniettata(True) = ValoreErrato And Me.C_PortataAcquaIniettata.Valore_Massico(True) = ValoreErrato Then
                         TempAcq_Iniet = _TempAcq_Iniet
 
                         _Cpa_bf = 4.187 * _TempAcq_Iniet
@@ -710,7 +710,7 @@ Public Class ClsUmidifica_conAcquaLiquida
             _Punto2.AzzeraValoriCalcolati()
 
             ' Per ricavare la entalpia e quindi il titolo, occorre individuare la temperatura. Pertanto inizializza un punto con titolo incognito e con umidità relativa nota.
-            Dim _h_Iniz As Single = _Punto1.h + Punto1.x * 4.187 * _Temp_bacino + _PortIniet / _PortA * 4.187 * (_TempIniet - _Temp_bacino)
+            Dim _h_Iniz As Single = _Punto1.h - Punto1.x * 4.187 * _Temp_bacino + _PortIniet / _PortA * 4.187 * (_TempIniet - _Temp_bacino)
             ' Fixed-point iteration. It starts at the point 1 enthalpy with the given relative
             ' humidity and recomputes h from the current x. It stops when the change is below
             ' 0.001 kJ/kg, and returns False after 50 passes.

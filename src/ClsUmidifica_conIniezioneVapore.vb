@@ -252,6 +252,7 @@ Imports DiagrammaPsicrometrico.VbFunzioniPsicrometriche
         'lascia temperatura acqua di Reintegro
         If Me.TemperaturaAcquaReintegro(True) > ValoreErrato Then Me.TempAcq_Reint = Me.TemperaturaAcquaReintegro(True)
         If _PotSca > ValoreErrato Then PotSca = _PotSca
+        If _EntVap_Iniet > ValoreErrato Then EntVap_Iniet = _EntVap_Iniet
         If _TempVap_Iniet > ValoreErrato Then
             TempVap_Iniet = _TempVap_Iniet
             ' Without a steam temperature, the specific volume is taken for saturated steam at
@@ -306,7 +307,7 @@ Imports DiagrammaPsicrometrico.VbFunzioniPsicrometriche
                             Else
                                 'usare umidita relativa
                                 If Punto2.UmiditaRelativa(True) > ValoreErrato Then
-                                    If Punto1.Portata.Massica_Unitaria > ValoreErrato Then
+                                    If Punto1.Portata.Massica_Unitaria > ValoreErrato And C_PortataVapore.Massica_Unitaria > ValoreErrato Then
                                         ' The titolo comes from the steam-to-air flow ratio, so
                                         ' this path yields a value only when both flows are known.
                                         Punto2.Titolo(False) = 1000.0F * (Punto1.x + (C_PortataVapore.Massica_Unitaria / Punto1.Portata.Massica_Unitaria))

@@ -170,9 +170,14 @@ Public Class ClsUmiditaRelativaCostante
             If Punto2.CalcoloEffettuato = False Then
               DatoErrore = _DatoErrore & "Errore nel calcolo del punto 2"
               AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
+              r = False
+              GoTo uscita
             End If
           Catch ex As Exception
-
+            DatoErrore = _DatoErrore & "Errore nel calcolo del punto 2"
+            AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
+            r = False
+            GoTo uscita
           End Try
           ' *******************************************************************************************
           ContaGiusto = 0
@@ -413,9 +418,9 @@ uscita:
       AggiungiRigaPunti_UR_Costante(Punto1.UR, Punto1.T, Punto1.h, Punto1.x)
 
       ' legge tutti i punti in tabella dt in tabella dT
-      Do
-        ' A Do...Loop Until runs its body at least once, so at least one intermediate point is
-        ' always added between the first and last rows.
+      Do While PuntoSuccessivoT > T2
+        ' The condition is tested before the body, so only intermediate points warmer than
+        ' point 2 are added between the first and last rows.
         Dim Pm As Single = PressioneSaturazione_Tab(PuntoSuccessivoT, 5, True)
         ' Each intermediate humidity ratio uses the inlet relative humidity, so the plotted curve
         ' stays at constant relative humidity.
@@ -425,7 +430,7 @@ uscita:
         AggiungiRigaPunti_UR_Costante(UR1, PuntoSuccessivoT, ee, xx)
         'incrementa la temperatura di dt
         PuntoSuccessivoT += dt
-      Loop Until PuntoSuccessivoT <= T2
+      Loop
       'aggiunge l'ultimo punto
       AggiungiRigaPunti_UR_Costante(Punto2.UR, Punto2.T, Punto2.h, Punto2.x)
     Catch ex As Exception

@@ -231,13 +231,13 @@ Public Class ClsPortata_Punto
         '----------------------------
 
         Try
-            If _TipoPortata = "M" And _Valore_Fornito >= 0 Then
+            If _TipoPortata = "M" And _Valore_Fornito > ValoreErrato Then
                 Massica_Unitaria = _Valore_Fornito * PortataUnitaria   'Calcolo Portata Massica Unitaria
-            ElseIf _TipoPortata = "M" And _Valore_Massico >= 0 Then
+            ElseIf _TipoPortata = "M" And _Valore_Massico > ValoreErrato Then
                 Massica_Unitaria = _Valore_Massico
-            ElseIf _TipoPortata = "V" And _Valore_Fornito >= 0 Then
+            ElseIf _TipoPortata = "V" And _Valore_Fornito > ValoreErrato Then
                 Volumetrica_Unitaria = _Valore_Fornito * PortataUnitaria   'Calcola Portata Volumetrica Unitaria
-            ElseIf _TipoPortata = "V" And _Valore_Massico >= 0 Then
+            ElseIf _TipoPortata = "V" And _Valore_Massico > ValoreErrato Then
                 ' A mass value is always taken as a mass flow, whatever the unit type.
                 Massica_Unitaria = _Valore_Massico
             Else
@@ -262,11 +262,11 @@ Public Class ClsPortata_Punto
         ' With no positive specific volume, no conversion is done and only one of the two flows
         ' stays set. The result is still True.
         If VolumeSpecificoUsato > 0 Then
-            If Massica_Unitaria >= 0 Then
+            If Massica_Unitaria > ValoreErrato Then
                 ' For example, 1 kg/s at 0.816 m3/kg gives 0.816 m3/s, and Valore_m3_h reports
                 ' 2937.6.
                 Volumetrica_Unitaria = Massica_Unitaria * VolumeSpecificoUsato
-            ElseIf Volumetrica_Unitaria >= 0 Then
+            ElseIf Volumetrica_Unitaria > ValoreErrato Then
                 Massica_Unitaria = Volumetrica_Unitaria / VolumeSpecificoUsato
             Else
                 MsgBox("Colume Specifico non definot", vbCritical, "Calcolo Portata")
@@ -361,7 +361,7 @@ Public Class ClsPortateAria_Zona
         Get
             AggiornaValoriTot()
             AggiornaValoriRici()
-            If _Rici = ValoreErrato Or _Tot = ValoreErrato Then
+            If _Rici = ValoreErrato Or _Tot = ValoreErrato Or _Tot = 0 Then
                 Return ValoreErrato
             Else
                 ' The ratio is rounded to 4 decimals before scaling. For example, 1/3 gives 0.3333
@@ -375,7 +375,7 @@ Public Class ClsPortateAria_Zona
         Get
             AggiornaValoriTot()
             AggiornaValoriRica()
-            If _Rica = ValoreErrato Or _Tot = ValoreErrato Then
+            If _Rica = ValoreErrato Or _Tot = ValoreErrato Or _Tot = 0 Then
                 Return ValoreErrato
             Else
                 Return Round(_Rica / _Tot, 4) * 100

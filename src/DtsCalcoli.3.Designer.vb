@@ -221,7 +221,7 @@ Partial Public Class DtsCalcoli
             Me.columnC_X.ReadOnly = true
             Me.columnC_X.Caption = "C_PuntoIn_X"
             Me.columnC_Qm.ReadOnly = true
-            Me.columnC_Qm.Caption = "C_PuntoIn_H"
+            Me.columnC_Qm.Caption = "C_PuntoIn_Qm"
             Me.columnC_CodiceLavoro.ReadOnly = true
             Me.columnC_CodiceLavoro.MaxLength = 8
             Me.columnC_CodiceTrasformazione.ReadOnly = true

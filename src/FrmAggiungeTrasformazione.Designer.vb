@@ -83,7 +83,7 @@ Partial Class FrmAggiungeTrasformazione
         Me.CmbDatiTrasformazione.Location = New System.Drawing.Point(12, 62)
         Me.CmbDatiTrasformazione.Name = "CmbDatiTrasformazione"
         Me.CmbDatiTrasformazione.Size = New System.Drawing.Size(298, 23)
-        Me.CmbDatiTrasformazione.Sorted = True
+        Me.CmbDatiTrasformazione.Sorted = False
         Me.CmbDatiTrasformazione.TabIndex = 83
         '
         'LstDatiTrasformazione

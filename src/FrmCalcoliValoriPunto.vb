@@ -232,7 +232,7 @@ Public Class FrmCalcoliValoriPunto
             Me.CkLinee.Enabled = False
             Me.CkGrafico.Enabled = False
         End If
-        If sender.focus = False Then Exit Sub
+        If sender.ContainsFocus = False Then Exit Sub
 
         CalcolaValori()
     End Sub

@@ -108,6 +108,9 @@ Public Class FrmCollegaPunti
                 Ck_Punto1.Select()
             Else
                 CodicePunto3 = CodiceScelto
+                ClasseCorrente.Punto3.AzzeraValoriForniti()
+                ClasseCorrente.Punto3.ParametroCollegato = Me.ParametroCollegato
+                ClasseCorrente.Punto3.CodicePuntoCollegato = CodiceScelto
                 EtiPunto3.Text = GrdPuntiTrattamentoCor.Item(1, GrdPuntiTrattamentoCor.CurrentCell.RowIndex).Value.ToString
             End If
         Catch ex As Exception

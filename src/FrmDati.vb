@@ -49,7 +49,7 @@ Public Class FrmDati
                 ' The default answer is "S", so Enter confirms. Cancel returns an empty string,
                 ' which leaves the treatment in place.
                 CI = InputBox("Elimino la trasformazione corrente?", "Attenzione", "S")
-                If CI.ToUpper = "S" Then
+                If CI.ToUpper = "S" AndAlso LstTrattamenti.SelectedItem IsNot Nothing Then
                     CodiceTrasf = LstTrattamenti.SelectedItem("CodiceTRasformazione")
                     CancellaTrasformazioneDatasetCor(CodiceTrasf)
                     FrmGrafico.Grafico.Refresh()

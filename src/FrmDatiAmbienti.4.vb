@@ -109,6 +109,10 @@ Partial Public Class FrmDatiAmbienti
             Case "TxtNumeroRicambioAriaEsterna" : C_Ambiente.NumeroRicambiAriaEsterna(EffettuaCalcolo) = C_Ambiente.ValoreErrato
             Case "TxtPortataRicambioAria" : C_Ambiente.PortataRicambioAriaP(EffettuaCalcolo) = C_Ambiente.ValoreErrato
             Case "TxtTemperaturaImm" : C_Ambiente.TemperaturaPIm(EffettuaCalcolo) = C_Ambiente.ValoreErrato
+            Case "TxtTemperaturaI" : C_Ambiente.TemperaturaPi() = C_Ambiente.ValoreErrato
+            Case "TxtURI" : C_Ambiente.UmiditaRelativaPi() = C_Ambiente.ValoreErrato
+            Case "TxtPotenzaSensibile" : C_Ambiente.PotenzaSensibileP() = C_Ambiente.ValoreErrato
+            Case "TxtPotenzaLatente" : C_Ambiente.PotenzaLatenteP() = C_Ambiente.ValoreErrato
             Case Else : MsgBox("Manca controllo " & sender.name, MsgBoxStyle.OkOnly, "Attenzione : Assegna Valore errato")
         End Select
 

@@ -39,6 +39,8 @@ Public Class FrmDatiClimatici
         Me.GrdRegioni.DataSource = VbAvvioPsicrometrico.CAV_DatiClimatici.TabRegione
         Me.GrdProvince.DataSource = VbAvvioPsicrometrico.CAV_DatiClimatici.TabProvince
 
+        FontDGVDati.Dispose()
+
         Exit Sub
 L0:
         ShowError()

@@ -273,7 +273,7 @@ Err_Bindings:
     End Sub
 
     Private Sub DisegnaGrafico(ByRef e As Graphics)
-        Dim myPen As Pen = New Pen(Color.Blue, 2)  'colore linee e spessore
+        Using myPen As Pen = New Pen(Color.Blue, 2)  'colore linee e spessore
         myPen.Width = 0.5
         Dim CenterPoint As New Rectangle
 
@@ -371,7 +371,7 @@ Err_Bindings:
                 ' Y is flipped back so text is not drawn upside down; label Y values are therefore
                 ' negated.
                 .ScaleTransform(1, -1)
-                Dim DrawFont As New Font("Microsoft Sans Serif", 5)
+                Using DrawFont As New Font("Microsoft Sans Serif", 5)
                 Dim Dim_etichetta As New SizeF
                 Dim TestoRect As New Rectangle
 
@@ -397,6 +397,7 @@ Err_Bindings:
                 TestoRect.X = Tmin
                 TestoRect.Y = -Xmin
                 .DrawString("P", DrawFont, Brushes.Black, TestoRect)
+                End Using
 
             Catch xx As Exception
             End Try
@@ -414,6 +415,7 @@ Err_Bindings:
 
             End Try
         End With
+        End Using
 
     End Sub
 

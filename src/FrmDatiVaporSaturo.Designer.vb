@@ -157,7 +157,7 @@ Partial Class FrmDatiVaporSaturo
         '
         Me.h_vs.DataPropertyName = "h_vs"
         DataGridViewCellStyle8.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        DataGridViewCellStyle8.NullValue = "N2"
+        DataGridViewCellStyle8.Format = "N2"
         DataGridViewCellStyle8.Padding = New System.Windows.Forms.Padding(0, 0, 10, 0)
         Me.h_vs.DefaultCellStyle = DataGridViewCellStyle8
         Me.h_vs.HeaderText = "hvs  (kJ/kg)"
@@ -168,7 +168,7 @@ Partial Class FrmDatiVaporSaturo
         '
         Me.h_s.DataPropertyName = "h_s"
         DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        DataGridViewCellStyle9.NullValue = "N1"
+        DataGridViewCellStyle9.Format = "N1"
         DataGridViewCellStyle9.Padding = New System.Windows.Forms.Padding(0, 0, 10, 0)
         Me.h_s.DefaultCellStyle = DataGridViewCellStyle9
         Me.h_s.HeaderText = "hs  (kJ/kg)"

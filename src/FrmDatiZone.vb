@@ -89,6 +89,8 @@ gesterr:
         ElseIf CAV_ProgettoCor.Zone.Count = 0 Then
             C_ZonaCor = New ClsZona(CAV_ProgettoCor.CodiceProgetto, "")
             CAV_ProgettoCor.Zone.Add(C_ZonaCor)
+        Else
+            C_ZonaCor = CAV_ProgettoCor.Zone(0)
         End If
         EtiDescrizioneProgetto.Text = CAV_ProgettoCor.DescrizioneBreve
         EtiCodiceZona.Text = C_ZonaCor.CodiceZona

@@ -315,10 +315,10 @@ Partial Public Class FrmLavoro
 
     ''' <summary>
     ''' Rejects two pairs of options that cannot be chosen together. The first conflict found sets
-    ''' the message and returns False. When neither pair conflicts, EtiErrore keeps whatever text it
-    ''' had.
+    ''' the message and returns False. When neither pair conflicts, EtiErrore is left empty.
     ''' </summary>
     Private Function VerificaControlliSelezionati() As Boolean
+        EtiErrore.Text = ""
         If CkPortataAria.Checked And CkTemperaturaIm.Checked Then
             EtiErrore.Text = "Impossiblie selezionare contemporanemanete Portata Aria e Temperatura Immissione"
             Return False

@@ -69,8 +69,11 @@ Public Class FrmProvaClasse
         Next
 
         g.Flush()
+        g.Dispose()
 
+        Dim vecchia As Image = imgPreview.Image
         imgPreview.Image = b
+        If vecchia IsNot Nothing Then vecchia.Dispose()
 
 
     End Sub

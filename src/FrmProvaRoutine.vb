@@ -26,9 +26,12 @@ Public Class FrmProvaRoutine
         Dim Valore2 As Single
 
 
-        ValoreIniziale = Single.Parse(TxtValoreIniziale.Text)
-        ValoreFinale = Single.Parse(TxtValoreFinale.Text)
-        ValoreIntervallo = Single.Parse(TxtIntervallo.Text)
+        If Not Single.TryParse(TxtValoreIniziale.Text, ValoreIniziale) _
+            OrElse Not Single.TryParse(TxtValoreFinale.Text, ValoreFinale) _
+            OrElse Not Single.TryParse(TxtIntervallo.Text, ValoreIntervallo) Then
+            MessageBox.Show("Inserire valori numerici validi.")
+            Exit Sub
+        End If
 
 
         ' A step of zero would never advance the loop.

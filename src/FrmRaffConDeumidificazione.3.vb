@@ -130,7 +130,7 @@ Partial Public Class FrmRaffConDeumidificazione
                     End If
                     Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
                     AggiornaCaselleTesto(True)
-                    CmbUnitaMisura.SelectedItem("CodiceUM") = C_RaffConDeumidificazione.PortataCodiceUM(False)
+                    CmbUnitaMisura.SelectedValue = C_RaffConDeumidificazione.PortataCodiceUM(False)
 
                     CmbDatiIngresso.SelectedIndex = 0
                     Ricalcola()
@@ -416,7 +416,7 @@ A:
         Try
 
             Select Case CStr(sender.name)
-                Case "CkGrafico"
+                Case "CkTrasformazione"
                     C_RaffConDeumidificazione.DisegnaLinee(True) = CkTrasformazione.Checked
                     AggiornaDisegnaLineeDatasetCor(CkTrasformazione.Checked)
                 Case "CkPunti"

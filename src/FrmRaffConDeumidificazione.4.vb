@@ -62,11 +62,14 @@ Partial Public Class FrmRaffConDeumidificazione
                 TxtTemperatura2.Visible = Not sender.Checked
                 TxtUR2.Visible = Not sender.Checked
         End Select
-        ' While either point is locked, the data combo and the test data button follow the box
-        ' that has just changed.
+        ' While either point is locked, the data combo and the test data button stay disabled.
+        ' They are enabled again only when no point is locked.
         If CkBloccatoPunto1.Checked Or CkBloccatoPunto2.Checked Then
-            CmbDatiIngresso.Enabled = Not sender.Checked
-            CmdDatiProva.Enabled = Not sender.Checked
+            CmbDatiIngresso.Enabled = False
+            CmdDatiProva.Enabled = False
+        Else
+            CmbDatiIngresso.Enabled = True
+            CmdDatiProva.Enabled = True
         End If
         ' The model's lock flag is written only when the user clicked this box. When
         ' BloccaTestiCollegati or CmdScegliPunto1_Click copy the flag from the model into the box,

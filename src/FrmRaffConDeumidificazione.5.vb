@@ -64,8 +64,8 @@ Partial Public Class FrmRaffConDeumidificazione
         '-------------Assegna le variabili------------------
         If N = 3 Then
             ' Three point 2 quantities over-determine the state, so the error label shows and the
-            ' point 1, water data and point 2 boxes are locked. Only the N < 2 branch unlocks them
-            ' again, so dropping from three checks to two leaves them locked.
+            ' point 1, water data and point 2 boxes are locked. The N = 2 and N < 2 branches unlock
+            ' them again.
             EtiErrorePunto2.Visible = True
             TxtTemperatura2.Enabled = False
             TxtTitolo2.Enabled = False
@@ -74,6 +74,12 @@ Partial Public Class FrmRaffConDeumidificazione
             GrpPunto1.Enabled = False
 
         ElseIf N = 2 Then
+            EtiErrorePunto2.Visible = False
+            TxtTemperatura2.Enabled = True
+            TxtTitolo2.Enabled = True
+            TxtUR2.Enabled = True
+            GrpDatiAcqua.Enabled = True
+            GrpPunto1.Enabled = True
             ' With point 2 fixed by two quantities, bypass factor and coil temperature cannot also
             ' be given.
             CkFattoreByPass.Enabled = False

@@ -499,6 +499,9 @@ L0:
         If CkBloccatoPunto1.Checked = True Then
             CmbDatiIngresso.Enabled = Not sender.Checked
             CmddatiProva.Enabled = Not sender.Checked
+        Else
+            CmbDatiIngresso.Enabled = True
+            CmddatiProva.Enabled = True
         End If
 
         ' Only a click by the user writes the state back into the point. When the box is set from

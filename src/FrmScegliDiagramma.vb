@@ -3,9 +3,9 @@ Public Class FrmScegliDiagramma
     Private Sub FrmScegliDiagramma_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         LstTipoDiagramma.DataSource = DsMat.TipoDiagramma
-        ' Setting DataSource has already raised SelectedIndexChanged; this then selects the second
-        ' row, and fails if the table holds fewer than two rows.
-        LstTipoDiagramma.SelectedIndex = 1
+        ' Setting DataSource has already raised SelectedIndexChanged and selected the first row;
+        ' this then selects the second row when the table holds one.
+        If LstTipoDiagramma.Items.Count > 1 Then LstTipoDiagramma.SelectedIndex = 1
 
     End Sub
 
@@ -41,7 +41,7 @@ Public Class FrmScegliDiagramma
 
         ' Each item is a bound row, read by column name.
         EtiQuota.Text = LstTipoDiagramma.SelectedItem("Quota").ToString
-        EtiPressioneAtmosferica.Text = LstTipoDiagramma.SelectedItem("Press_Atmosferica")
+        EtiPressioneAtmosferica.Text = LstTipoDiagramma.SelectedItem("Press_Atmosferica").ToString
         EtiTempMassima.Text = LstTipoDiagramma.SelectedItem("TemperaturaMax").ToString
         EtiTempMinima.Text = LstTipoDiagramma.SelectedItem("TemperaturaMin").ToString
         EtiTitoloMassimo.Text = LstTipoDiagramma.SelectedItem("TitoloMax").ToString

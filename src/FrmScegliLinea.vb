@@ -21,6 +21,7 @@ Public Class FrmScegliLinea
         '==============================
         _ColoreLinea = ColoreLinea
         _Spessorelinea = Spessorelinea
+        _ColorePunto = ColorePunto
         EtiColoreLinea.BackColor = Color.FromArgb(_ColoreLinea)
         PctGraficoLinea.Refresh()
 
@@ -99,10 +100,11 @@ Fine:
             Dim y1 As Single = x1
             Dim x2 As Single = PctGraficoLinea.Width - 2 * x1
             Dim Y2 As Single = PctGraficoLinea.Height / 2
-            Dim pen As New Pen(colore, 0)
-            ' Width comes straight from the trackbar, so it stays in its 1 to 5 range.
-            pen.Width = Spessorelinea
-            graphobj.DrawLine(pen, x1, Y2, x2, Y2)
+            Using pen As New Pen(colore, 0)
+                ' Width comes straight from the trackbar, so it stays in its 1 to 5 range.
+                pen.Width = Spessorelinea
+                graphobj.DrawLine(pen, x1, Y2, x2, Y2)
+            End Using
 
         Catch ex As Exception
             VBFunzioniGenerali.MostraErrore(ex, "Disegna griglia Grafico", "")

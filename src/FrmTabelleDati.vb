@@ -178,6 +178,7 @@ Partial Public Class FrmTabelleDati
 
         ' Both SelectedIndexChanged and Click are handled, so one mouse selection can rebind the
         ' grid twice to the same table.
+        If LstTabelleDsCalcoli.SelectedItem Is Nothing Then Exit Sub
         TabSelezionata = LstTabelleDsCalcoli.SelectedItem.ToString
         Try
             GrdTabelle.DataSource = VbAvvioPsicrometrico.DsCalcoli.Tables(TabSelezionata)
@@ -197,10 +198,10 @@ Partial Public Class FrmTabelleDati
         ' Item("CodiceDiagramma"), as a DataRowView from a bound table does.
         Dim CodiceDiagramma As String
 
-        ' This is a late-bound call, so it needs Option Strict Off. Focus() moves focus to the
-        ' combo and returns False when it cannot take it, for example before it is visible.
+        ' This is a late-bound call, so it needs Option Strict Off. Focused is False when the
+        ' combo does not have focus, for example when data binding changes the selection.
         ' Selection changes raised then are ignored, and no filter is applied.
-        If sender.focus = False Then Exit Sub
+        If sender.Focused = False Then Exit Sub
 
         '  carico i dati relativi al diagramma richiesto
         '  leggo il codice del diagramma dalla barra di selezione dei diagrammi         

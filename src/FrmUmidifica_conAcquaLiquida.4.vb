@@ -161,6 +161,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
             ' enabling done above. Only the box opposite to the checked one is disabled, never the
             ' checked one.
             CkRendimentoUmidificazione.Enabled = False
+            CkUR2.Enabled = True
         ElseIf CkRendimentoUmidificazione.Checked = True Then
             CkUR2.Enabled = False
         Else

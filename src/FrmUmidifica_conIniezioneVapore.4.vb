@@ -58,8 +58,8 @@ CkBloccatoPunto1.CheckedChanged, CkBloccatoPunto2.CheckedChanged
                 TxtEtichetta2.Enabled = Not sender.Checked
                 CkTemperatura2.Enabled = Not sender.Checked
                 CkUR2.Enabled = Not sender.Checked
-                TxtTemperatura2.Visible = Not sender.Checked
-                TxtUR2.Visible = Not sender.Checked
+                TxtTemperatura2.Visible = Not sender.Checked AndAlso CkTemperatura2.Checked
+                TxtUR2.Visible = Not sender.Checked AndAlso CkUR2.Checked
 
 
         End Select
@@ -127,7 +127,7 @@ CkBloccatoPunto1.CheckedChanged, CkBloccatoPunto2.CheckedChanged
     End Sub
     Private Sub CmdCalcolaValori_Punto_Click(sender As Object, e As EventArgs) Handles CmdCalcolaPunto1.Click, _
         TxtTemperatura1.MouseDoubleClick, TxtUR1.MouseDoubleClick, _
-CmdCalcolaPunto2.MouseClick, TxtTemperatura2.MouseDoubleClick, TxtUR2.MouseDoubleClick
+CmdCalcolaPunto2.Click, TxtTemperatura2.MouseDoubleClick, TxtUR2.MouseDoubleClick
 
         'il bottone e le caselle permettono di azzerare parzialmente il punto associato
         'e di ricalcolare. I valori delle caselle non bloccate viene ricalcolato.

@@ -167,8 +167,10 @@ Public Class ColorLabel
 
         ' The text starts 30 pixels right of the swatch and 5 up, to line the 12-point text up
         ' with the 10-pixel box.
-        G.DrawString(Me.Text, New Font("Microsoft Sans Serif", 12, FontStyle.Regular), _
-                     Brushes.Black, Me.Location.X + 30, Me.Location.Y - 5)
+        Using LabelFont As New Font("Microsoft Sans Serif", 12, FontStyle.Regular)
+            G.DrawString(Me.Text, LabelFont, _
+                         Brushes.Black, Me.Location.X + 30, Me.Location.Y - 5)
+        End Using
 
     End Sub
 

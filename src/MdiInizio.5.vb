@@ -147,11 +147,11 @@ Partial Public Class MdiInizio
 
         Dim Quota As Integer
         ' CInt rounds to the nearest integer, with halves going to even. The limits are updated
-        ' only when QuotaCorrente differs from that rounded value. For example, 120.5 rounds to
-        ' 120, so both limit sets receive 120.5.
+        ' whenever QuotaCorrente differs from the altitude they already hold. For example, 120.5
+        ' rounds to 120 in Quota, while both limit sets receive 120.5.
         Quota = CInt(QuotaCorrente)
 
-        If Quota = QuotaCorrente Then
+        If DatiLimitiDiagramma.Quota = QuotaCorrente AndAlso DatiLimitiDiagrammaCo.Quota = QuotaCorrente Then
             Exit Sub
         Else
             ' Both limit sets get the same altitude so they stay in step.

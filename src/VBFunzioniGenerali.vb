@@ -109,7 +109,7 @@ Module VBFunzioniGenerali
         Else
             NomeFunzion = Posizione
         End If
-        MessageBox.Show(NomeFunzione & " -- " & Posizione & vbCrLf & vbCrLf & " ERRORE: " & ex.GetType().Name.ToString() & "   " & ex.Message & "  ", VbAvvioPsicrometrico.RegApplicazione, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        MessageBox.Show(NomeFunzione & " -- " & NomeFunzion & vbCrLf & vbCrLf & " ERRORE: " & ex.GetType().Name.ToString() & "   " & ex.Message & "  ", VbAvvioPsicrometrico.RegApplicazione, MessageBoxButtons.OK, MessageBoxIcon.Warning)
     End Sub
 
     Public Function VerificaFormAperto(ByVal nomeForm As String) As Boolean
@@ -177,6 +177,7 @@ Module VBFunzioniGenerali
         Dim Resto1 As Integer = 0
         Dim Ris1 As Integer = Math.DivRem(CInt(Math.Floor(Vmax)), Quoto, Resto1)
         Rmax = (Ris1 * Quoto)
+        If Resto1 < 0 Then Rmax = Rmax - Quoto
     End Sub
     ''' <summary>
     ''' Multiples of Quoto enclosing the range. Same example: Vmin 12.3 gives Rmin = 10; Vmax 47.8
@@ -186,6 +187,7 @@ Module VBFunzioniGenerali
         Dim Resto As Integer = 0
         Dim Ris As Integer = Math.DivRem(CInt(Math.Floor(Vmin)), Quoto, Resto)
         Rmin = (Ris * Quoto)
+        If Resto < 0 Then Rmin = Rmin - Quoto
 
         Dim Resto1 As Integer = 0
         Dim Ris1 As Integer = Math.DivRem(CInt(Math.Ceiling(Vmax)), Quoto, Resto1)
@@ -415,8 +417,10 @@ Module VBFunzioniGenerali
             Else
                 ' Point 2 not locked: every linked box is checked and enabled.
                 C_Form.CkBloccatoPunto2.Checked = False
-                C_Form.CkTitolo2.Checked = True
-                C_Form.CkTitolo2.Enabled = True
+                If C_Form.Controls.Find("CkTitolo2", True).Length > 0 Then
+                    C_Form.CkTitolo2.Checked = True
+                    C_Form.CkTitolo2.Enabled = True
+                End If
 
                 C_Form.CkTemperatura2.Checked = True
                 C_Form.CkTemperatura2.Enabled = True

@@ -917,7 +917,7 @@ Module VbAvvioPsicrometrico
     Private Function Legge_DsMat_XML() As Boolean
         Try
             If My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiDiagramma.xml")) Then
-                DsMat.ReadXml("DatiDiagramma.xml")
+                DsMat.ReadXml(IO.Path.Combine(Application.StartupPath, "DatiDiagramma.xml"))
                 Return True
             End If
         Catch ex As Exception
@@ -930,7 +930,7 @@ Module VbAvvioPsicrometrico
     Private Function LeggDati_ProgettoCor_XML() As Boolean
         Try
             If My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiProgettoCor.XML")) Then
-                DsProgettoCor.ReadXml("DatiProgettoCor.XML")
+                DsProgettoCor.ReadXml(IO.Path.Combine(Application.StartupPath, "DatiProgettoCor.XML"))
                 Return True
             End If
         Catch ex As Exception
@@ -943,7 +943,7 @@ Module VbAvvioPsicrometrico
     Private Function Legge_DsCalcolo_XML() As Boolean
         Try
             If My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiCalcolo.XML")) Then
-                DsCalcoli.ReadXml("DatiCalcolo.XML")
+                DsCalcoli.ReadXml(IO.Path.Combine(Application.StartupPath, "DatiCalcolo.XML"))
                 Return True
             End If
         Catch ex As Exception
@@ -960,7 +960,7 @@ Module VbAvvioPsicrometrico
                 ' only shown, and True is returned either way.
                 Cancella_DatiProgettoCor_XML()
             End If
-            Dim NomeFile = "DatiProgettoCor.XML"
+            Dim NomeFile = IO.Path.Combine(Application.StartupPath, "DatiProgettoCor.XML")
             DsProgettoCor.WriteXml(NomeFile)
         Catch ex As Exception
             MostraErrore(ex, "Salva Progetto Corrente in XML", "")

@@ -129,8 +129,8 @@ Module VbDisegnaGrafici
         SelezioneTrasformazioni = "Ck_TrasformazioneComplessa = True"
         Dim CoordinateTrasfComplessa() As Data.DataRow
         ' The whole polyline loop shares one Try, so the first failure ends it. A transformation
-        ' with no stored points leaves a one-point array, which DrawLines rejects. True is
-        ' returned in every case.
+        ' with fewer than two stored points leaves an array too short for DrawLines, which
+        ' rejects it. True is returned in every case.
         Try
             CoordinateTrasfComplessa = VbAvvioPsicrometrico.DsCalcoli.TrasformazioneComplessa.Select(SelezioneTrasformazioni)
             Dim Riga2 As DataRow
@@ -156,7 +156,7 @@ Module VbDisegnaGrafici
                 ' Punti_UR_Costante rows are matched with LIKE on the transformation code and
                 ' joined in the order Select returns them.
                 NumeroPunti = VbAvvioPsicrometrico.DsCalcoli.Punti_UR_Costante.Select("CodiceTRasformazione like '" & Riga2("CodiceTRasformazione") & "'").Length
-                Dim PuntiPolilinea(0 To NumeroPunti) As Point
+                Dim PuntiPolilinea(0 To NumeroPunti - 1) As Point
                 Dim i2 As Integer = 0
                 Dim Punti_UR_Trasf() As DataRow
                 Punti_UR_Trasf = VbAvvioPsicrometrico.DsCalcoli.Punti_UR_Costante.Select("CodiceTRasformazione like '" & Riga2("CodiceTRasformazione") & "'")
@@ -299,6 +299,7 @@ Module VbDisegnaGrafici
                 ' Ripristina le coordinadte inverse
                 OggettoGrafico.ScaleTransform(1, -1)
             Catch Err As Exception
+                OggettoGrafico.ScaleTransform(1, -1)
                 VBFunzioniGenerali.MostraErrore(Err, "Disegna Grafico Punti", "")
             End Try
 
@@ -337,6 +338,7 @@ Module VbDisegnaGrafici
                     ' Ripristina le coordinadte inverse
                     OggettoGrafico.ScaleTransform(1, -1)
                 Catch Err As Exception
+                    OggettoGrafico.ScaleTransform(1, -1)
                     VBFunzioniGenerali.MostraErrore(Err, "Disegna Grafico Punti", "")
                 End Try
 
@@ -490,7 +492,7 @@ Module VbDisegnaGrafici
                 Try
                     Dim TempMax As Integer = DatiLimitiDiagramma.Tmax
                     Dim TempMin As Integer = DatiLimitiDiagramma.Tmin
-                    Dim TitoloMin As Integer = CInt(DatiLimitiDiagramma.Xmin)
+                    Dim TitoloMin As Single = CSng(DatiLimitiDiagramma.Xmin / 1000)
                     Dim EntalpiaMax As Single = DatiLimitiDiagramma.H_Tmax_Xmax
                     ' Math.Round rounds halves to even, so Tmax 25 and Tmin 0 give 12.
                     Dim TempMedia As Integer = CInt(Math.Round((TempMax + TempMin) / 2, 0))
@@ -554,6 +556,20 @@ Module VbDisegnaGrafici
 
             End If
         End If 'fine if blocco
+        CaraterePunto.Dispose()
+        CarattereEtich.Dispose()
+        CarattereEtichettaPunti.Dispose()
+        CarattereRefCuP.Dispose()
+        CarattereRefCuForm.Dispose()
+        CarattereAssiGrafii.Dispose()
+        ScritturaAssi.Dispose()
+        PenTit.Dispose()
+        PennIC.Dispose()
+        PenIC2.Dispose()
+        PenRegione.Dispose()
+        PennelloPunto.Dispose()
+        Pennello2.Dispose()
+        FormattoStringa.Dispose()
     End Sub
 
 
@@ -924,7 +940,7 @@ Module VbDisegnaGrafici
                 .X_puntoC = .X_PuntoD
                 .H_PuntoC = .X_puntoC * pendenza + InterceptMin
             ElseIf TipoDiagramma = 2 Then
-                .X_puntoA = vXMin
+                .X_puntoA = vXMin / 1000
                 Dim Temper As Integer
                 Temper = vTbsMin
                 .H_PuntoA = EntalpiaAria(Temper, .X_puntoA, 9)

@@ -595,7 +595,7 @@ Module VbFunzioniPsicrometriche
             End If
             ino += 1
             If ino > 100 Then
-                CalcolaTempSaturEntalpiaCost(_Entalpia)
+                Return CalcolaTempSaturEntalpiaCost(_Entalpia)
                 Exit Do
             End If
         Loop
@@ -844,10 +844,10 @@ Module VbFunzioniPsicrometriche
         Do
             new_xc = XtitoloT_Tab(0, UR, PresAtm, new_a)
             new_hw = 1.006 * new_a + new_xc * (2500 + 1.875 * new_a)
-            If Math.Abs(new_hw - iCat1) < phi Then Exit Do
-            If new_hw > iCat1 Then
+            If Math.Abs(new_hw - Entalpia) < phi Then Exit Do
+            If new_hw > Entalpia Then
                 ' x diminuisce
-            ElseIf new_hw < iCat1 Then
+            ElseIf new_hw < Entalpia Then
                 ' x aumenta
                 new_a += step_a
                 step_a /= 2.0
@@ -1063,10 +1063,10 @@ Module VbFunzioniPsicrometriche
         Dim CoefA As Double, CoefB As Double, CoefC As Double, CoefD As Double, CoefE As Double
         ScegliCoefficienti(Temperatura, CoefA, CoefB, CoefC, CoefD, CoefE)
         Dim T As Single = Temperatura
-        Dim Mis_A As Double = (0.622 * (4 * CoefD * T ^ 3 + 3 * CoefC * T ^ 2 + 2 * CoefB * T) * UR) _
-                                   / (PresAtm - (CoefD * T ^ 4 + CoefC * T ^ 3 + CoefB * T ^ 2 + CoefA) * UR)
-        Dim Mis_B As Double = (0.622 * (4 * CoefD * T ^ 3 + 3 * CoefC * T ^ 2 + 2 * CoefB * T) * (CoefD * T ^ 4 + CoefC * T ^ 3 + CoefB * T ^ 2 + CoefA) * (UR ^ 2)) _
-                                  / (PresAtm - (CoefD * T ^ 4 + CoefC * T ^ 3 + CoefB * T ^ 2 + CoefA) * UR) ^ 2
+        Dim Mis_A As Double = (0.622 * (4 * CoefE * T ^ 3 + 3 * CoefD * T ^ 2 + 2 * CoefC * T + CoefB) * UR) _
+                                   / (PresAtm - (CoefE * T ^ 4 + CoefD * T ^ 3 + CoefC * T ^ 2 + CoefB * T + CoefA) * UR)
+        Dim Mis_B As Double = (0.622 * (4 * CoefE * T ^ 3 + 3 * CoefD * T ^ 2 + 2 * CoefC * T + CoefB) * (CoefE * T ^ 4 + CoefD * T ^ 3 + CoefC * T ^ 2 + CoefB * T + CoefA) * (UR ^ 2)) _
+                                  / (PresAtm - (CoefE * T ^ 4 + CoefD * T ^ 3 + CoefC * T ^ 2 + CoefB * T + CoefA) * UR) ^ 2
 
         Return CSng(Mis_A + Mis_B)
 

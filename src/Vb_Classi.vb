@@ -228,11 +228,11 @@ Module Vb_Classi
             X_inf_inf = VbFunzioniPsicrometriche.XtitoloT_Tab(0.0F, 1.0F, _PressAtm, Tinf, 9)
             T_sup_sup = VbFunzioniPsicrometriche.CalcolaTemperatura_Titolo_UR_Tab(Xsup, 1.0F, _PressAtm, 0.0F, 55.0F)
             X_min_min = VbFunzioniPsicrometriche.XtitoloT_Tab(0.0F, 1.0F, _PressAtm, _Tmin, 9)
-            Tmax = VbFunzioniPsicrometriche.CalcolaTemperatura_Titolo_UR_Tab(Xmax, 1.0F, _PressAtm, 0.0F, 50.0F)
+            Tmax = VbFunzioniPsicrometriche.CalcolaTemperatura_Titolo_UR_Tab(_Xmax / 1000, 1.0F, _PressAtm, 0.0F, 50.0F)
             ' The / operator always gives a floating result, so an Xmax of 25 is passed as 0.025
             ' rather than 0.
-            UR_Tmax_Xmin = VbFunzioniPsicrometriche.CalcolaUmiditaRelativa_Da_Titolo_Temp(Xmin / 1000, Tmax, _PressAtm)
-            UR_Tmax_Xmax = VbFunzioniPsicrometriche.CalcolaUmiditaRelativa_Da_Titolo_Temp(CType(Xmax / 1000, Single), Tmax, _PressAtm)
+            UR_Tmax_Xmin = VbFunzioniPsicrometriche.CalcolaUmiditaRelativa_Da_Titolo_Temp(_Xmin / 1000, Tmax, _PressAtm)
+            UR_Tmax_Xmax = VbFunzioniPsicrometriche.CalcolaUmiditaRelativa_Da_Titolo_Temp(CType(_Xmax / 1000, Single), Tmax, _PressAtm)
 
             ' Always returns True.
             Return True

@@ -85,7 +85,7 @@ Partial Public Class frmRettaAmbiente
 
                     Call Me.AggiornaCaselleTesto(True)
 
-                    CmbUnitaMisuraAria.SelectedItem("CodiceUM") = C_RettaAmbiente.PortataCodiceUM(False)
+                    CmbUnitaMisuraAria.SelectedValue = C_RettaAmbiente.PortataCodiceUM(False)
                     CmbDatiIngresso.SelectedIndex = 0
                     Call Ricalcola()
 

@@ -51,7 +51,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                     End If
                     Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
                     AggiornaCaselleTesto(True)
-                    CmbUnitaMisuraAria.SelectedItem("CodiceUM") = C_Umidifica.PortataCodiceUM(False)
+                    CmbUnitaMisuraAria.SelectedValue = C_Umidifica.PortataCodiceUM(False)
                     CmbDatiIngresso.SelectedIndex = 0
                     Ricalcola()
                 End If
@@ -103,7 +103,8 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                     ' "No" keeps the same transformation and only clears its values.
                     C_Umidifica.Azzera(True)
                 End If
-                ' These steps run for every answer, Cancel included.
+                If Scelta = MsgBoxResult.Cancel Then Exit Sub
+                ' These steps run for Yes and No.
                 Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
                 ' Setting the index raises CmbDatiIngresso_SelectedIndexChanged. The combo is not
                 ' focused, so that handler stops before recalculating, and Ricalcola below does
@@ -320,7 +321,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                     e.SuppressKeyPress = True
                     If NomeControllo = "TxtPortataAcqua" Then
                         TxtEtichetta1.Focus()
-                    ElseIf NomeControllo = "TxtPortata1" Or NomeControllo = "CmbUnitaMisura" Then
+                    ElseIf NomeControllo = "TxtPortata1" Or NomeControllo = "CmbUnitaMisuraAria" Then
                         TxtEtichetta2.Focus()
                     ElseIf NomeControllo = "TxtTitolo2" Then
                         TxtTemperaturaAcqua.Focus()

@@ -22,6 +22,8 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                 TxtPortataAcqua.Visible = sender.checked
             Case "CkRendimentoUmidificazione"
                 TxtRendimentoUmidificazione.Visible = sender.checked
+            Case "CkTemperaturaAcqua"
+                TxtTemperaturaAcqua.Visible = sender.checked
             Case "CkPotenzaTotale"
         End Select
 

@@ -908,7 +908,7 @@ Module VbAvvioPsicrometrico
     ''' </summary>
     Private Function SalvaDati_DsMat_XML() As Boolean
         If Not My.Computer.FileSystem.FileExists(IO.Path.Combine(Application.StartupPath, "DatiDiagramma.xml")) Then
-            Dim NomeFile = "DatiDiagramma.xml"
+            Dim NomeFile = IO.Path.Combine(Application.StartupPath, "DatiDiagramma.xml")
             DsMat.WriteXml(NomeFile)
         End If
         Return True

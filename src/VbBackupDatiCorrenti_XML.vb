@@ -7,7 +7,7 @@ Module VbBackupDatiCorrenti_XML
 
     Friend Function BackupDati_Calcolo_XML() As Boolean
 
-        Dim NomeFileDatiCalcolo As String = "DatiCalcolo.XML"
+        Dim NomeFileDatiCalcolo As String = IO.Path.Combine(Application.StartupPath, "DatiCalcolo.XML")
         Try
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DatiCalcolo.xml") Then
                 Cancella_DatiCalcolor_XML()

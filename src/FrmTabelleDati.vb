@@ -155,10 +155,10 @@ Partial Public Class FrmTabelleDati
 
         'Imposto gestione Errore
         Try
-            ' The path is relative, so it resolves against the current working directory. Any
+            ' The file is read beside the program, where it is written. Any
             ' exception is swallowed with no message, and the saved-data list stays empty or
             ' partly filled.
-            DsSalvadati.ReadXml("DatiCalcolo.xml")
+            DsSalvadati.ReadXml(IO.Path.Combine(Application.StartupPath, "DatiCalcolo.XML"))
 
             '  valori salvati durante la sessione corrente
 

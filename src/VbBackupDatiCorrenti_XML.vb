@@ -30,7 +30,7 @@ Module VbBackupDatiCorrenti_XML
 
     Friend Function RipristinaDati_Calcolo_XML() As Boolean
         Try
-            DsCalcoli.ReadXml("DatiCalcolo.xml")
+            DsCalcoli.ReadXml(IO.Path.Combine(Application.StartupPath, "DatiCalcolo.XML"))
         Catch ex As Exception
             MostraErrore(ex, "Ripristina Dati Calcolo  in XML", "")
         End Try

@@ -22,7 +22,7 @@ Public Class ProgettoTest
                                ' Restart: the file is read back as at start, then the form reads the project.
                                DsProgettoCor.Clear()
                                CAV_ProgettoCor = New ClsProgetto("")
-                               DsProgettoCor.ReadXml("DatiProgettoCor.XML")
+                               DsProgettoCor.ReadXml(IO.Path.Combine(Application.StartupPath, "DatiProgettoCor.XML"))
                                CAV_ProgettoCor.LeggeProgettoCorrente()
                            End Sub)
         Dim G = Programma.Forms.FrmDatiProgetto
@@ -36,7 +36,7 @@ Public Class ProgettoTest
             Assert.Equal(Visto, G.TxtCommittente.Text)
         Finally
             G.Close()
-            IO.File.Delete("DatiProgettoCor.XML")
+            IO.File.Delete(IO.Path.Combine(Application.StartupPath, "DatiProgettoCor.XML"))
         End Try
     End Sub
 

@@ -156,4 +156,30 @@ Public Class ProgettoTest
         Assert.Empty(Msg)
     End Sub
 
+    ''' <summary>
+    ''' Started from a shortcut with another working folder: Memorizza writes DatiProgettoCor.XML
+    ''' beside the program, and the next start finds it there and reads it back.
+    ''' </summary>
+    <Fact>
+    Public Sub DatiProgettoCorXmlDaccantoAlProgrammaConAltraCartellaDiLavoro()
+        AvviaProgramma()
+        Dim Legge = GetType(VbAvvioPsicrometrico).GetMethod("LeggDati_ProgettoCor_XML", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Dim Cartella As String = Environment.CurrentDirectory
+        Dim Altra As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ProgettoTest_" & Guid.NewGuid().ToString("N"))).FullName
+        Environment.CurrentDirectory = Altra
+        Try
+            ProgettoNuovo()
+            CAV_ProgettoCor.MemorizzaProgettoCorrente()
+            Dim Prima As String = DsProgettoCor.GetXml()
+            SalvaDati_ProgettoCor_XML()
+            DsProgettoCor.Clear()
+            Assert.True(CBool(Legge.Invoke(Nothing, Nothing)))
+            Assert.Equal(Prima, DsProgettoCor.GetXml())
+        Finally
+            Environment.CurrentDirectory = Cartella
+            IO.File.Delete(IO.Path.Combine(Application.StartupPath, "DatiProgettoCor.XML"))
+            IO.Directory.Delete(Altra, True)
+        End Try
+    End Sub
+
 End Class

@@ -358,4 +358,23 @@ Public Class TrasformazioniBTest
             Finisci()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Canc nella lista dei trattamenti vuota, confermato con S: non c'è nulla da eliminare e la lista
+    ''' resta vuota, senza errori.
+    ''' </summary>
+    <Fact>
+    Public Sub CancConListaTrattamentiVuota()
+        Inizia()
+        Dim L = Programma.Forms.FrmDati.LstTrattamenti
+        Try
+            Assert.Equal(0, L.Items.Count)
+            Risposte.Enqueue("S")
+            Evento(L, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+            Assert.Equal(0, L.Items.Count)
+            Assert.Empty(Messaggi.Where(Function(T) Not T.StartsWith("Elimino la trasformazione")))
+        Finally
+            Finisci()
+        End Try
+    End Sub
 End Class

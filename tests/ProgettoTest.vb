@@ -182,4 +182,68 @@ Public Class ProgettoTest
         End Try
     End Sub
 
+    ''' <summary>A stored room saved again without its volume: the volume is cleared in the row and reads
+    ''' back as unset; the creation date stays.</summary>
+    <Fact>
+    Public Sub AmbienteRisalvatoSenzaVolume()
+        AvviaProgramma()
+        Dim Msg = Messaggi(Sub()
+                               ProgettoNuovo()
+                               Dim A As New ClsAmbiente(CAV_ProgettoCor.CodiceProgetto, "Z001", "NUOVO")
+                               A.Descrizione = "Sala" : A.TemperaturaPi = 24 : A.UmiditaRelativaPi = 50
+                               A.PotenzaSensibileP = 5 : A.VolumeAmbiente = 150 : A.PotenzaLatenteP(True) = 2
+                               Assert.True(A.SalvaAmbiente())
+                               Dim R As DataRow = DsProgettoCor.Ambienti.Rows.Find(New Object() {"A001", "Z001"})
+                               R("DataCreazione") = #1/2/2020#
+                               A.VolumeAmbiente(True) = A.ValoreErrato
+                               Assert.True(A.SalvaAmbiente())
+                               Assert.True(R.IsNull("VolumeAmbiente"))
+                               Assert.Equal(#1/2/2020#, CDate(R("DataCreazione")))
+                               Dim Letto As New ClsAmbiente("", "Z001", "A001")
+                               Assert.Equal(CSng(Letto.ValoreErrato), Letto.VolumeAmbiente)
+                               Assert.True(Letto.CalcoloEffettuato)
+                           End Sub)
+        Assert.Empty(Msg)
+    End Sub
+
+    ''' <summary>Dati Zone opens on a project that already holds two zones.</summary>
+    <Fact>
+    Public Sub DatiZoneApertoConDueZone()
+        AvviaProgramma()
+        Dim Msg = Messaggi(Sub()
+                               ProgettoNuovo()
+                               Dim FZ = Programma.Forms.FrmDatiZone
+                               FZ.Show() : Application.DoEvents()
+                               Premi(FZ, "CmdNuovo")
+                               FZ.Close()
+                               Assert.Equal(2, CAV_ProgettoCor.Zone.Count)
+                               FZ = Programma.Forms.FrmDatiZone
+                               FZ.Show() : Application.DoEvents()
+                               Assert.Equal(CAV_ProgettoCor.Zone(0).CodiceZona, FZ.EtiCodiceZona.Text)
+                               FZ.Close()
+                           End Sub)
+        Assert.Empty(Msg)
+    End Sub
+
+    ''' <summary>Clearing the indoor temperature of a room leaves it unset, with no message.</summary>
+    <Fact>
+    Public Sub AmbienteTemperaturaCancellata()
+        AvviaProgramma()
+        Dim FA As FrmDatiAmbienti = Nothing
+        Dim Msg = Messaggi(Sub()
+                               ProgettoNuovo()
+                               FA = Programma.Forms.FrmDatiAmbienti
+                               FA.Show() : Application.DoEvents()
+                               Digita(FA.TxtTemperaturaI, "26")
+                               Digita(FA.TxtTemperaturaI, "")
+                           End Sub)
+        Try
+            Assert.Empty(Msg)
+            Dim A As ClsAmbiente = Classe(Of ClsAmbiente)(FA, "C_Ambiente")
+            Assert.Equal(CSng(A.ValoreErrato), A.TemperaturaPi)
+        Finally
+            FA.Close()
+        End Try
+    End Sub
+
 End Class

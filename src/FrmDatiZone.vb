@@ -33,6 +33,8 @@ Partial Public Class FrmDatiZone
         CmbCategoriaEdifici.DisplayMember = "CodiceCategoria"
         CmbCategoriaEdifici.DataSource = TabCategoriaEdifici
 
+        Carattere.Dispose()
+
         Exit Sub
 gesterr:
         Call ShowError()

@@ -70,6 +70,7 @@ Partial Class FrmDatiAmbienti
         End With
         Dim cAmbRip As New ClsTabelle()
 
+        F.Dispose()
 
         Exit Sub
 

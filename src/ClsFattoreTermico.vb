@@ -68,25 +68,28 @@ Public Class ClsFattoreTermico
         Q_Sens = ValoreErrato
         Q_Tot = ValoreErrato
         Fat_Termico = ValoreErrato
-        ' Only the first supplied input, taken in this order, is range-checked. Heats must lie in
+        ' Each supplied input, taken in this order, is range-checked. Heats must lie in
         ' 0..10000 and the factor in 0..100.
         If _Q_Lat > ValoreErrato Then
             If _Q_Lat < 0 Or _Q_Lat > 10000 Then
                 DatoErrore = "Errore: Il calore latente sembra errato"
                 Return False
             End If
-        ElseIf _Q_Sens > ValoreErrato Then
+        End If
+        If _Q_Sens > ValoreErrato Then
             If _Q_Sens < 0 Or _Q_Sens > 10000 Then
                 DatoErrore = "Errore: Il calore sensibile sembra errato"
                 Return False
             End If
-        ElseIf _Q_Tot > ValoreErrato Then
+        End If
+        If _Q_Tot > ValoreErrato Then
             If _Q_Tot < 0 Or _Q_Tot > 10000 Then
                 DatoErrore = "Errore: Il calore totale sembra errato"
                 Return False
             End If
 
-        ElseIf _Fat_Termico > ValoreErrato Then
+        End If
+        If _Fat_Termico > ValoreErrato Then
             If _Fat_Termico < 0 Or _Fat_Termico > 100 Then
                 DatoErrore = "Errore: IL fattore termico sembra errato"
                 Return False

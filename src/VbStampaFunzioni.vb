@@ -56,13 +56,13 @@ Module VbStampaFunzioni
                 e.Graphics.DrawLine(TeSt.PennaRettangolo, punto1, punto2)
                 Return True
             End If
-            'disegna cornice cella
-            If TeSt.DisegnaRettangolo Then
-                e.Graphics.DrawRectangle(TeSt.PennaRettangolo, rect)
-            End If
             'colora cornice cella
             If TeSt.ColoraRettangolo Then
                 e.Graphics.FillRectangle(TeSt.ColoreRettangolo, rect)
+            End If
+            'disegna cornice cella
+            If TeSt.DisegnaRettangolo Then
+                e.Graphics.DrawRectangle(TeSt.PennaRettangolo, rect)
             End If
             'scrive testo
             If Not TeSt.Testo = "" Then
@@ -72,6 +72,8 @@ Module VbStampaFunzioni
         Catch ex As Exception
             Call VBFunzioniGenerali.MostraErrore(ex, "Stampa", "")
             Return False
+        Finally
+            sf.Dispose()
         End Try
 
     End Function

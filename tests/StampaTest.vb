@@ -160,6 +160,24 @@ Public Class StampaTest
         Riga("TracciaBreve") = "Prova " & Tipo : Riga("Posizione") = 9000 + DsCalcoli.TrasformazioneCor.Rows.Count : Riga("CodicePuntoIn") = P1 : Riga("CodicePuntoFin") = P2 : Riga("CodicePunto3") = P3
         DsCalcoli.TrasformazioneCor.Rows.Add(Riga)
     End Sub
+
+    ''' <summary>
+    ''' Il titolo del report sta in una fascia colorata e bordata: il bordo si vede anche sopra, non
+    ''' coperto dal colore della fascia.
+    ''' </summary>
+    <Fact>
+    Public Sub TitoloDelReportColoratoConIlBordoSopra()
+        AvviaProgramma()
+        Dim Punti As DataTable = DsCalcoli.PuntiTrattamentoCor.Clone
+        AggiungePunto(Punti, "Q901")
+        Using Pagina As New Bitmap(Stampa_PuntiTrattamentoCorInAnteprima(Punti)(0).Image)
+            Dim Fascia = From y In Enumerable.Range(0, Pagina.Height) From x In Enumerable.Range(0, Pagina.Width)
+                         Where Pagina.GetPixel(x, y).ToArgb = Color.Bisque.ToArgb Select New Point(x, y)
+            Dim Primo As Point = Fascia.First()
+            Dim Sopra = Pagina.GetPixel(Primo.X + 20, Primo.Y - 1)
+            Assert.True(Sopra.R < 128 AndAlso Sopra.G < 128 AndAlso Sopra.B < 128, "bordo coperto dal colore: " & Sopra.ToString)
+        End Using
+    End Sub
 End Class
 
 ''' <summary>

@@ -110,4 +110,17 @@ Public Class GraficoTest
             Pulisce(G)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Il disegno dell'UTA scrive la didascalia in basso, dentro il riquadro.
+    ''' </summary>
+    <Fact>
+    Public Sub DiagrammaUTA_DidascaliaNelRiquadro()
+        AvviaProgramma()
+        Using Riquadro As New PictureBox With {.Size = New Size(600, 400)}, Immagine As New Bitmap(600, 400), G = Graphics.FromImage(Immagine)
+            Dim Disegno As New ClsGrafico_DiagrammaUTA
+            Disegno.DisegnaGraficoUTA(G, "N", Riquadro)
+            Assert.True(Colorati(Immagine) > 50, "didascalia fuori dal riquadro")
+        End Using
+    End Sub
 End Class

@@ -282,6 +282,9 @@ Public Class ClsGraficiSchema
         rect.Y = -40
         Contenuto = "Q"
         Grafico.DrawString(Contenuto, _Font09N, Brushes.Black, rect, formato1)
+        blackPen.Dispose()
+        penna.Dispose()
+        formato1.Dispose()
     End Sub
     '
     Friend Sub RaffreddaeDeumidifica(ByRef Grafico As Graphics)
@@ -475,6 +478,9 @@ Public Class ClsGraficiSchema
         Punti(0).Y = 95
         Punti(1).X = 240
         Punti(1).Y = Punti(0).Y
+        blackPen.Dispose()
+        penna.Dispose()
+        formato1.Dispose()
     End Sub
     '
     Friend Sub UmidificazioneAcquaSpruzzatori(ByRef Grafico As Graphics, ByVal _BaseQuadro As Integer, ByVal _AltezzaQuadro As Integer)
@@ -804,6 +810,11 @@ Public Class ClsGraficiSchema
         rect.Y = 32
         Contenuto = "Acqua bacino - Punto b"
         Grafico.DrawString(Contenuto, _Font09, Brushes.Black, rect, formato1)
+        Penna1.Dispose()
+        Penna2.Dispose()
+        Penna3.Dispose()
+        PenFreccie.Dispose()
+        formato1.Dispose()
 
     End Sub
     '
@@ -1059,6 +1070,11 @@ Public Class ClsGraficiSchema
         rect.Y = 14
         Contenuto = "Vapor d'acqua"
         Grafico.DrawString(Contenuto, _Font09, Brushes.Black, rect, formato1)
+        Penna1.Dispose()
+        Penna2.Dispose()
+        Penna3.Dispose()
+        PenFreccie.Dispose()
+        formato1.Dispose()
     End Sub
     '
     Friend Sub Umidifica_conAcquaLiquida(ByRef Grafico As Graphics)
@@ -1231,6 +1247,9 @@ Public Class ClsGraficiSchema
         rect.Y = 90 + 15
         Contenuto = "Ex"
         Grafico.DrawString(Contenuto, _Font09, Brushes.Black, rect, formato1)
+        blackPen.Dispose()
+        penna.Dispose()
+        formato1.Dispose()
     End Sub
     ' 
     Friend Sub RettaCarichiAmbiente(ByRef Grafico As Graphics, ByVal _BaseQuadro As Integer, ByVal _AltezzaQuadro As Integer)
@@ -1410,6 +1429,11 @@ Public Class ClsGraficiSchema
         rect.Y = -9.1 * DY1
         Contenuto = "-"
         Grafico.DrawString(Contenuto, _Font09, Brushes.Black, rect, formato1)
+        blackPen.Dispose()
+        Penna1.Dispose()
+        Penna2.Dispose()
+        PenFreccie.Dispose()
+        formato1.Dispose()
     End Sub
     '
     Friend Sub Impianto(ByRef Grafico As Graphics, ByVal _BaseQuadro As Integer, ByVal _AltezzaQuadro As Integer)
@@ -1573,6 +1597,12 @@ Public Class ClsGraficiSchema
         rect.Y = -DY1 * 15
         Contenuto = "Portata Ricambio"
         Grafico.DrawString(Contenuto, _Font10, Brushes.Black, rect, formato1)
+        blackPen.Dispose()
+        BluePen.Dispose()
+        Penna1.Dispose()
+        Penna2.Dispose()
+        PenNuvola.Dispose()
+        formato1.Dispose()
 
     End Sub
     Friend Sub Umidifica(ByRef Grafico As Graphics)
@@ -1879,6 +1909,9 @@ Public Class ClsGraficiSchema
         Punti(0).Y = 95
         Punti(1).X = 240
         Punti(1).Y = Punti(0).Y
+        blackPen.Dispose()
+        penna.Dispose()
+        formato1.Dispose()
     End Sub
     '
 #Region "Edit Grafico"

@@ -381,7 +381,8 @@ Public Class ClsStampa_DatiGenerali
             End With
             Return True
         Catch ex As Exception
-
+            MostraErrore(ex, "Stampa Inizio Pagina 1 " & ex.StackTrace, "")
+            Return False
         End Try
         Return True
     End Function

@@ -853,7 +853,7 @@ Public Class ClsGrafici
                     If Cx1 > CType(DatiLimitiDiagramma.Xmax / 1000, Single) Then Cx1 = CType(DatiLimitiDiagramma.Xmax / 1000, Single)
                     Dim Ch1 As Single = intH
                     Dim Cx2 As Single = .Item("Titolo_UR100")
-                    If Cx2 < DatiLimitiDiagramma.Xmin Then Cx2 = DatiLimitiDiagramma.Xmin
+                    If Cx2 < DatiLimitiDiagramma.Xmin / 1000 Then Cx2 = DatiLimitiDiagramma.Xmin / 1000
 
                     If .Item("FlaglineeInterne") = True Then
                         Dim X1Grand As Single = XXcor(Entalpia, Cx1, TipoGraf)
@@ -1126,7 +1126,7 @@ Public Class ClsGrafici
             Rettangoli.Width = CType(Mydimensionetext.Width * 5 / 4, Int32)
             Rettangoli.Height = CType(Mydimensionetext.Height, Int32)
             Dim ScriveTbs_h As Int32 = CType((DatiLimitiDiagramma.H_Tmin_Xmin + DatiLimitiDiagramma.H_Tmax_Xmin) / 2, Int32)
-            Rettangoli.X = XXcor(ScriveTbs_h, DatiLimitiDiagramma.Xmin, TipoGraf)
+            Rettangoli.X = XXcor(ScriveTbs_h, DatiLimitiDiagramma.Xmin / 1000, TipoGraf)
             Rettangoli.Y = CType(Rettangoli.Height * 5 / 4, Int32)
 
             OG.DrawString(OkLeft, DatiDiagramma.Font04, Brushes.Black, Rettangoli, mystringformat)
@@ -1809,8 +1809,8 @@ Public Class ClsGrafici
                         TitoloMin = (H_Tmax_Xmax - 1.006 * TempMed) / (2500 + 1.875 * TempMed)
                     End If
 
-                    Dim X1Pend As Single = XXcor(H_Tmax_Xmax, XMin_, TipoGraf)
-                    Dim Y1Pend As Single = Ycor(XMin_, TipoGraf)
+                    Dim X1Pend As Single = XXcor(H_Tmax_Xmax, CType(XMin_ / 1000, Single), TipoGraf)
+                    Dim Y1Pend As Single = Ycor(CType(XMin_ / 1000, Single), TipoGraf)
                     Dim X2Pend As Single = XXcor(H_Tmax_Xmax, TitoloMin, TipoGraf)
                     Dim Y2Pend As Single = Ycor(TitoloMin, TipoGraf)
 

@@ -551,7 +551,7 @@ Public Class ClsTabelle_Valori_UR_H
 
                 XsaturoT100 = XMax_UR100
 
-                TS_UR100 = (H_TBU_UR100 - 4.187F * TBU * XsaturoT100 - (2500 - 4.187F * TBU) * XsaturoT100) / 1.006
+                TS_UR100 = (H_TBU_UR100 - 4.187F * TBU * XsaturoT100 - (2500 - 4.187F * TBU) * XsaturoT100) / (1.006 + 1.875 * XsaturoT100)
 
                 H_TBU_UR100 = EntalpiaAria(TS_UR100, XsaturoT100, 9)
 

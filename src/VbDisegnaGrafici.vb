@@ -977,7 +977,7 @@ Module VbDisegnaGrafici
                 .X_puntoA = 0
                 Dim Temper As Integer
                 Temper = .Tmin
-                .H_PuntoD = EntalpiaAria(Temper, .X_puntoA, 9)
+                .H_PuntoA = EntalpiaAria(Temper, .X_puntoA, 9)
             End If
             .TipoDiagramma = TipoDiagramma
         End With

@@ -123,4 +123,55 @@ Public Class GraficoTest
             Assert.True(Colorati(Immagine) > 50, "didascalia fuori dal riquadro")
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TipoConXminNonNullo_IsoentalpicheSuiLoroPunti()
+        AvviaProgramma()
+        Dim Prima As String = CodiceDiagramma
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        ' Il quadro scrive i passi con la virgola, come in MaterialiTest.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+        DsMat.Locale = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            ' Un tipo da 10 a 40 °C e da 4 a 25 g/kg (titolo minimo in g/kg come il massimo).
+            Dim F = Programma.Forms.FrmDatiDiagrammi
+            F.Show()
+            Premi(F, "BtnNuovo")
+            F.TxtCodice.Text = "95" : F.TxtTipo.Text = "Prova GraficoTest"
+            F.TxtTMin.Text = "10" : F.TxtTMax.Text = "40"
+            F.TxtXmin.Text = "4" : F.TxtXmax.Text = "25"
+            Premi(F, "CmdCrea")
+            F.Close()
+            Dim S = Programma.Forms.FrmScegliDiagramma
+            S.Show()
+            S.LstTipoDiagramma.SelectedValue = "95"
+            Premi(S, "CmdScegli")
+            S.Close()
+            Assert.Equal(4.0F, VbStrutture.DatiLimitiDiagramma.Xmin)
+            Dim G = Grafico()
+            ' L'isoentalpica h = 60 kJ/kg (rossa) passa per i suoi punti (t, x) dentro il diagramma.
+            Using B As New Bitmap(G.Width, G.Height)
+                G.DrawToBitmap(B, New Rectangle(0, 0, G.Width, G.Height))
+                For Each t In {25.0, 30.0, 35.0}
+                    Dim P = Pixel(t, (60 - 1.006 * t) / (2500 + 1.875 * t) * 1000)
+                    Dim Rosso = Enumerable.Range(-2, 5).Any(Function(i) Enumerable.Range(-2, 5).Any(
+                        Function(j)
+                            Dim C = B.GetPixel(P.X + i, P.Y + j)
+                            Return C.R > 200 AndAlso C.G < 100 AndAlso C.B < 100
+                        End Function))
+                    Assert.True(Rosso, "h = 60 non passa per t = " & t)
+                Next
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+            DsMat.Locale = Cultura
+            For Each Tabella As DataTable In DsMat.Tables
+                If Not Tabella.Columns.Contains("CodiceDiagramma") Then Continue For
+                For Each R As DataRow In Tabella.Select("CodiceDiagramma = '95'") : R.Delete() : Next
+            Next
+            DsMat.AcceptChanges()
+            Programma.Forms.FrmDati.LstTipoDiagramma.SelectedValue = Prima
+            Programma.Forms.FrmGrafico.Grafico.Refresh()
+        End Try
+    End Sub
 End Class

@@ -195,4 +195,27 @@ Public Class MaterialiTest
         End Try
     End Sub
 
+    <Fact>
+    Public Sub LineeBulboUmidoTagliateAiLimitiRestanoSullaLoroEntalpia()
+        AvviaProgramma()
+        Dim Tipo As DataRow = DsMat.TipoDiagramma.Select("CodiceDiagramma = '02'")(0)
+        Dim TMax As Single = Tipo("TMax")
+        Dim XMax As Double = Tipo("XMax") / 1000
+        Dim Righe = DsMat.DatiPunti_TBU.Select("CodiceDiagramma = '02'")
+        ' Estremo secco tenuto a TMax: lungo la linea h - 4,187·tbu·x resta quello dell'estremo saturo.
+        Dim Secche = Righe.Where(Function(R) CSng(R("T_UR0")) = TMax AndAlso CDbl(R("Titolo_UR100")) < XMax - 0.000001).ToList
+        Assert.NotEmpty(Secche)
+        For Each R In Secche
+            Dim TBU As Double = R("TBU")
+            Vicino(CDbl(R("Entalpia_UR100")) - 4.187 * TBU * (CDbl(R("Titolo_UR100")) - CDbl(R("Titolo_UR0"))),
+                   Entalpia(TMax, CDbl(R("Titolo_UR0"))), 0.3, "tbu " & TBU & " a TMax")
+        Next
+        ' Estremo saturo tenuto a XMax: la sua temperatura va con il suo titolo e la sua entalpia.
+        Dim Sature = Righe.Where(Function(R) Math.Abs(CDbl(R("Titolo_UR100")) - XMax) < 0.000001).ToList
+        Assert.NotEmpty(Sature)
+        For Each R In Sature
+            Vicino(CDbl(R("Entalpia_UR100")), Entalpia(CDbl(R("T_UR100")), XMax), 0.3, "tbu " & CDbl(R("TBU")) & " a XMax")
+        Next
+    End Sub
+
 End Class

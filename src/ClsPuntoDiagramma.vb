@@ -558,6 +558,12 @@ Public Class ClsPuntoDiagramma
                 End If
                 h_TBU = h
                 x = VbFunzioniPsicrometriche.CalcoloTitolo_DaEntalpia_Temperatura(T, h, 6)
+            ElseIf _t_BU > ValoreErrato Then
+                t_Bu = _t_BU
+                Dim hsat As Single = VbFunzioniPsicrometriche.XtitoloT_Tab(0, 1, Me.PresAtm, t_Bu, 9)
+                h = VbFunzioniPsicrometriche.EntalpiaAria(t_Bu, hsat, 9)
+                If UR >= 1 Then T = t_Bu Else T = VbFunzioniPsicrometriche.CalcolaTemperatura_Da_Entalpia_UR(h, UR, PresAtm, 50)
+                x = VbFunzioniPsicrometriche.CalcoloTitolo_DaEntalpia_Temperatura(T, h, 6)
             End If
         Else
             If _h > ValoreErrato Then
@@ -682,11 +688,11 @@ Public Class ClsPuntoDiagramma
             Return False
         End If
         ' Only the first given of _T, _x and _UR is range-checked here; relative humidity is also
-        ' filtered by its setter. The accepted ranges are -39 to 200 °C for temperature and 0 to
+        ' filtered by its setter. The accepted ranges are -40 to 200 °C for temperature and 0 to
         ' 90 g/kg for the humidity ratio.
         If _T > ValoreErrato Then
             ' Temperatura compresa fra -40° C e 200 Gradi.
-            If _T < -39 Or _T > 200 Then
+            If _T < -40 Or _T > 200 Then
                 DatoErrore = "Errore: La temperatura deve essere compresa tra -40 e 200 °C " & Me.EtichettaPredefinita
                 VBFunzioniGenerali.AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                 Return False
@@ -708,7 +714,7 @@ Public Class ClsPuntoDiagramma
         End If
         If _T_Calcolato > ValoreErrato Then
             ' Temperatura compresa fra -40° C e 200 Gradi.
-            If _T_Calcolato < -39 Or _T_Calcolato > 200 Then
+            If _T_Calcolato < -40 Or _T_Calcolato > 200 Then
                 DatoErrore = "Errore: La temperatura calcolata deve essere compresa tra -40 e 200 °C " & Me.EtichettaPredefinita
                 VBFunzioniGenerali.AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                 Return False

@@ -374,4 +374,28 @@ Public Class ModelliTest
             Ambientali()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Entalpia e UR: il punto torna alla temperatura da cui l'entalpia è stata calcolata, anche con
+    ''' un'entalpia non intera.
+    ''' </summary>
+    <Fact>
+    Public Sub PuntoDaEntalpiaNonInteraEUR()
+        AvviaProgramma()
+        Try
+            For Each t In {21.0, 24.0, 27.0, 33.0}
+                Dim A As New ClsPuntoDiagramma()
+                A.Etichetta(True) = "X" : A.EtichettaPredefinita = "SING"
+                A.Temperatura(False) = t : A.UmiditaRelativa(True) = 40
+                Dim B As New ClsPuntoDiagramma()
+                B.Etichetta(True) = "X" : B.EtichettaPredefinita = "SING"
+                B.Entalpia(False) = A.h : B.UmiditaRelativa(True) = 40
+                Assert.True(B.CalcoloEffettuato, B.DatoErrore)
+                Assert.True(Math.Abs(B.T - t) < 0.05, "h=" & A.h & " T=" & B.T)
+            Next
+        Finally
+            For Each R As DataRow In DsCalcoli.PuntiTrattamentoCor.Select("EtichettaPredefinita = 'SING'") : R.Delete() : Next
+            DsCalcoli.PuntiTrattamentoCor.AcceptChanges()
+        End Try
+    End Sub
 End Class

@@ -398,4 +398,30 @@ Public Class ModelliTest
             DsCalcoli.PuntiTrattamentoCor.AcceptChanges()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' UR e bulbo umido danno il punto da cui il bulbo umido è stato calcolato; una temperatura fra -40 e
+    ''' -39 °C è nel campo ammesso.
+    ''' </summary>
+    <Fact>
+    Public Sub PuntoDaURBulboUmido_TemperaturaDa40Sotto()
+        AvviaProgramma()
+        Dim Nuovo = Function() As ClsPuntoDiagramma
+                        Dim Pt As New ClsPuntoDiagramma()
+                        Pt.Etichetta(True) = "X" : Pt.EtichettaPredefinita = "SING"
+                        Return Pt
+                    End Function
+        Try
+            Dim A = Nuovo() : A.Temperatura(False) = 30 : A.UmiditaRelativa(True) = 40
+            Dim B = Nuovo() : B.UmiditaRelativa(False) = 40 : B.TemperaturaBU(True) = A.t_Bu
+            Assert.True(B.CalcoloEffettuato, B.DatoErrore)
+            Assert.True(Math.Abs(B.T - 30) < 0.05, "T=" & B.T)
+            Assert.True(Math.Abs(B.x - A.x) < 0.00002, "x=" & B.x)
+            Dim C = Nuovo() : C.Temperatura(False) = -39.5 : C.UmiditaRelativa(True) = 50
+            Assert.True(C.CalcoloEffettuato, C.DatoErrore)
+        Finally
+            For Each R As DataRow In DsCalcoli.PuntiTrattamentoCor.Select("EtichettaPredefinita = 'SING'") : R.Delete() : Next
+            DsCalcoli.PuntiTrattamentoCor.AcceptChanges()
+        End Try
+    End Sub
 End Class

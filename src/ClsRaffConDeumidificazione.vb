@@ -1114,7 +1114,7 @@ Public Class ClsRaffConDeumidificazione
                         _u = Punto1.x
                         _T2_TS = VbFunzioniPsicrometriche.EntalpiaAcquaLiquida(_TempBatt, PressAtm, 9)
 
-                        _TitoloAumento = _m + PotTot / Punto1.Portata.Massica_Unitaria
+                        _TitoloAumento = _m - PotTot / Punto1.Portata.Massica_Unitaria
                         C_PortataAcquaCondensa.Valore_Massico(True) = (PotTot - PotTerBat) / _T2_TS
                         _C2 = (_u) - (C_PortataAcquaCondensa.Massica_Unitaria / Punto1.Portata.Massica_Unitaria)
                         Punto2.Titolo() = _C2 * 1000

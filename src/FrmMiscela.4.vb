@@ -239,7 +239,7 @@ Partial Public Class FrmMiscela
                     End If
                     Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
                     AggiornaCaselleTesto(True)
-                    CmbUnitaMisura.SelectedItem("CodiceUM") = C_Miscela.PortataCodiceUM(False)
+                    CmbUnitaMisura.SelectedValue = C_Miscela.PortataCodiceUM(False)
                     CmbDatiIngresso.SelectedIndex = 0
                     Ricalcola()
                 End If

@@ -202,7 +202,7 @@ L0:
                     Call Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
 
                     Call AggiornaCaselleTesto(True)
-                    CmbUnitaMisuraAria.SelectedItem("CodiceUM") = C_RettaEsercizio.PortataCodiceUM(False)
+                    CmbUnitaMisuraAria.SelectedValue = C_RettaEsercizio.PortataCodiceUM(False)
                     CmbDatiIngresso.SelectedIndex = 0
                     Call Ricalcola()
                 End If

@@ -231,7 +231,7 @@ L0:
                         Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
                         AggiornaCaselleTesto()
 
-                        Me.CmbUnitaMisura.SelectedItem("CodiceUM") = C_RiscRaffTit_Cost.PortataCodiceUM(False)
+                        Me.CmbUnitaMisura.SelectedValue = C_RiscRaffTit_Cost.PortataCodiceUM(False)
 
                         Me.CmbDatiIngresso.SelectedIndex = 0
                         Ricalcola()

@@ -197,7 +197,7 @@ Errore: ShowError()
                     Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
                     AggiornaCaselleTesto(True)
                     AggiornaUNitaMisuraInC_Umidifica()
-                    CmbUnitaMisuraAria.SelectedItem("CodiceUM") = C_Umidifica.PortataCodiceUM(False)
+                    CmbUnitaMisuraAria.SelectedValue = C_Umidifica.PortataCodiceUM(False)
                     CmbDatiIngresso.SelectedIndex = 0
                     C_Umidifica.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
                     Ricalcola(False)

@@ -136,7 +136,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
                     AggiornaCaselleTesto(True)
 
                     AggiornaUNitaMisuraInC_Umidifica()
-                    CmbUnitaMisuraAria.SelectedItem("CodiceUM") = C_Umidifica.PortataCodiceUM(False)
+                    CmbUnitaMisuraAria.SelectedValue = C_Umidifica.PortataCodiceUM(False)
                     CmbDatiIngresso.SelectedIndex = 0
                     C_Umidifica.CK_Dati_Calcolo(True) = CmbDatiIngresso.SelectedItem("Codice").ToString
                     Ricalcola()

@@ -224,7 +224,7 @@ problema:
                     End If
                     Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
                     AggiornaCaselleTesto()
-                    CmbUnitaMisura.SelectedItem("CodiceUM") = C_UmiditaRelativaCostante.PortataCodiceUM(False)
+                    CmbUnitaMisura.SelectedValue = C_UmiditaRelativaCostante.PortataCodiceUM(False)
 
                     CmbDatiIngresso.SelectedIndex = 0
                     Ricalcola()

@@ -481,8 +481,11 @@ Partial Public Class FrmMiscela
                 TxtUR2.Visible = Not sender.Checked
         End Select
         If CkBloccatoPunto1.Checked Or CkBloccatoPunto2.Checked Then
-            CmbDatiIngresso.Enabled = Not sender.Checked
-            CmdDatiProva.Enabled = Not sender.Checked
+            CmbDatiIngresso.Enabled = False
+            CmdDatiProva.Enabled = False
+        Else
+            CmbDatiIngresso.Enabled = True
+            CmdDatiProva.Enabled = True
         End If
         If sender.focused = True Then
             If sender.name = "CkBloccatoPunto1" Then

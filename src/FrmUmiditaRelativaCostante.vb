@@ -597,11 +597,14 @@ Uscita:
         End Select
 
 
-        ' While either point is locked, the data-set combo and the test-data button follow the
-        ' check box that just changed.
+        ' While either point is locked, the data-set combo and the test-data button stay disabled.
+        ' They are enabled again only when no point is locked.
         If CkBloccatoPunto1.Checked Or CkBloccatoPunto2.Checked Then
-            CmbDatiIngresso.Enabled = Not sender.Checked
-            CmdDatiProva.Enabled = Not sender.Checked
+            CmbDatiIngresso.Enabled = False
+            CmdDatiProva.Enabled = False
+        Else
+            CmbDatiIngresso.Enabled = True
+            CmdDatiProva.Enabled = True
         End If
         ' Only a user click writes the lock state into the class. When the check box is set from
         ' the class (after linking or loading), only the UI is updated, with no write back.

@@ -140,4 +140,19 @@ Public Class MiscelaTest
         Assert.Equal(F.CmbUnitaMisura.Text, F.EtiUM_P1.Text)
         Chiude(F)
     End Sub
+
+    ''' <summary>
+    ''' I dati di prova riempiono solo i punti non bloccati: il punto 2 bloccato non prende i valori del campione.
+    ''' </summary>
+    <Fact>
+    Public Sub DatiDiProva_LascianoIlPunto2Bloccato()
+        Dim F = Apre()
+        Dim C = Classe(Of ClsMiscela)(F, "C_Miscela")
+        C.Punto2.Bloccato(True) = True
+        C.AssegnaDatiProva("CkP1_P2")
+        Assert.Equal(20.0F, C.TemperaturaP1(False))
+        Assert.NotEqual(-4.0F, C.TemperaturaP2(False))
+        C.Punto2.Bloccato(True) = False
+        Chiude(F)
+    End Sub
 End Class

@@ -218,4 +218,29 @@ Public Class TrasformazioniATest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Raffreddamento con deumidificazione: sbloccato il punto 1 si torna a scegliere i dati d'ingresso; con
+    ''' tre grandezze del punto 2 compare l'errore, tolta una spunta sparisce e il punto 1 si riapre.
+    ''' </summary>
+    <Fact>
+    Public Sub RaffreddamentoConDeumidificazioneBloccoEPunto2()
+        Dim F = Apre(Of FrmRaffConDeumidificazione)(Programma.Forms.MdiInizio.MnuRaffreddaeDeumidifica)
+        Try
+            F.CkBloccatoPunto1.Focus() : F.CkBloccatoPunto1.Checked = True
+            Assert.False(F.CmbDatiIngresso.Enabled)
+            F.CkBloccatoPunto1.Focus() : F.CkBloccatoPunto1.Checked = False
+            Assert.True(F.CmbDatiIngresso.Enabled And Ctl(F, "CmdDatiProva").Enabled)
+
+            Sceglie(F.CmbDatiIngresso, "Punto 2, Portata")
+            F.CkTitolo2.Focus() : F.CkTitolo2.Checked = True
+            Assert.True(F.EtiErrorePunto2.Visible)
+            F.CkUR2.Focus() : F.CkUR2.Checked = False
+            Assert.False(F.EtiErrorePunto2.Visible)
+            Assert.True(F.GrpPunto1.Enabled And F.TxtTemperatura2.Enabled)
+        Finally
+            Lascia(F)
+            CancellaTrasformazioneDatasetCor("")
+        End Try
+    End Sub
+
 End Class

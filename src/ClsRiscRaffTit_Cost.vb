@@ -198,6 +198,11 @@ Public Class ClsRiscRaffTit_Cost
             ' to case B when a flow exists.
             If PotTot2 > 0 Then
                 '  CASO C
+                If Punto2.h = Punto1.h Then
+                    DatoErrore = _DatoErrore & "T2 deve essere diversa da T1"
+                    AggiungiDatoErrore(DatoErrore, "Calcola Trasformazione")
+                    Return False
+                End If
                 PotTot = PotTot2
                 ' Flow = |power / (h2 - h1)|, for example 10 / (70 - 50) = 0.5.
                 Punto1.Portata.Valore_Massico(True) = Abs(PotTot2 / (Punto2.h - Punto1.h))

@@ -265,8 +265,9 @@ L0:
                 ElseIf risposta = MsgBoxResult.No Then
                     C_RettaEsercizio.Azzera(True)
                 End If
+                If risposta = MsgBoxResult.Cancel Then Exit Sub
 
-                ' Every answer, Cancel included, reaches these lines. In all three cases the input
+                ' Yes and No reach these lines. In both cases the input
                 ' set is reset to the first entry and the form recalculated.
                 Call Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
 

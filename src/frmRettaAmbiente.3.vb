@@ -132,7 +132,7 @@ Partial Public Class frmRettaAmbiente
                 Dim Msg As MsgBoxResult
 
                 ' Yes creates a new transformation, No clears the current one, and Cancel leaves
-                ' it as it is. The list is refreshed and recalculated in all three cases.
+                ' it as it is. The list is refreshed and recalculated for Yes and No.
                 Msg = MsgBox("Creo una NUOVA trasformazione?", MsgBoxStyle.YesNoCancel, "Attenzione")
 
                 ' Any pending edit on the current row is committed before the answer is acted on.
@@ -174,6 +174,7 @@ Partial Public Class frmRettaAmbiente
                     End If
 
                 End If
+                If Msg = vbCancel Then Exit Sub
 
                 ' This filters the points for the current code so the input combo matches the
                 ' transformation on screen.

@@ -251,6 +251,7 @@ Errore: ShowError()
                     C_Umidifica.Azzera(True)
 
                 End If
+                If Btn = MsgBoxResult.Cancel Then Exit Sub
                     Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
 
                     ' Setting the index from code does not reset the process, because the combo

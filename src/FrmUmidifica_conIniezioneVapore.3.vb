@@ -178,7 +178,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
                 Risp = MsgBox("Creo una nuova trasformazione?", MsgBoxStyle.YesNoCancel, "Attenzione")
 
                 ' Yes builds a new object and No clears the current one. The steps after End If
-                ' run for every answer, Cancel included.
+                ' run for Yes and No.
                 If Risp = MsgBoxResult.Yes Then
                     Dim K As Integer
                     C_Umidifica = Nothing
@@ -194,6 +194,7 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
                 ElseIf Risp = MsgBoxResult.No Then
                     C_Umidifica.Azzera(True)
                 End If
+                If Risp = MsgBoxResult.Cancel Then Exit Sub
                 Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
                 ' The input mode is reset to the first entry and written to the object before the
                 ' boxes are refreshed, so the right fields are shown.

@@ -287,6 +287,7 @@ problema:
                     ' No keeps the current transformation but resets its values.
                     C_UmiditaRelativaCostante.Azzera(True)
                 End If
+                If result = MsgBoxResult.Cancel Then Exit Sub
 
                 Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
 

@@ -263,8 +263,8 @@ L0:
 
                     Dim Risp As MsgBoxResult = MsgBox("Creo una nuova trasformazione?", MsgBoxStyle.YesNoCancel, "Attenzione")
 
-                    ' Pending edits are committed whatever the answer. Cancel changes no data but
-                    ' still runs the refresh below.
+                    ' Pending edits are committed whatever the answer. Cancel changes no data and
+                    ' skips the refresh below.
                     BdsTrasformazioniCor.EndEdit()
 
                     If Risp = MsgBoxResult.Yes Then
@@ -286,6 +286,7 @@ L0:
                         ' No keeps the same transformation and only clears its values.
                         C_RiscRaffTit_Cost.Azzera(True)
                     End If
+                    If Risp = MsgBoxResult.Cancel Then Exit Sub
 
                     Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
                     Me.CmbDatiIngresso.SelectedIndex = 0

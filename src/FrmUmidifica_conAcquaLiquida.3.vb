@@ -152,7 +152,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
         End Try
     End Sub
     Private Sub CmdCalcolaValori_Punto_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
-    Handles TxtUR2.MouseDoubleClick, TxtUR1.MouseDoubleClick, TxtTemperatura2.MouseDoubleClick, TxtTemperatura1.MouseDoubleClick, CmdCalcolaPunto1.Click, CmdCalcolaPunto2.MouseClick
+    Handles TxtUR2.MouseDoubleClick, TxtUR1.MouseDoubleClick, TxtTemperatura2.MouseDoubleClick, TxtTemperatura1.MouseDoubleClick, CmdCalcolaPunto1.Click, CmdCalcolaPunto2.Click
         ' The reset button of the shared calculator is enabled only while it is opened from this
         ' form.
         FrmCalcoliValoriPunto.CmdSalva.Visible = False

@@ -427,7 +427,7 @@ L0:
     End Sub
 
     Private Sub CmdCalcolaValori_Punto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-    Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.MouseClick
+    Handles CmdCalcolaPunto1.Click, CmdCalcolaPunto2.Click
 
         FrmCalcoliValoriPunto.CmdAzzeraPunti.Enabled = True
         ' Without Salva the dialog shows Scegli, as when FrmMiscela opens it.

@@ -105,4 +105,27 @@ Public Class AcquaLiquidaTest
             Chiude(F)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' UR2, temperatura e potenza dell'acqua iniettata (i dati di prova di quella voce): il punto 2
+    ''' chiude il bilancio h2 = h1 + (x2 - x1) 4.187 tbu1 + P / m, con m la portata d'aria.
+    ''' </summary>
+    <Fact>
+    Public Sub PuntoDaURTemperaturaEPotenzaIniettata()
+        AvviaProgramma()
+        Try
+            Dim C As New ClsUmidifica_conAcquaLiquida("NUOVA", "NESSUNO_")
+            C.Punto1.Etichetta(True) = "A" : C.Punto2.Etichetta(True) = "B"
+            C.PortataCodiceUM(False) = "kgh"
+            C.TemperaturaP1(False) = 28 : C.UmiditaRelativaP1(False) = 40 : C.PortataP1(False) = 1500
+            C.UmiditaRelativaP2(False) = 80 : C.TemperaturaAcquaReintegro(False) = 10
+            C.TemperaturaAcquaIniettata(False) = 30 : C.PotenzaAcquaIniettata(False) = 2
+            Assert.True(C.CalcolaTrasformazione(), C.DatoErrore)
+            Dim X1 = Xdi(28, 40), Tbu = BulboUmido(28, X1)
+            Vicino(80, C.Punto2.UR100, 0.2)
+            Vicino(2 / (1500 / 3600.0), C.Punto2.h - Entalpia(28, X1) - (C.Punto2.x - X1) * 4.187 * Tbu, 0.1)
+        Finally
+            CancellaTrasformazioneDatasetCor("")
+        End Try
+    End Sub
 End Class

@@ -243,4 +243,23 @@ Public Class TrasformazioniATest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Umidità relativa costante da 28 °C a 27.6 °C, meno di un passo del diagramma: la curva va
+    ''' dal punto 1 al punto 2 senza punti più freddi del punto 2.
+    ''' </summary>
+    <Fact>
+    Public Sub UmiditaRelativaCostanteEntroUnPasso()
+        AvviaProgramma()
+        Try
+            Dim C As New ClsUmiditaRelativaCostante("NUOVA", "NESSUNO_")
+            C.Punto2.Etichetta(True) = "B"
+            C.TemperaturaP1(False) = 28 : C.UmiditaRelativaP1(False) = 50 : C.PortataP1(False) = 1
+            C.TemperaturaP2(False) = 27.6
+            Assert.True(C.CalcolaTrasformazione(), C.DatoErrore)
+            Dim T = DsCalcoli.Punti_UR_Costante.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("T"))).ToList
+            Assert.Equal(27.6, T.Min, 3)
+        Finally
+            CancellaTrasformazioneDatasetCor("")
+        End Try
+    End Sub
 End Class

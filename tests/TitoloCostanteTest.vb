@@ -81,4 +81,22 @@ Public Class TitoloCostanteTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Temperatura T2 uguale a T1 con la potenza data: nessun salto di entalpia, quindi niente
+    ''' calcolo (e non una portata infinita).
+    ''' </summary>
+    <Fact>
+    Public Sub T2UgualeAT1ConPotenza()
+        AvviaProgramma()
+        Try
+            Dim C As New ClsRiscRaffTit_Cost("NUOVA", "NESSUNO_")
+            C.Punto2.Etichetta(True) = "B"
+            C.TemperaturaP1(False) = 20 : C.UmiditaRelativaP1(False) = 50
+            C.PotenzaTotaleP(False) = 10 : C.TemperaturaP2(False) = 20
+            Assert.False(C.CalcolaTrasformazione())
+            Assert.False(Single.IsInfinity(C.Punto1.Portata.Massica_Unitaria))
+        Finally
+            CancellaTrasformazioneDatasetCor("")
+        End Try
+    End Sub
 End Class

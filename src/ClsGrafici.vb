@@ -1737,13 +1737,13 @@ Public Class ClsGrafici
 
                 OggettoGrafico.ScaleTransform(1, -1)
                 ' disegna linea curva U =Costante
-                Dim Massiaturadiacolanicurva As Single =
+                Dim TitoloSaturazione As Single =
                     XtitoloT(0, DatiLimitiDiagramma.URMax, PuntoCor.Item("PresAtm"), PuntoCor.Item("t_Sa"), 9)
 
                 ' The point's enthalpy, combined with the XtitoloT result, gives the spot from
                 ' which the tbu and h lines start.
-                Dim XPosHsaturazione As Single = XXcor(PuntoCor.Item("h"), Massiaturadiacolanicurva, TipoGraf)
-                Dim YPosHsaturazione As Single = Ycor(Massiaturadiacolanicurva, TipoGraf)
+                Dim XPosHsaturazione As Single = XXcor(PuntoCor.Item("h"), TitoloSaturazione, TipoGraf)
+                Dim YPosHsaturazione As Single = Ycor(TitoloSaturazione, TipoGraf)
 
                 Dim Puntiurco() As Point = {New Point(CType(XPosHsaturazione, Int32), CType(YPosHsaturazione, Int32)),
                                            New Point(CType(Xh_BuGrand, Int32), 0)}
@@ -1761,8 +1761,8 @@ Public Class ClsGrafici
                 RettangoloEtichetta.Width = CType(MisuraEtichetta.Width * 1.05, Int32)
 
                 OggettoGrafico.ScaleTransform(1, -1)
-                RettangoloEtichetta.X = CType(XXcor(PuntoCor.Item("h"), Massiaturadiacolanicurva, TipoGraf), Int32)
-                RettangoloEtichetta.Y = CType(-(Ycor(Massiaturadiacolanicurva, TipoGraf) + RettangoloEtichetta.Height), Int32)
+                RettangoloEtichetta.X = CType(XXcor(PuntoCor.Item("h"), TitoloSaturazione, TipoGraf), Int32)
+                RettangoloEtichetta.Y = CType(-(Ycor(TitoloSaturazione, TipoGraf) + RettangoloEtichetta.Height), Int32)
                 OggettoGrafico.FillRectangle(Brushes.White, RettangoloEtichetta)
                 OggettoGrafico.DrawString(Etichetta, Font04, Brushes.Blue, RettangoloEtichetta, StringFormat)
 

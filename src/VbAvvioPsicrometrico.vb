@@ -834,25 +834,25 @@ Module VbAvvioPsicrometrico
 
         Dim TempSinglePressione() As Single = {160, 170, 180, 190, 200, 210, 220, 230, 240, 250}
 
-        Dim xp_Value() As Single = {618100, 792000, 1002700, 1255100, 1554900, 1907700, 2319800, 2797600, 3347835, 3977600}
+        Dim Pressure_Value3() As Single = {618100, 792000, 1002700, 1255100, 1554900, 1907700, 2319800, 2797600, 3347835, 3977600}
 
-        Dim xv_Value() As Single = {0.0011022, 0.0011145, 0.0011275, 0.0011415, 0.0011565,
+        Dim vi_Value3() As Single = {0.0011022, 0.0011145, 0.0011275, 0.0011415, 0.0011565,
                               0.0011726, 0.00119, 0.0012087, 0.0012291, 0.0012513}
-        Dim xva_Value() As Single = {0.3068, 0.2426, 0.1938, 0.1563, 0.1272, 0.1042, 0.08604, 0.07145, 0.05965, 0.05004}
-        Dim zi_Value() As Single = {675.47, 719.12, 763.12, 807.52, 852.37,
+        Dim vs_Value3() As Single = {0.3068, 0.2426, 0.1938, 0.1563, 0.1272, 0.1042, 0.08604, 0.07145, 0.05965, 0.05004}
+        Dim hi_Value3() As Single = {675.47, 719.12, 763.12, 807.52, 852.37,
                                 897.74, 943.67, 990.26, 1037.6, 1085.8}
-        Dim zsa_Value() As Single = {2756.7, 2767.1, 2776.3, 2784.3, 2790.9,
+        Dim hs_Value3() As Single = {2756.7, 2767.1, 2776.3, 2784.3, 2790.9,
                                 2796.2, 2799.9, 2802, 2802.2, 2800.4}
 
         For i As Integer = 0 To TempSinglePressione.Count - 1
             Dim NewTipoUMRow As DataRow = DsMat.Tables("DatiVaporSaturo").NewRow()
             With NewTipoUMRow
                 .Item("Temperatura") = TempSinglePressione(i)
-                .Item("Pressione") = Math.Round(xp_Value(i), 3)
-                .Item("v_i") = Math.Round(xv_Value(i), 7)
-                .Item("v_s") = Math.Round(xva_Value(i), 3)
-                .Item("h_i") = Math.Round(zi_Value(i), 3)
-                .Item("h_s") = Math.Round(zsa_Value(i), 3)
+                .Item("Pressione") = Math.Round(Pressure_Value3(i), 3)
+                .Item("v_i") = Math.Round(vi_Value3(i), 7)
+                .Item("v_s") = Math.Round(vs_Value3(i), 3)
+                .Item("h_i") = Math.Round(hi_Value3(i), 3)
+                .Item("h_s") = Math.Round(hs_Value3(i), 3)
             End With
             DsMat.Tables("DatiVaporSaturo").Rows.Add(NewTipoUMRow)
         Next

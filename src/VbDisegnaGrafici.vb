@@ -744,8 +744,7 @@ Module VbDisegnaGrafici
     ''' Builds the chart outline as a polygon. It takes the Tmax edge from Xmax to Xmin, the Tmin
     ''' corner at Xmin, and for type 2 also the Tmin corner at Xmax. The ur = '1' curve points
     ''' follow, in the order Select returns them. The polygon is closed from the last point back to
-    ''' the first, so that stored order decides whether the outline crosses itself. Temperatura here
-    ''' holds a humidity ratio in kg/kg.
+    ''' the first, so that stored order decides whether the outline crosses itself.
     ''' </summary>
     Private Function DefinisceRegione() As Boolean
         Dim i As Integer
@@ -756,26 +755,26 @@ Module VbDisegnaGrafici
 
         End If
         Dim entalpia As Single
-        Dim Temperatura As Single
+        Dim Titolo As Single
         entalpia = EntalpiaAria(DatiLimitiDiagramma.Tmax, CSng(DatiLimitiDiagramma.Xmax / 1000), 9)
-        Temperatura = CSng(DatiLimitiDiagramma.Xmax / 1000)
-        DefRegione(0).X = XXcor(entalpia, Temperatura, "")
-        DefRegione(0).Y = Ycor(Temperatura, "")
+        Titolo = CSng(DatiLimitiDiagramma.Xmax / 1000)
+        DefRegione(0).X = XXcor(entalpia, Titolo, "")
+        DefRegione(0).Y = Ycor(Titolo, "")
 
         entalpia = EntalpiaAria(DatiLimitiDiagramma.Tmax, DatiLimitiDiagramma.Xmin / 1000, 9)
-        Temperatura = CSng(DatiLimitiDiagramma.Xmin / 1000)
-        DefRegione(1).X = XXcor(entalpia, Temperatura, "")
-        DefRegione(1).Y = Ycor(Temperatura, "")
+        Titolo = CSng(DatiLimitiDiagramma.Xmin / 1000)
+        DefRegione(1).X = XXcor(entalpia, Titolo, "")
+        DefRegione(1).Y = Ycor(Titolo, "")
 
         entalpia = EntalpiaAria(DatiLimitiDiagramma.Tmin, CSng(DatiLimitiDiagramma.Xmin / 1000), 9)
-        Temperatura = CSng(DatiLimitiDiagramma.Xmin / 1000)
-        DefRegione(2).X = XXcor(entalpia, Temperatura, "")
-        DefRegione(2).Y = Ycor(Temperatura, "")
+        Titolo = CSng(DatiLimitiDiagramma.Xmin / 1000)
+        DefRegione(2).X = XXcor(entalpia, Titolo, "")
+        DefRegione(2).Y = Ycor(Titolo, "")
         If DefRegione.Length = 4 Then
             entalpia = EntalpiaAria(DatiLimitiDiagramma.Tmin, CSng(DatiLimitiDiagramma.Xmax / 1000), 9)
-            Temperatura = CSng(DatiLimitiDiagramma.Xmax / 1000)
-            DefRegione(3).X = XXcor(entalpia, Temperatura, "")
-            DefRegione(3).Y = Ycor(Temperatura, "")
+            Titolo = CSng(DatiLimitiDiagramma.Xmax / 1000)
+            DefRegione(3).X = XXcor(entalpia, Titolo, "")
+            DefRegione(3).Y = Ycor(Titolo, "")
         End If
 
         Dim Select_UR As String = "CodiceDiagramma = '" & DatiLimitiDiagramma.CodiceDiagramma & "'" &

@@ -190,7 +190,7 @@ L0:
         Try
             ' Dispatch is by control name, so renaming a button in the designer silently
             ' disconnects its case.
-            Select Case CType(sender, Object).name
+            Select Case sender.name
 
                 Case "CmddatiProva"
                     AssegnaDatiProva()
@@ -299,7 +299,7 @@ L0:
             End Select
 
         Catch ex As Exception
-            MostraErrore(ex, "Tasto_clik " & CType(sender, Object).name, "")
+            MostraErrore(ex, "Tasto_clik " & sender.name, "")
         End Try
     End Sub
 
@@ -310,7 +310,7 @@ L0:
 
         Const Accapo As Integer = 13
 
-        Dim NomeControllo As String = CType(sender, Object).name
+        Dim NomeControllo As String = sender.name
 
         Select Case e.KeyValue
             Case Accapo
@@ -354,13 +354,13 @@ L0:
           TxtUR2.KeyPress, TxtPortata1.KeyPress
         Dim AsciiKey As Short = Asc(e.KeyChar)
 
-        Dim _Nome As Object = CType(sender, Object).name
+        Dim _Nome As Object = sender.name
 
         If _Nome = "TxtEtichetta1" Or _Nome = "TxtEtichetta2" Or _Nome = "TxtEtichettaM" Then
 
             ' Only the first character of a label is restricted. It must be a letter, backspace
             ' (8) or code 24. Anything else becomes character 0. Later characters are not checked.
-            If CType(sender, Object).text = "" Then
+            If sender.text = "" Then
                 If AsciiKey < Asc("A") And AsciiKey <> 24 And AsciiKey <> 8 Then
                     AsciiKey = 0
                 ElseIf AsciiKey > Asc("Z") And AsciiKey < 97 Then
@@ -392,7 +392,7 @@ L0:
           TxtTemperatura1.Enter, TxtUR1.Enter, TxtTemperatura2.Enter,
           TxtUR2.Enter, TxtPortata1.Enter
 
-        CType(sender, Object).backcolor = Color.LightYellow
+        sender.backcolor = Color.LightYellow
     End Sub
 
     Private Sub Controllo_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -400,7 +400,7 @@ L0:
           TxtTemperatura1.Leave, TxtUR1.Leave, TxtTemperatura2.Leave,
           TxtUR2.Leave, TxtPortata1.Leave
 
-        CType(sender, Object).backcolor = Color.White
+        sender.backcolor = Color.White
     End Sub
 
     Private Sub CmbUnitaMisura_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbUnitaMisura.SelectedIndexChanged
@@ -409,7 +409,7 @@ L0:
         C_RiscRaffTit_Cost.PortataCodiceUM(False) = Me.CmbUnitaMisura.SelectedItem("CodiceUM").ToString
         ' Programmatic changes, from binding or AggiornaCaselleTesto, only store the unit.
         ' Recalculation runs only when the user changed the combo while it had focus.
-        If CType(sender, Object).focused = False Then Exit Sub
+        If sender.focused = False Then Exit Sub
         Ricalcola()
     End Sub
 
@@ -437,7 +437,7 @@ L0:
 
         ' Nothing is copied unless a point was chosen in the dialog.
         If FrmCalcoliValoriPunto.FlagScelto Then
-            Select Case CType(sender, Object).name
+            Select Case sender.name
 
                 Case "CmdCalcolaPunto1", "TxtTemperatura1", "TxtUR1"
                     ' Each box takes the focus first, as when typed, so the value reaches the calculation.
@@ -471,7 +471,7 @@ L0:
 
     Private Sub CmdScegliPunto1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        FrmCollegaPunti.EtiChiamante.Text = CType(sender, Object).name
+        FrmCollegaPunti.EtiChiamante.Text = sender.name
 
         FrmCollegaPunti.CodiceFiltro = CodiceTras
         FrmCollegaPunti.ShowDialog()
@@ -489,7 +489,7 @@ L0:
 
     Private Sub CkTrasformazione_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CkTrasformazione.CheckedChanged
         Try
-            Select Case CType(sender, Object).name
+            Select Case sender.name
 
                 Case "CkTrasformazione"
                     C_RiscRaffTit_Cost.DisegnaLinee(True) = Me.CkTrasformazione.Checked
@@ -520,7 +520,7 @@ L0:
 
         ' Selecting from code, as in Load or Nuovo, only reconfigures the form. Recalculation
         ' waits for a user choice.
-        If CType(sender, Object).focused = False Then Exit Sub
+        If sender.focused = False Then Exit Sub
         Me.Ricalcola()
         CmddatiProva.Enabled = True
     End Sub
@@ -530,7 +530,7 @@ L0:
         ' Whenever cooling's colour changes, heating gets the opposite highlight. Together with
         ' CkRaffreddamento_CheckedChanged, this keeps exactly one of the two radio buttons
         ' highlighted.
-        Select Case CType(CType(sender, Object).BackColor, Color)
+        Select Case CType(sender.BackColor, Color)
             Case Is = Color.MediumSpringGreen : Me.CkRiscaldamento.BackColor = Color.Transparent
             Case Else : Me.CkRiscaldamento.BackColor = Color.MediumSpringGreen
         End Select
@@ -549,35 +549,35 @@ L0:
 
 
     Private Sub CkRaffreddamento_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkRaffreddamento.CheckedChanged
-        If CType(sender, Object).Checked = True Then
-            CType(sender, Object).BackColor = Color.MediumSpringGreen
+        If sender.Checked = True Then
+            sender.BackColor = Color.MediumSpringGreen
         Else
-            CType(sender, Object).BackColor = Color.Transparent
+            sender.BackColor = Color.Transparent
         End If
     End Sub
 
     Private Sub CkBloccato_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CkBloccatoPunto1.CheckedChanged
-        Select Case CType(sender, Object).name
+        Select Case sender.name
             Case "CkBloccatoPunto1"
                 'Indica che il punto è Binded porto lo stato del Check 
                 '  della portata in egual modo
-                Me.TxtEtichetta1.Enabled = Not CType(sender, Object).Checked
+                Me.TxtEtichetta1.Enabled = Not sender.Checked
                 ' Locking point 1 hides its inputs, and the read-only labels at the same spot show
                 ' the linked values. The flow box is also unchecked and disabled, since the link
                 ' supplies the flow.
-                Me.TxtTemperatura1.Visible = Not CType(sender, Object).Checked
-                Me.TxtUR1.Visible = Not CType(sender, Object).Checked
+                Me.TxtTemperatura1.Visible = Not sender.Checked
+                Me.TxtUR1.Visible = Not sender.Checked
                 Me.CkPortata1.Checked = False
-                Me.CkPortata1.Enabled = Not CType(sender, Object).Checked
+                Me.CkPortata1.Enabled = Not sender.Checked
 
             Case "CkBloccatoPunto2"
         End Select
         ' The lock is written back to the model only on a user click. Setting Checked from the
         ' model, as after linking or loading, must not overwrite the model's own state.
-        If CType(sender, Object).focused = True Then
-            If CType(sender, Object).name = "CkBloccatoPunto1" Then
-                C_RiscRaffTit_Cost.Punto1.Bloccato(True) = CType(sender, Object).Checked
-            ElseIf CType(sender, Object).name = "CkBloccatoPunto2" Then
+        If sender.focused = True Then
+            If sender.name = "CkBloccatoPunto1" Then
+                C_RiscRaffTit_Cost.Punto1.Bloccato(True) = sender.Checked
+            ElseIf sender.name = "CkBloccatoPunto2" Then
             End If
         End If
 
@@ -589,16 +589,16 @@ L0:
     Private Sub CkCaselleTesto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles CkPortata1.CheckedChanged, CkTemperatura2.CheckedChanged, CkUR2.CheckedChanged, CkPotenzaTotale.CheckedChanged
 
-        Select Case CType(sender, Object).name
-            Case "CkPortata1"        : Me.TxtPortata1.Visible = CType(sender, Object).checked
-            Case "CkTemperatura2"    : Me.TxtTemperatura2.Visible = CType(sender, Object).checked
-            Case "CkUR2"             : Me.TxtUR2.Visible = CType(sender, Object).checked
-            Case "CkTemperatura2"    : Me.TxtTemperatura2.Visible = CType(sender, Object).checked
-            Case "CkUR2"             : Me.TxtUR2.Visible = CType(sender, Object).checked
-            Case "CkPotenzaTotale"   : Me.TxtPotenzaTotale.Visible = CType(sender, Object).checked
+        Select Case sender.name
+            Case "CkPortata1"        : Me.TxtPortata1.Visible = sender.checked
+            Case "CkTemperatura2"    : Me.TxtTemperatura2.Visible = sender.checked
+            Case "CkUR2"             : Me.TxtUR2.Visible = sender.checked
+            Case "CkTemperatura2"    : Me.TxtTemperatura2.Visible = sender.checked
+            Case "CkUR2"             : Me.TxtUR2.Visible = sender.checked
+            Case "CkPotenzaTotale"   : Me.TxtPotenzaTotale.Visible = sender.checked
         End Select
 
-        If CType(sender, Object).focused = False Then Exit Sub
+        If sender.focused = False Then Exit Sub
         Ricalcola()
     End Sub
 
@@ -607,23 +607,23 @@ L0:
               TxtTemperatura1.VisibleChanged, TxtTemperatura2.VisibleChanged,
               TxtUR1.VisibleChanged, TxtUR2.VisibleChanged
 
-        Select Case CType(sender, Object).name
-            Case "TxtTemperatura1" : Me.EtiTemperatura1.Visible = Not CType(sender, Object).visible
-            Case "TxtUR1" : Me.EtiUR1.Visible = Not CType(sender, Object).visible
+        Select Case sender.name
+            Case "TxtTemperatura1" : Me.EtiTemperatura1.Visible = Not sender.visible
+            Case "TxtUR1" : Me.EtiUR1.Visible = Not sender.visible
 
-            Case "TxtPortata1" : Me.EtiPortata1.Visible = Not CType(sender, Object).visible
-            Case "TxtTitolo2" : Me.EtiTitolo2.Visible = Not CType(sender, Object).visible
-            Case "TxtTemperatura2" : Me.EtiTemperatura2.Visible = Not CType(sender, Object).visible
-            Case "TxtUR2" : Me.EtiUR2.Visible = Not CType(sender, Object).visible
-            Case "TxtPotenzaTotale" : Me.EtiPotenzaTotale.Visible = Not CType(sender, Object).visible
+            Case "TxtPortata1" : Me.EtiPortata1.Visible = Not sender.visible
+            Case "TxtTitolo2" : Me.EtiTitolo2.Visible = Not sender.visible
+            Case "TxtTemperatura2" : Me.EtiTemperatura2.Visible = Not sender.visible
+            Case "TxtUR2" : Me.EtiUR2.Visible = Not sender.visible
+            Case "TxtPotenzaTotale" : Me.EtiPotenzaTotale.Visible = Not sender.visible
         End Select
         Try
             ' A hidden input must not take part in the calculation. Its value is marked as invalid
             ' in the model before the text is cleared. Clearing the text does not reach
             ' ValoreTesto_TextChanged because the box is no longer focused.
-            If CType(sender, Object).visible = False Then
+            If sender.visible = False Then
                 AssegnaValoreErratoCasellaTesto_Punto(sender, C_RiscRaffTit_Cost, False)
-                CType(sender, Object).text = ""
+                sender.text = ""
             End If
         Catch ex As Exception
             ShowError()
@@ -634,10 +634,10 @@ L0:
     Private Sub EtiEtichettaCollegata_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles EtiEtichettaCollegata1.TextChanged, EtiEtichettaCollegata2.TextChanged
 
-        If CType(sender, Object).text = "" Then
-            CType(sender, Object).visible = False
+        If sender.text = "" Then
+            sender.visible = False
         Else
-            CType(sender, Object).visible = True
+            sender.visible = True
         End If
 
     End Sub
@@ -650,7 +650,7 @@ L0:
         ' Only typing by the user is copied to the model. Text set from code, as in
         ' AggiornaCaselleTesto, is skipped, so refreshing the boxes cannot feed values back or
         ' start a recalculation loop.
-        If CType(sender, Object).focused = False Then Exit Sub
+        If sender.focused = False Then Exit Sub
         AggiornaValore_CaselleTesto_Trasformazioni_Punto(sender, C_RiscRaffTit_Cost, True)
         Ricalcola()
 

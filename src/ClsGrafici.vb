@@ -2017,7 +2017,7 @@ Public Class ClsGrafici
 
         If PuntiIniziali.Length = 4 Then
 
-            T0 = CType(EntalpiaAria(DatiLimitiDiagramma.Tmin, CType(DatiLimitiDiagramma.Xmax / 1000, Single), 9), Single)
+            T0 = EntalpiaAria(DatiLimitiDiagramma.Tmin, CType(DatiLimitiDiagramma.Xmax / 1000, Single), 9)
             x1 = CType(DatiLimitiDiagramma.Xmax / 1000, Single)
             PuntiIniziali(3).X = XXcor(T0, x1, "")
             PuntiIniziali(3).Y = Ycor(x1, "")       'Trasforma le coordinate in Grafico

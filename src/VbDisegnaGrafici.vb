@@ -656,7 +656,7 @@ Module VbDisegnaGrafici
         h90 = EntalpiaAria(TempMax, TitoloCorrente, 9)
         h1 = h90 - h_X
         Dim h As Single
-        h = CSng(EntalpiaCorrente)
+        h = EntalpiaCorrente
         Dim DGX As Integer = XGMax - XGMin
         ' If DHXmin is zero, the Single division gives Infinity or NaN. CInt then throws
         ' OverflowException, and the point is placed at 0.
@@ -702,7 +702,7 @@ Module VbDisegnaGrafici
     Private Function TitoloCor(ByVal ValoreCorrente As Integer) As Single
         ' Calcola il valore corrente del titolo dal titolo minimo x1 al titolo massimo x2
         Dim x1 As Single
-        x1 = CSng(DatiLimitiDiagramma.Xmin / 1000)
+        x1 = DatiLimitiDiagramma.Xmin / 1000
         Dim x2 As Single
         x2 = CSng(DatiLimitiDiagramma.Xmax / 1000)
         Dim y As Integer
@@ -722,7 +722,7 @@ Module VbDisegnaGrafici
     Private Function EntalpiaCor(ByVal ValoreCorrente As Integer, ByVal TitoloCorrente As Single) As Single
         ' Calcola il valore dell'entalpia corretta
         Dim titolo As Single
-        titolo = CSng(TitoloCorrente)
+        titolo = TitoloCorrente
         Dim tbs As Single
         tbs = CSng(ValoreCorrente)
         Dim h_Tmax_Xmin01 As Single
@@ -762,12 +762,12 @@ Module VbDisegnaGrafici
         DefRegione(0).Y = Ycor(Titolo, "")
 
         entalpia = EntalpiaAria(DatiLimitiDiagramma.Tmax, DatiLimitiDiagramma.Xmin / 1000, 9)
-        Titolo = CSng(DatiLimitiDiagramma.Xmin / 1000)
+        Titolo = DatiLimitiDiagramma.Xmin / 1000
         DefRegione(1).X = XXcor(entalpia, Titolo, "")
         DefRegione(1).Y = Ycor(Titolo, "")
 
-        entalpia = EntalpiaAria(DatiLimitiDiagramma.Tmin, CSng(DatiLimitiDiagramma.Xmin / 1000), 9)
-        Titolo = CSng(DatiLimitiDiagramma.Xmin / 1000)
+        entalpia = EntalpiaAria(DatiLimitiDiagramma.Tmin, DatiLimitiDiagramma.Xmin / 1000, 9)
+        Titolo = DatiLimitiDiagramma.Xmin / 1000
         DefRegione(2).X = XXcor(entalpia, Titolo, "")
         DefRegione(2).Y = Ycor(Titolo, "")
         If DefRegione.Length = 4 Then

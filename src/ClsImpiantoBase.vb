@@ -86,7 +86,7 @@ Public Class ClsImpiantoBase
 
         Dim MsgSta As String = ""
         Dim VbPercProg As Short = 0
-        Dim Tcp, Pmtcp, PMCaMETCp As Single
+        Dim PortataMassicaImmissione, PortataVolumicaImmissione, PortataMassicaRicambio As Single
 
         MsgBar(MsgSta, VbPercProg)
 
@@ -150,8 +150,8 @@ Public Class ClsImpiantoBase
             CancellaTrasformazioneDatasetCor()
             Return False
         Else
-            Tcp = C_RettaAmbiente.Punto2.Portata.Massica_Unitaria
-            Pmtcp = C_RettaAmbiente.Punto2.Portata.Valore_m3_h
+            PortataMassicaImmissione = C_RettaAmbiente.Punto2.Portata.Massica_Unitaria
+            PortataVolumicaImmissione = C_RettaAmbiente.Punto2.Portata.Valore_m3_h
             Ck_RettaAmbiente = True
             SalvaTrasformazione(C_RettaAmbiente.CodiceTrasformazione, C_RettaAmbiente)    'LO SALVO NELLE TRASFORMAZIONI
 
@@ -160,22 +160,22 @@ Public Class ClsImpiantoBase
             ' change rate is overwritten. Worked example: 1200 m³/h / 300 m³ = 4 changes per hour.
             ' Volume is derived only when it is missing and a change rate is given.
             If VolAmb > ValoreErrato Then
-                NumRiciOra = Pmtcp / VolAmb
+                NumRiciOra = PortataVolumicaImmissione / VolAmb
 
             ElseIf VolAmb = ValoreErrato And NumRiciOra > ValoreErrato Then
-                VolAmb = Pmtcp / NumRiciOra
+                VolAmb = PortataVolumicaImmissione / NumRiciOra
             End If
 
             'Calcolo la portata di ricambio 
             C_PortataRicambio.CalcolaValoriPortata()
 
-            PMCaMETCp = (C_PortataRicambio.Massica_Unitaria)
+            PortataMassicaRicambio = (C_PortataRicambio.Massica_Unitaria)
 
             ' The total flow is reset to the mass flow that the room line computed.
-            C_PortataTotale.Valore_Massico() = Tcp
+            C_PortataTotale.Valore_Massico() = PortataMassicaImmissione
 
             ' Fresh air above the total flow cannot be mixed.
-            If PMCaMETCp > Tcp Then
+            If PortataMassicaRicambio > PortataMassicaImmissione Then
                 'Non ci devono essere miscele possibili: Lavoro impossibile
                 DatoErrore = "La portata totale deve essere maggiore di quella di ricambio"
                 AggiungiDatoErrore(DatoErrore, "Calcolo Impianto Base")
@@ -184,13 +184,13 @@ Public Class ClsImpiantoBase
 
             ' A missing fresh-air flow skips mixing. The flow is set to 0 and the supply line
             ' starts from the outdoor point.
-            If PMCaMETCp > ValoreErrato Then
+            If PortataMassicaRicambio > ValoreErrato Then
                 ' Equal flows are rejected, so a mix exists only when the fresh-air flow is
                 ' strictly less than the total.
-                If PMCaMETCp < Tcp Then
+                If PortataMassicaRicambio < PortataMassicaImmissione Then
                     'C'è la possibilità di miscela: Procedo al calcolo
 
-                    PercRicaOra = 100 * PMCaMETCp / Tcp
+                    PercRicaOra = 100 * PortataMassicaRicambio / PortataMassicaImmissione
 
 
                     C_Miscela = New ClsMiscela("NUOVA", Me.CodiceImpianto)
@@ -198,11 +198,11 @@ Public Class ClsImpiantoBase
                     C_Miscela.Punto1.CodicePuntoCollegato = "PINT"
                     C_Miscela.Punto2.CodicePuntoCollegato = "PEST"
 
-                    ' Flows are passed as text in kg/s, matching the mass values in PMCaMETCp and
-                    ' Tcp.
+                    ' Flows are passed as text in kg/s, matching the mass values in PortataMassicaRicambio and
+                    ' PortataMassicaImmissione.
                     C_Miscela.PortataCodiceUM() = "kgs"
-                    C_Miscela.PortataP2() = PMCaMETCp.ToString
-                    C_Miscela.PortataP3() = Tcp.ToString
+                    C_Miscela.PortataP2() = PortataMassicaRicambio.ToString
+                    C_Miscela.PortataP3() = PortataMassicaImmissione.ToString
                     C_Miscela.RicalcolaTrasformazione()
 
                     If C_Miscela.CalcoloEffettuato = False Then

@@ -275,17 +275,17 @@ Partial Public Class MdiInizio
         ' Twice the sum of the opposite margins is removed. Example: height 1169 with top and
         ' bottom margins of 20 gives 1169 - 2*(20+20) = 1089. Width 827 with side margins of 20
         ' gives 747.
-        Dim HVolpa As Integer = HTotale - (2 * (MargineSuperiore + MargineInferiore))
-        Dim BVolpa = BTotale - (2 * (MargineDestro + MargineSinistro))
+        Dim AltezzaUtile As Integer = HTotale - (2 * (MargineSuperiore + MargineInferiore))
+        Dim BaseUtile = BTotale - (2 * (MargineDestro + MargineSinistro))
 
         Dim RapportoB_H = DatiLimitiDiagramma.RapportoB_H
         Dim H0, B0 As Integer
-        If B0 < BVolpa Then MargineSinistro = CInt((BVolpa - B0) / 2)
+        If B0 < BaseUtile Then MargineSinistro = CInt((BaseUtile - B0) / 2)
 
         Dim tipistampa As New TipoDatiDiagramma
         With tipistampa
-            .AltezzaTotale = HVolpa
-            .BaseTotale = BVolpa
+            .AltezzaTotale = AltezzaUtile
+            .BaseTotale = BaseUtile
             .AltezzaDiagramma = H0
             .BaseDiagramma = B0
             .MargineSinistro = MargineSinistro
@@ -309,8 +309,8 @@ Partial Public Class MdiInizio
         With MyRectangle
             .X = MargineSinistro
             .Y = MargineSuperiore
-            .Height = HVolpa
-            .Width = BVolpa
+            .Height = AltezzaUtile
+            .Width = BaseUtile
         End With
         OggettoGrafico.DrawRectangle(MiaPenna, MyRectangle)
         ''Inserisce la scritta
@@ -325,7 +325,7 @@ Partial Public Class MdiInizio
 
             ' The footer line starts at the left margin, directly below the frame, in a box 30
             ' high.
-            .Y = MargineSuperiore + HVolpa
+            .Y = MargineSuperiore + AltezzaUtile
 
             .Width = 600
             .X = MargineSinistro

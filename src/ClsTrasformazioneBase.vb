@@ -2344,8 +2344,8 @@ Public Class ClsTrasformazioneBase
                Dim x21 As Single = Punto2.h
                Dim Delta_x2 As Single = PotenzaTot / (h1 - x21)
                Dim DelataX As Single = Delta_x2 * (x1 - x2Des)
-               Dim DeltaX_Ticq As Single = PotenzaTot - PotenzaBat
-               Dim Tfinale1 As Single = DeltaX_Ticq / DelataX
+               Dim DeltaPotenza As Single = PotenzaTot - PotenzaBat
+               Dim Tfinale1 As Single = DeltaPotenza / DelataX
                Dim TSUp As Single = Tfinale1 / 4.187
                Punto3.Temperatura = TSUp
                Punto2.Temperatura = t2d
@@ -2364,7 +2364,7 @@ Public Class ClsTrasformazioneBase
 
 
          ElseIf _Punto2.Temperatura > ValoreErrato Then
-            Dim DeltaTicq As Single = PotenzaTot - PotenzaBat
+            Dim DeltaPotenza As Single = PotenzaTot - PotenzaBat
             Dim t2d As Single = _Punto2.Temperatura
             Dim h2 As Single = EntalpiaAria(t2d, 0, 9)
             '
@@ -2395,7 +2395,7 @@ Public Class ClsTrasformazioneBase
                ' from point 1 to the trial saturated point.
                Dim x2i As Single = (Punto_Immaginario.h - (ResaUmidPunto1_Punto3 * Punto_Immaginario.x) - (1.006 * t2d)) / (2500 + (1.875 * t2d) - ResaUmidPunto1_Punto3)
                Dim h3is As Single = EntalpiaAcquaLiquida(t3, PressAtm, 9)
-               Dim deltx3is As Single = DeltaTicq / h3is
+               Dim deltx3is As Single = DeltaPotenza / h3is
                Dim deltx2x3 As Single = deltx3is / (x1 - x2i)
                Dim x1_3is As Single = Punto1.h - PotenzaTot / deltx2x3
                Dim x31p As Single = (x1_3is - Punto_Immaginario.h) / (Punto1.h - Punto_Immaginario.h)

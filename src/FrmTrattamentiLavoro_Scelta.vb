@@ -455,14 +455,14 @@ L0:
     End Sub
 
     Private Sub AbakAggiornacoloreListview()
-        Dim _Colorlint As New SolidBrush(Color.LawnGreen)
+        Dim _ColorVerde As New SolidBrush(Color.LawnGreen)
         Dim _ColorBlu As New SolidBrush(Color.LightBlue)
 
     End Sub
 
     Private Sub AbakLstElencoTrasformazioni_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs)
         Dim _ColorneroTesto As New SolidBrush(Color.Black)
-        Dim _Colorlint As New SolidBrush(Color.LawnGreen)
+        Dim _ColorVerde As New SolidBrush(Color.LawnGreen)
         Dim _ColorBlu As New SolidBrush(Color.LightBlue)
         Dim _ColornerO As New SolidBrush(Color.Black)
 
@@ -477,12 +477,12 @@ L0:
 
         Select Case _index Mod 2
             Case 0
-                e.Graphics.FillRectangle(_Colorlint, _rect)
+                e.Graphics.FillRectangle(_ColorVerde, _rect)
             Case Else
                 e.Graphics.FillRectangle(_ColorBlu, _rect)
         End Select
         _ColorBlu.Dispose()
-        _Colorlint.Dispose()
+        _ColorVerde.Dispose()
         _ColornerO.Dispose()
 
     End Sub

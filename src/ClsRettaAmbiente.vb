@@ -175,7 +175,7 @@ Public Class ClsRettaAmbiente
 
 
                         ' caso Punto2 incognito al momento iniziale
-                        If Punto2.Portata.Massica_Unitaria = -2000 Then
+                        If Punto2.Portata.Massica_Unitaria = ValoreErrato Then
 
                             ' verifica se i dati assegnati al punto2 sono tali da consentire il calcolo 
                             If TemperaturaP2(True) > 0 Then
@@ -379,7 +379,7 @@ Public Class ClsRettaAmbiente
 
 
             'valori che non funzionano 
-            If C_Dati_Potenze.FatTer > 5000 Or C_Dati_Potenze.FatTer <= -2000 Then
+            If C_Dati_Potenze.FatTer > 5000 Or C_Dati_Potenze.FatTer <= ValoreErrato Then
                 C_Dati_Potenze.FattoreTermico(True) = ValoreErrato
             End If
 

@@ -285,7 +285,7 @@ Module VbZ_Routine_Eliminate
                 ' pressure. The rest of the atmospheric pressure is vapour, and vapour over
                 ' saturation pressure is the lower end's relative humidity. For example, 50 °C and
                 ' v 0.95 give about 97 670 Pa of dry air. Entalp holds that pressure.
-                Entalp = (287.13F * (TemperaturaUR0_Tab + 273.15)) / VolumeSpecifico
+                Entalp = (Ra * (TemperaturaUR0_Tab + 273.15)) / VolumeSpecifico
                 Press_Sat = PressioneSaturazione_Tab(TMax, 5, True)
                 URMinPercentoTolta = (PressAtmosferica - Entalp) / Press_Sat
             Else
@@ -296,7 +296,7 @@ Module VbZ_Routine_Eliminate
                     Dim UR_Max_Fin As Single
                     Dim PSaturazione As Single
                     PSaturazione = PressioneSaturazione_Tab(TemperaturaUR100_Tab, 5, True)
-                    UR_Max_Fin = (287.13F * (TemperaturaUR100_Tab + 273.15)) / VolumeSpecifico   ' metodo 2 calcolo pr. parz
+                    UR_Max_Fin = (Ra * (TemperaturaUR100_Tab + 273.15)) / VolumeSpecifico   ' metodo 2 calcolo pr. parz
                     URMaxPercentoTolta = (PressAtmosferica - UR_Max_Fin) / PSaturazione
                 End If
 
@@ -311,7 +311,7 @@ Module VbZ_Routine_Eliminate
                 Titolo_UR100 = XMax
                 Dim PressParziale As Single
                 PressParziale = PressAtmosferica - (Titolo_UR100 * PressAtmosferica) / (0.622 + Titolo_UR100)
-                TemperaturaUR100_Tab = (PressParziale * VolumeSpecifico) / 287.13F - 273.15
+                TemperaturaUR100_Tab = (PressParziale * VolumeSpecifico) / Ra - 273.15
             End If
 
             Entalpia_UR100 = EntalpiaAria(TemperaturaUR100_Tab, Titolo_UR100, 9)

@@ -63,7 +63,7 @@ L0:     ShowError()
         Select Case Tasto
             Case "CmdElimina"
                 ' Only "S" or "s" deletes; Cancel or any other answer leaves the room in place.
-                Dim Risposta As String = InputBox("Elimino l'ambiente corrente?", "Attenzione", CStr("S"))
+                Dim Risposta As String = InputBox("Elimino l'ambiente corrente?", "Attenzione", "S")
                 If Risposta.ToUpper = "S" Then
                     ' Deletes the room held in C_Ambiente, not the one selected in LstAmbienti,
                     ' then replaces it with a new "NUOVO" room.

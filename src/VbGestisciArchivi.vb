@@ -981,10 +981,10 @@ Module VbGestisciArchivi
         Dim x As Date = Today.ToShortDateString
         ' Today has no time part, so the name ends with a whole OLE Automation day number.
         Dim DataArchiviazione As String = "DatiDiagramma" & x.ToOADate.ToString
-        Dim DirectoryattuAlmenteInUso As String = My.Application.Info.DirectoryPath.ToString
+        Dim DirectoryattuAlmenteInUso As String = My.Application.Info.DirectoryPath
         Dim MyFileDialog As New FolderBrowserDialog()
         MyFileDialog.Description = "Scegliere la cartella di memorizzazione, file: " & DataArchiviazione
-        MyFileDialog.SelectedPath = Windows.Forms.Application.StartupPath.ToString
+        MyFileDialog.SelectedPath = Windows.Forms.Application.StartupPath
 
         ' Any result other than OK cancels the save.
         If MyFileDialog.ShowDialog <> Windows.Forms.DialogResult.OK Then

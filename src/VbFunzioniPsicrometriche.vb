@@ -516,7 +516,7 @@ Module VbFunzioniPsicrometriche
     Friend Function CalcolaTempSaturEntalpiaCost_TAB(ByVal _Entalpia As Single, Optional ByVal _PresAtm As Single = 101325) As Single
         '   La precisione del calcolo orientata alla visualizzazione 2 cifre dopo la virgola
         Dim hsi As Double
-        Dim TsHio As Single
+        Dim TsIniziale As Single
         Dim Tra As Single
         Dim Tpa As Single
 
@@ -534,7 +534,7 @@ Module VbFunzioniPsicrometriche
         ' First guess treats all the enthalpy as dry-air sensible heat, e.g. 50 kJ/kg gives 49.7
         ' °C. Moisture only lowers the real answer, so the search starts StValore degrees below
         ' this guess.
-        TsHio = hsi / cpa
+        TsIniziale = hsi / cpa
 
         StValore = 50
         NumPunti = 8
@@ -542,24 +542,24 @@ Module VbFunzioniPsicrometriche
 
         ' Higher guesses get larger start offsets and coarser steps, because saturated moisture
         ' adds more enthalpy there. Guesses above 70 keep 50 and 8.
-        If TsHio < 10 Then
+        If TsIniziale < 10 Then
             StValore = 3
             NumPunti = 1
-        ElseIf TsHio >= 10 And TsHio <= 20 Then
+        ElseIf TsIniziale >= 10 And TsIniziale <= 20 Then
             StValore = 5
             NumPunti = 3
-        ElseIf TsHio >= 20 And TsHio <= 30.0 Then
+        ElseIf TsIniziale >= 20 And TsIniziale <= 30.0 Then
             StValore = 20
             NumPunti = 5
-        ElseIf TsHio >= 30.0 And TsHio <= 40.0 Then
+        ElseIf TsIniziale >= 30.0 And TsIniziale <= 40.0 Then
             StValore = 30.0
             NumPunti = 8
-        ElseIf TsHio >= 40.0 And TsHio <= 70.0 Then
+        ElseIf TsIniziale >= 40.0 And TsIniziale <= 70.0 Then
             StValore = 35.0
             NumPunti = 10
         End If
 
-        Tra = TsHio - StValore
+        Tra = TsIniziale - StValore
         ' PressSat 0 is ignored because a temperature is passed, and UR 1 gives the saturated
         ' humidity ratio at Tra.
         Tpa = XtitoloT_Tab(0, 1, _PresAtm, Tra)
@@ -903,7 +903,7 @@ Module VbFunzioniPsicrometriche
 
         ' Metodo più uniforme
         T_in = -40.0
-        Dim StepBast As Single = 20.0
+        Dim PassoT As Single = 20.0
         Do
             Dim PressioneSaturazione As Single = PressioneSaturazione_Tab(T_in)
             Dim Ps_a As Single = UR * PressioneSaturazione
@@ -913,17 +913,17 @@ Module VbFunzioniPsicrometriche
                 Return CSng(Round(T_in, 5))
             Else
                 If rhoa_new - VolumeSpec < 0.0 Then
-                    T_in += StepBast
+                    T_in += PassoT
                     ' Clamped to 374 so the table lookup stays inside its accepted range (below
                     ' 375).
                     If T_in > 374 Then T_in = 374
                 ElseIf rhoa_new - VolumeSpec > 0.0 Then
-                    T_in -= StepBast
-                    StepBast /= 2.0
-                    T_in += StepBast
+                    T_in -= PassoT
+                    PassoT /= 2.0
+                    T_in += PassoT
 
                     ' condizioni di uscita:
-                    If StepBast < 0.00001 Then
+                    If PassoT < 0.00001 Then
                         Exit Do
                     End If
                 End If
@@ -1028,23 +1028,23 @@ Module VbFunzioniPsicrometriche
         Dim Emax As Single = 0.0002
         Dim Cont As Integer = 0
         Dim _ENT As Single = 3
-        Dim TsHio As Single = TUR100
+        Dim TbuCorrente As Single = TUR100
         Dim pcj As Single = ValoreErrato   ' Temp
         Dim js As Single = ValoreErrato
         Dim AP As Single = ValoreErrato
         While True
-            pcj = XtitoloT(0, 1, _PresAtm, TsHio)
+            pcj = XtitoloT(0, 1, _PresAtm, TbuCorrente)
             js = (ab - 2500 * pcj) / (1.006 + cpL * (pcj - TitoloTdb))
             AP = XtitoloT(0, 1, _PresAtm, js)
-            If Math.Abs(TsHio - js) <= Emax Then
+            If Math.Abs(TbuCorrente - js) <= Emax Then
                 _X_TBU = pcj
-                Return TsHio
+                Return TbuCorrente
             ElseIf Math.Abs(pcj - AP) <= Emax Then
                 _X_TBU = AP
                 Return js
             Else
                 pcj = AP
-                TsHio = js
+                TbuCorrente = js
                 Cont += 1
                 If Cont > 100 Then Exit While
             End If

@@ -84,32 +84,32 @@ Public Class FrmCalcoliValoriPunto
         ' Cancella a destra 24(combinazione di tasti  neg)
         ' 45 segno ( -)
         '
-        Dim Swk As Short
+        Dim CodiceTasto As Short
         '
         ' Modifica il carattere in SEP che definisce il separatore del sistema
-        Swk = CShort(Asc(e.KeyChar))
+        CodiceTasto = CShort(Asc(e.KeyChar))
         ' A key equal to SepC is replaced by Sep before the checks below.
-        If Swk = SepC Then Swk = CShort(Sep)
+        If CodiceTasto = SepC Then CodiceTasto = CShort(Sep)
 
         ' Controlla gli altri caratteri 
-        If Swk < 48 And Swk <> 24 And Swk <> 8 And Swk <> 45 And Swk <> 46 And Swk <> 44 Then
-            Swk = 0
-        ElseIf Swk > 57 Then
-            Swk = 0
+        If CodiceTasto < 48 And CodiceTasto <> 24 And CodiceTasto <> 8 And CodiceTasto <> 45 And CodiceTasto <> 46 And CodiceTasto <> 44 Then
+            CodiceTasto = 0
+        ElseIf CodiceTasto > 57 Then
+            CodiceTasto = 0
         End If
-        e.KeyChar = Chr(Swk)
+        e.KeyChar = Chr(CodiceTasto)
 
     End Sub
     Private Sub Tasto_Giu(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtV2.KeyDown, TxtV1.KeyDown
         Dim Nome_Controllo As String
-        Dim Swk As Integer
+        Dim CodiceTasto As Integer
         ' sender.name is resolved at run time, so this file depends on Option Strict Off.
         Nome_Controllo = CStr(sender.name)
-        Swk = e.KeyValue
+        CodiceTasto = e.KeyValue
 
         ' Enter moves focus to the other box, with or without Ctrl. Suppressing the key stops the
         ' beep and keeps the Enter from reaching the next control.
-        Select Case Swk
+        Select Case CodiceTasto
             Case 13 'esegue la funzione di Tab = enter
 
                 If e.Control = False Then
@@ -317,7 +317,7 @@ Public Class FrmCalcoliValoriPunto
         Dim Punto As ClsPuntoDiagramma
         Dim OldBar As String
         Dim NuovoStato As Short
-        Dim SWk As String
+        Dim TestoValore As String
         Dim Valore1 As Single
         Dim Valore2 As Single
         Dim Quo As Integer
@@ -354,10 +354,10 @@ Public Class FrmCalcoliValoriPunto
             ' Val reads only a dot as the decimal separator, whatever the culture, so commas are
             ' turned into dots first: "12,5" becomes 12.5. Val stops at the first character it
             ' cannot read, and an empty box gives 0.
-            SWk = Me.TxtV1.Text.Replace(",", ".")
-            Valore1 = CSng(Val(SWk))
-            SWk = Me.TxtV2.Text.Replace(",", ".")
-            Valore2 = CSng(Val(SWk))
+            TestoValore = Me.TxtV1.Text.Replace(",", ".")
+            Valore1 = CSng(Val(TestoValore))
+            TestoValore = Me.TxtV2.Text.Replace(",", ".")
+            Valore2 = CSng(Val(TestoValore))
 
             ' lo scrive nel tipo inserito
             If Me.CkTemperaturaTitolo.Checked = True Then

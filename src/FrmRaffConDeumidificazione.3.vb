@@ -288,8 +288,8 @@ A:
 
         ' Filters each typed character by setting KeyChar to Chr(0) when it is not allowed, so the
         ' text box never receives it. Code 24 (Ctrl+X) and Backspace always pass.
-        Dim taco As Short
-        taco = Asc(e.KeyChar)
+        Dim CodiceTasto As Short
+        CodiceTasto = Asc(e.KeyChar)
         Dim nome As Object = sender.name
 
         ' Only the first character of a label is restricted, and only to a letter: codes 65-90 and
@@ -298,31 +298,31 @@ A:
         If nome = "TxtEtichetta1" Or nome = "TxtEtichetta2" Or nome = "TxtEtichettaM" Then
 
             If sender.text = "" Then
-                If taco < Asc("A") And taco <> 24 And taco <> Keys.Back Then
-                    taco = 0
-                ElseIf taco > 90 And taco < 97 Then
-                    taco = 0
-                ElseIf taco > 122 Then
-                    taco = 0
+                If CodiceTasto < Asc("A") And CodiceTasto <> 24 And CodiceTasto <> Keys.Back Then
+                    CodiceTasto = 0
+                ElseIf CodiceTasto > 90 And CodiceTasto < 97 Then
+                    CodiceTasto = 0
+                ElseIf CodiceTasto > 122 Then
+                    CodiceTasto = 0
                 End If
             End If
         Else
 
             ' The alternate decimal separator is swapped for Sep before the range check, so the
             ' check below judges the swapped character.
-            If taco = SepC Then taco = Sep
+            If CodiceTasto = SepC Then CodiceTasto = Sep
 
 
             ' Numeric fields accept digits, '-', '.', ',', Backspace and Ctrl+X. A minus sign or
             ' separator anywhere in the text is not rejected here.
-            If taco < Asc("0") And taco <> 24 And taco <> Keys.Back And taco <> Asc("-") And taco <> Asc(".") And taco <> Asc(",") Then
-                taco = 0
-            ElseIf taco > Asc("9") Then
-                taco = 0
+            If CodiceTasto < Asc("0") And CodiceTasto <> 24 And CodiceTasto <> Keys.Back And CodiceTasto <> Asc("-") And CodiceTasto <> Asc(".") And CodiceTasto <> Asc(",") Then
+                CodiceTasto = 0
+            ElseIf CodiceTasto > Asc("9") Then
+                CodiceTasto = 0
             End If
         End If
 
-        e.KeyChar = Chr(taco)
+        e.KeyChar = Chr(CodiceTasto)
 
     End Sub
 

@@ -156,7 +156,7 @@ Public Class ClsFunzioniStampaGenerali
         ' above PosiYFin. With an odd AltRiga, 0.5 × AltRiga is rounded when added to the Integer
         ' NuOr.
         Dim NuOr As Integer = PosiY - (4 * AltRiga)
-        Dim NurOrHogh As Integer = 1
+        Dim NumeroElemento As Integer = 1
 
         ' DatiCorr is reused for every item, so a field a later With block does not set keeps the
         ' previous item's value. The rule leaves Font unset, which works only because its ratio of
@@ -181,7 +181,7 @@ Public Class ClsFunzioniStampaGenerali
         StampaTestoCor(DatiCorr, e)
 
         NuOr += 0.5 * AltRiga
-        NurOrHogh += 1
+        NumeroElemento += 1
 
         With DatiCorr
 
@@ -204,7 +204,7 @@ Public Class ClsFunzioniStampaGenerali
 
         StampaTestoCor(DatiCorr, e)
 
-        NurOrHogh += 1
+        NumeroElemento += 1
 
         ' Same row as the first text line: label at offset 150, date at 165 from the left margin.
         With DatiCorr
@@ -227,7 +227,7 @@ Public Class ClsFunzioniStampaGenerali
 
         StampaTestoCor(DatiCorr, e)
 
-        NurOrHogh += 1
+        NumeroElemento += 1
 
         With DatiCorr
 
@@ -251,7 +251,7 @@ Public Class ClsFunzioniStampaGenerali
 
         NuOr += AltRiga
 
-        NurOrHogh += 1
+        NumeroElemento += 1
 
         With DatiCorr
             .Nome = "Testo02"
@@ -274,7 +274,7 @@ Public Class ClsFunzioniStampaGenerali
 
         NuOr += AltRiga
 
-        NurOrHogh += 1
+        NumeroElemento += 1
 
         With DatiCorr
             .Nome = "Testo03"

@@ -110,8 +110,8 @@ Public Class ClsStampa_DatiGenerali
                 Dim AltezzaTesto As Integer = Altezza9
                 Dim TotasColOrizz As Integer = 1 'numero totale delle colonne in orizzontale
 
-                Dim XInYont As Single = LargezzaStampa / TotasColOrizz
-                Dim YInYont As Single = AltezzaStampa / TotasColOrizz
+                Dim LarghezzaColonna As Single = LargezzaStampa / TotasColOrizz
+                Dim AltezzaColonna As Single = AltezzaStampa / TotasColOrizz
                 Dim NumeroColCor As Integer = 1
                 ' Column offsets from the left edge: 2, 20, 50, 100, 120, 140, 150 and 160 through
                 ' TrasformainCentPollici. StampaDatoProgetto repeats the same offsets, so the two
@@ -239,8 +239,8 @@ Public Class ClsStampa_DatiGenerali
                 Dim AltezzaTesto As Integer = Altezza9
                 Dim TotasColOrizz As Integer = 1 'numero totale delle colonne in orizzontale
 
-                Dim XInYont As Single = LargezzaStampa / TotasColOrizz
-                Dim YInYont As Single = AltezzaStampa / TotasColOrizz
+                Dim LarghezzaColonna As Single = LargezzaStampa / TotasColOrizz
+                Dim AltezzaColonna As Single = AltezzaStampa / TotasColOrizz
                 Dim NumeroColCor As Integer = 1
                 Dim N_POSI_X As Integer() = New Integer(10) {} 'Dimensionamento x il vettore celle posizioni X (colonne)
                 Dim NinizioPosiX As Integer = PosiXIniCor

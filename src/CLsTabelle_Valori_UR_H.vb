@@ -417,7 +417,7 @@ Public Class ClsTabelle_Valori_UR_H
                 NewTutili_UR0 = TMax
 
                 'Volume specifco a Tmax e X Costante 
-                TemperaturaUt = 287.13F * (NewTutili_UR0 + 273.15) / VD
+                TemperaturaUt = Ra * (NewTutili_UR0 + 273.15) / VD
 
                 ' Calcola Pressione Vapore a Tmax
                 Dim PressioneVaporeTMax As Single = PressioneSaturazione_Tab(TMax, 5, True)
@@ -434,7 +434,7 @@ Public Class ClsTabelle_Valori_UR_H
                 'Calcolo pressione vapore a temoeratura minima di Ut 
                 Dim PressioneVaporeTMIN As Single = PressioneSaturazione_Tab(NewTutilitiX, 5, True)
                 'Calolo volume specifico sulla tmperatura minima 
-                HaggiuntaUr0 = 287.13F * (NewTutilitiX + 273.15) / VD
+                HaggiuntaUr0 = Ra * (NewTutilitiX + 273.15) / VD
                 'uso la differenzadi Pressioni per calcolare Xut
                 Dim NewXut_UR100_Alternativo As Single = (Pa - HaggiuntaUr0) / PressioneVaporeTMIN
 
@@ -457,7 +457,7 @@ Public Class ClsTabelle_Valori_UR_H
                 ' This value is the dry-air partial pressure Pa − pv, with pv = x·Pa/(0.622 + x),
                 ' so the next line solves v = 287.13·(t + 273.15)/p_dry for t. Example: x = 0.02,
                 ' Pa = 101325, v = 0.9 gives about 34.6 °C.
-                NewTutilitiX = (NewTemperaturaControXmax * VD) / 287.13F - 273.15
+                NewTutilitiX = (NewTemperaturaControXmax * VD) / Ra - 273.15
 
             End If
 
@@ -531,7 +531,7 @@ Public Class ClsTabelle_Valori_UR_H
 
             ' The dry end (X = 0) of a wet-bulb line has the saturated enthalpy at TBU minus the
             ' water term 4.187·TBU·Xs.
-            T_UR0 = (H_TBU_UR100 - (4.187F * TS_UR100 * XsaturoT100)) / 1.006
+            T_UR0 = (H_TBU_UR100 - (cpL * TS_UR100 * XsaturoT100)) / 1.006
 
             Dim X_UR0 As Single = 0
 
@@ -541,7 +541,7 @@ Public Class ClsTabelle_Valori_UR_H
 
                 ' When the dry end passes TMax it is held at TMax, and X is solved so the enthalpy
                 ' balance still holds.
-                X_UR0 = (H_TBU_UR100 - 1.006 * T_UR0 - (4.187F * TS_UR100 * XsaturoT100)) / (2500 + 1.875 * T_UR0 - 4.187F * TS_UR100)
+                X_UR0 = (H_TBU_UR100 - 1.006 * T_UR0 - (cpL * TS_UR100 * XsaturoT100)) / (2500 + 1.875 * T_UR0 - cpL * TS_UR100)
 
             End If
 
@@ -551,7 +551,7 @@ Public Class ClsTabelle_Valori_UR_H
 
                 XsaturoT100 = XMax_UR100
 
-                TS_UR100 = (H_TBU_UR100 - 4.187F * TBU * XsaturoT100 - (2500 - 4.187F * TBU) * XsaturoT100) / (1.006 + 1.875 * XsaturoT100)
+                TS_UR100 = (H_TBU_UR100 - cpL * TBU * XsaturoT100 - (2500 - cpL * TBU) * XsaturoT100) / (1.006 + 1.875 * XsaturoT100)
 
                 H_TBU_UR100 = EntalpiaAria(TS_UR100, XsaturoT100, 9)
 

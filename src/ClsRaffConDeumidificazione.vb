@@ -633,7 +633,7 @@ Public Class ClsRaffConDeumidificazione
             CalcolaTrasformazione = False
         Else
             C_Dati_Potenze.PotenzaTotale = PotTot
-            C_Dati_Potenze.PotenzaSensibile(True) = Punto1.Portata.Massica_Unitaria * (Punto1.T - Punto2.T) * (1.006F + 1.875F * Punto2.x)
+            C_Dati_Potenze.PotenzaSensibile(True) = Punto1.Portata.Massica_Unitaria * (Punto1.T - Punto2.T) * (cpa + cpv * Punto2.x)
             AggiornaValoriTrasformazioneDatasetCor()
             CalcolaTrasformazione = True
         End If
@@ -1199,7 +1199,7 @@ Public Class ClsRaffConDeumidificazione
             Return False
         Else
             C_Dati_Potenze.PotenzaTotale = PotTot
-            C_Dati_Potenze.PotenzaSensibile(True) = Punto1.Portata.Massica_Unitaria * (Punto1.T - Punto2.T) * (1.006F + 1.875F * Punto2.x)
+            C_Dati_Potenze.PotenzaSensibile(True) = Punto1.Portata.Massica_Unitaria * (Punto1.T - Punto2.T) * (cpa + cpv * Punto2.x)
             PotSens = C_Dati_Potenze.PotSens
             PotLat = C_Dati_Potenze.PotLat
         End If

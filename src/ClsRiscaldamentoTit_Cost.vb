@@ -280,7 +280,7 @@ Public Class ClsRiscaldamentoTit_Cost
         ' This uses moist-air specific heat per kg of dry air, 1.006 + 1.875·x. T2 − T1 is
         ' positive for heating, as the total power. Example: flow 1, T1 20, T2 30, x 0.008 gives
         ' 1.021 × 10 = 10.21, and the latent power is 0.
-        C_Dati_Potenze.PotenzaSensibile(True) = Punto1.Portata.Massica_Unitaria * (Punto2.T - Punto1.T) * (1.006! + 1.875! * Punto2.x)
+        C_Dati_Potenze.PotenzaSensibile(True) = Punto1.Portata.Massica_Unitaria * (Punto2.T - Punto1.T) * (cpa + cpv * Punto2.x)
 
         AggiornaValoriTrasformazioneDatasetCor()
 

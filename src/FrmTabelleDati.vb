@@ -104,7 +104,7 @@ Partial Public Class FrmTabelleDati
 
         ' Both exports write files with no extension into the current working directory and
         ' overwrite earlier files. DsMat is always written, whatever tab is selected.
-        LingSelezionata = TrasformazioniCor.SelectedTab.Name.ToString
+        LingSelezionata = TrasformazioniCor.SelectedTab.Name
         ' esporto i dati del diagramma
         VbAvvioPsicrometrico.DsMat.WriteXml("DtsMatVal")
 

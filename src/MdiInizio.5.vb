@@ -79,12 +79,12 @@ Partial Public Class MdiInizio
 
     Private Sub MnuSalvaArchiviDiagramma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuSalvaArchiviDiagramma.Click
 
-        Dim percorso As String = My.Application.Info.DirectoryPath.ToString
+        Dim percorso As String = My.Application.Info.DirectoryPath
 
         Dim saveFileDialog1 As New System.Windows.Forms.FolderBrowserDialog
 
         saveFileDialog1.Description = "Scegliere la cartella di memorizzazione, file: "
-        saveFileDialog1.SelectedPath = Application.StartupPath.ToString
+        saveFileDialog1.SelectedPath = Application.StartupPath
 
         ' Cancel and every result other than OK end here, and nothing is written.
         If Not (saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then

@@ -109,7 +109,7 @@ Module VBFunzioniGenerali
         Else
             NomeFunzion = Posizione
         End If
-        MessageBox.Show(NomeFunzione & " -- " & NomeFunzion & vbCrLf & vbCrLf & " ERRORE: " & ex.GetType().Name.ToString() & "   " & ex.Message & "  ", VbAvvioPsicrometrico.RegApplicazione, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        MessageBox.Show(NomeFunzione & " -- " & NomeFunzion & vbCrLf & vbCrLf & " ERRORE: " & ex.GetType().Name & "   " & ex.Message & "  ", VbAvvioPsicrometrico.RegApplicazione, MessageBoxButtons.OK, MessageBoxIcon.Warning)
     End Sub
 
     Public Function VerificaFormAperto(ByVal nomeForm As String) As Boolean

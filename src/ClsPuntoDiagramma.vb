@@ -491,7 +491,7 @@ Public Class ClsPuntoDiagramma
         If _UR > ValoreErrato Then UR = _UR / 100
         If _h > ValoreErrato Then h = _h
 
-        ' This must run after the copies above. It counts the working T, x and UR, so values taken
+        ' This must run after the copies above. It counts the working T, x, UR and h, so values taken
         ' from a linked point count toward the required two.
         If Not VerificaEsattezzaDatiForniti() Then Return False
 
@@ -669,7 +669,7 @@ Public Class ClsPuntoDiagramma
         Dim i As Integer = 0
         If T > ValoreErrato Or _T_Calcolato > ValoreErrato Then i += 1
         If x > ValoreErrato Or _x_Calcolato > ValoreErrato Then i += 1
-        If _h > ValoreErrato Then i += 1
+        If h > ValoreErrato Then i += 1
         If UR > ValoreErrato Then i += 1
         If _t_BU > ValoreErrato Then i += 1
         ' Exactly two independent values define a point. One is not enough, and a third would

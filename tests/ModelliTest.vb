@@ -424,4 +424,27 @@ Public Class ModelliTest
             DsCalcoli.PuntiTrattamentoCor.AcceptChanges()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Un punto collegato per entalpia (EN) a un altro, con la sola UR data: due dati, il punto è calcolato
+    ''' con l'entalpia del punto collegato.
+    ''' </summary>
+    <Fact>
+    Public Sub PuntoCollegatoPerEntalpia()
+        AvviaProgramma()
+        Try
+            Dim A As New ClsPuntoDiagramma()
+            A.Etichetta(True) = "X" : A.EtichettaPredefinita = "SING"
+            A.Temperatura(False) = 30 : A.UmiditaRelativa(True) = 40
+            Dim B As New ClsPuntoDiagramma()
+            B.Etichetta(True) = "Y" : B.EtichettaPredefinita = "SING"
+            B.ParametroCollegato(True) = "EN" : B.CodicePuntoCollegato = A.CodicePunto
+            B.UmiditaRelativa(True) = 60
+            Assert.True(B.CalcoloEffettuato, B.DatoErrore)
+            Assert.True(Math.Abs(B.h - A.h) < 0.01, "h=" & B.h)
+        Finally
+            For Each R As DataRow In DsCalcoli.PuntiTrattamentoCor.Select("EtichettaPredefinita = 'SING'") : R.Delete() : Next
+            DsCalcoli.PuntiTrattamentoCor.AcceptChanges()
+        End Try
+    End Sub
 End Class

@@ -245,6 +245,8 @@ Public Class ClsTipoDiagrammaPsicroMetrico
         UR_Tmax_Xmax = CalcolaUmiditaRelativa_Da_Titolo_Temp(XMax / 1000, TMax, Patm)
         Vmin = VolumeSpecifico(_Tmin, 0, _Patm, 8) + 0.005
         Vmax = VolumeSpecifico(_Tmax, Xsat, _Patm, 8) - 0.005
+        ' DHXmin, the marker until here, becomes the Xmin line's enthalpy span from Tmin to Tmax.
+        DHXmin = EntalpiaAria(_Tmax, _Xmin / 1000, 9) - EntalpiaAria(_Tmin, _Xmin / 1000, 9)
         ' The corner points depend on the adjusted TMin and XMax, so they must be calculated last.
         CalcoloDatiPuntiA_B_C_D()
         Return True

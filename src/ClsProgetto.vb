@@ -420,8 +420,8 @@ Public Class ClsProgetto
             Return True
         End If
         Dim aRowZona As DataRow = DsProgettoCor.Tables("Zone").Rows.Find(CodiceZonaCorrente)
-        CAV_ProgettoCor.CodiceZonaCorrente = CodiceZonaCorrente
-        CAV_ProgettoCor.ZonaCor.LeggeZonaCorrente(CodiceZonaCorrente)
+        Me.CodiceZonaCorrente = CodiceZonaCorrente
+        Me.ZonaCor.LeggeZonaCorrente(CodiceZonaCorrente)
 
         Return True
 

@@ -246,4 +246,28 @@ Public Class ProgettoTest
         End Try
     End Sub
 
+    ''' <summary>A stored project whose current zone is the second one, read by a new project object made
+    ''' with an empty code: it takes the stored code and its own current zone.</summary>
+    <Fact>
+    Public Sub ProgettoMemorizzatoLettoConLaSuaZonaCorrente()
+        AvviaProgramma()
+        Try
+            Dim Msg = Messaggi(Sub()
+                                   ProgettoNuovo()
+                                   CAV_ProgettoCor.CodiceProgetto = "PROB45000"
+                                   For I = 1 To 2
+                                       Assert.True(New ClsZona(CAV_ProgettoCor.CodiceProgetto, "NUOVA").MemorizzaZonaCorrente())
+                                   Next
+                                   CAV_ProgettoCor.CodiceZonaCorrente = "Z002"
+                                   Assert.True(CAV_ProgettoCor.MemorizzaProgettoCorrente())
+                                   Dim Letto As New ClsProgetto("")
+                                   Assert.Equal("PROB45000", Letto.CodiceProgetto)
+                                   Assert.Equal("Z002", Letto.ZonaCor.CodiceZona)
+                               End Sub)
+            Assert.Empty(Msg)
+        Finally
+            ProgettoNuovo()
+        End Try
+    End Sub
+
 End Class

@@ -258,6 +258,7 @@ Public Class ClsProgetto
 
     Friend Sub CambiaCodiceProgetto(ByVal _NuovoCodice As String, Optional ByVal _VecchioCodice As String = "NUOVO")
 
+        CodiceProgetto = _NuovoCodice
         AggiornaProgettoIntabella(CodiceProgetto, "CodiceLavoro")
 
         Try

@@ -606,9 +606,10 @@ Module VbGestisciArchivi
         End If
 
         Dim CodiceProgettoPrecedente As String = ClasseProgettoCorrente.CodiceProgetto
-        ClasseProgettoCorrente.CambiaCodiceProgetto(CodiceProgettoPrecedente, _CodiceProgetto)
+        ClasseProgettoCorrente.CambiaCodiceProgetto(CodiceNuovo, CodiceProgettoPrecedente)
+        _CodiceProgetto = CodiceNuovo
 
-        MdiInizio.BarraStato.Panels("Codice_Lavoro").Text = CodiceProgettoPrecedente
+        MdiInizio.BarraStato.Panels("Codice_Progetto").Text = CodiceNuovo
 
 
     End Sub

@@ -270,4 +270,25 @@ Public Class ProgettoTest
         End Try
     End Sub
 
+    ''' <summary>Saving a project under the new-project code NUOVO: the project and the caller get the
+    ''' generated code, and the status bar shows it.</summary>
+    <Fact>
+    Public Sub ProgettoNuovoSalvatoColCodiceCreato()
+        AvviaProgramma()
+        Dim Codice As String = "NUOVO"
+        Dim Lavoro = BdsLavoroCor.Current, CodiceLavoro As Object = If(Lavoro Is Nothing, Nothing, Lavoro("CodiceLavoro"))
+        Try
+            ProgettoNuovo()
+            ' No project archive (DsArchivi) is loaded: its check reports so and the first code is taken.
+            Messaggi(Sub() SalvaProgetto(Codice, CAV_ProgettoCor))
+            Assert.Matches("^PRO[A-Y]\d+$", Codice)
+            Assert.Equal(Codice, CAV_ProgettoCor.CodiceProgetto)
+            Assert.Equal(Codice, Programma.Forms.MdiInizio.BarraStato.Panels("Codice_Progetto").Text)
+        Finally
+            ' CambiaCodiceProgetto writes the project's code in the current job's row: the job gets its own back.
+            If Lavoro IsNot Nothing Then Lavoro("CodiceLavoro") = CodiceLavoro : BdsLavoroCor.EndEdit()
+            ProgettoNuovo()
+        End Try
+    End Sub
+
 End Class

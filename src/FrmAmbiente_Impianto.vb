@@ -72,8 +72,8 @@ Public Class FrmAmbiente_Impianto
 
 
         EtiCodiceLavoro_TracciaBreve.DataBindings.Add("Text", VbAvvioPsicrometrico.BdsLavoroCor, "CodLav_TracciaBreve")
-        EtiCodicePuntoE.DataBindings.Add("Text", VbAvvioPsicrometrico.BdsLavoroCor, "CodicePuntoInterno")
-        EtiCodicePuntoI.DataBindings.Add("Text", VbAvvioPsicrometrico.BdsLavoroCor, "CodicePuntoEsterno")
+        EtiCodicePuntoI.DataBindings.Add("Text", VbAvvioPsicrometrico.BdsLavoroCor, "CodicePuntoInterno")
+        EtiCodicePuntoE.DataBindings.Add("Text", VbAvvioPsicrometrico.BdsLavoroCor, "CodicePuntoEsterno")
 
         Exit Sub
 Errore:

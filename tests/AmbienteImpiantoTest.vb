@@ -164,6 +164,22 @@ Public Class AmbienteImpiantoTest
         End Try
     End Sub
 
+    ''' <summary>L'etichetta del punto interno mostra il codice del punto interno, quella dell'esterno il codice esterno.</summary>
+    <Fact>
+    Public Sub CodiciDeiPuntiNelleLoroEtichette()
+        Dim F = Apre(0)
+        Try
+            BdsLavoroCor.Current("CodicePuntoInterno") = "PINT" : BdsLavoroCor.Current("CodicePuntoEsterno") = "PEST"
+            BdsLavoroCor.EndEdit() : BdsLavoroCor.ResetBindings(False) : Application.DoEvents()
+            Assert.Equal("PINT", F.EtiCodicePuntoI.Text)
+            Assert.Equal("PEST", F.EtiCodicePuntoE.Text)
+        Finally
+            BdsLavoroCor.Current("CodicePuntoInterno") = DBNull.Value : BdsLavoroCor.Current("CodicePuntoEsterno") = DBNull.Value
+            BdsLavoroCor.EndEdit()
+            Chiude(F)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Con il solo punto esterno memorizzato (Punti Ambienti, Salva EST), Trattamenti - UTA dice che
     ''' manca il punto interno e riapre Punti Ambienti.

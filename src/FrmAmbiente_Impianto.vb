@@ -204,9 +204,9 @@ Errore:
                 CmdNuovo.Enabled = True
 
             Case Is = "CmdNuovo"
-                ' Only Yes replaces the calculation. No and Cancel still reset the mode combo,
-                ' refresh the form and disable New again. EndEdit commits pending row edits before
-                ' RimuoveLavoro runs.
+                ' Only Yes replaces the calculation, resets the mode combo, refreshes the form and
+                ' disables New again; No and Cancel leave the calculation as it was. EndEdit commits
+                ' pending row edits before RimuoveLavoro runs.
                 Dim risposta = (MsgBox("Creo un nuovo Calcolo-Impianto?", MsgBoxStyle.YesNoCancel, "Attenzione"))
                 BdsLavoroCor.EndEdit()
                 BdsTrasformazioniCor.EndEdit()
@@ -215,13 +215,13 @@ Errore:
                     C_LavoroCor = Nothing
                     C_LavoroCor = New ClsAmbiente_Impianto("Nuovo")
                     CodiceLavoro = C_LavoroCor.CodiceLavoro(True)
-                End If
-                'Aggiorna combo dati conoscenda
-                CmbDatiIngresso.SelectedIndex = 0
+                    'Aggiorna combo dati conoscenda
+                    CmbDatiIngresso.SelectedIndex = 0
 
-                AggiornaCaselleTesto()
-                Ricalcola()
-                CmdNuovo.Enabled = False
+                    AggiornaCaselleTesto()
+                    Ricalcola()
+                    CmdNuovo.Enabled = False
+                End If
 
             Case Is = "CmdTrasformazioni"
                 FrmTrattamentiLavoro_Scelta.ShowDialog()

@@ -164,6 +164,25 @@ Public Class AmbienteImpiantoTest
         End Try
     End Sub
 
+    ''' <summary>Dopo Salva, Nuovo con la risposta Annulla lascia il calcolo com'era: stessi dati d'ingresso, Nuovo ancora attivo.</summary>
+    <Fact>
+    Public Sub NuovoAnnullatoLasciaIlCalcolo()
+        Dim F = Apre(2)
+        Try
+            Ambienti(F, "24", "50", "32", "45", "9", "2")
+            Scrive(F, "TxtVolumeAmbiente", "250") : Scrive(F, "TxtPortataAria", "4000")
+            Premi(F, "CmdSalva") : Application.DoEvents()
+            Assert.True(Ctl(F, "CmdNuovo").Enabled)
+            Premi(F, "CmdNuovo") : Application.DoEvents()
+            Assert.Equal("Creo un nuovo Calcolo-Impianto?", Messaggi.Last)
+            Assert.Equal(2, F.CmbDatiIngresso.SelectedIndex)
+            Assert.True(Ctl(F, "CmdNuovo").Enabled)
+        Finally
+            VbGestisciArchivi.CancellaLavoroDataSetCor(F.C_LavoroCor.CodiceLavoro(True))
+            Chiude(F)
+        End Try
+    End Sub
+
     ''' <summary>L'etichetta del punto interno mostra il codice del punto interno, quella dell'esterno il codice esterno.</summary>
     <Fact>
     Public Sub CodiciDeiPuntiNelleLoroEtichette()

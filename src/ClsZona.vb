@@ -477,9 +477,7 @@ Public Class ClsZona
             C_Portate.C_Ricambio.CodiceUM(True) = Cod_UM_PortataRicambio
             C_Portate.C_Ricambio.Valore_Massico(True) = PortataRicambioMassica
 
-            ' This reads the current zone of the project. It matches this object's C_Portate only
-            ' when this zone is ZonaCor.
-            PortataRicambio = VbAvvioPsicrometrico.CAV_ProgettoCor.ZonaCor.C_Portate.C_Ricambio.Valore_Calcolato
+            PortataRicambio = C_Portate.C_Ricambio.Valore_Calcolato
             ' The air change count is this flow times 3600 over the volume, for example 0.5 × 3600
             ' / 900 = 2. A zero volume gives Infinity, not an exception.
             Dim Portata_Volumetrica_Unitaria As Single = C_Portate.C_Ricambio.Volumetrica_Unitaria

@@ -262,4 +262,23 @@ Public Class TrasformazioniATest
             CancellaTrasformazioneDatasetCor("")
         End Try
     End Sub
+
+    ''' <summary>I totali di una zona che non è la corrente del progetto danno la sua portata d'aria esterna.</summary>
+    <Fact>
+    Public Sub TotaliDiUnaZonaNonCorrente()
+        AvviaProgramma()
+        Dim Msg = Messaggi(Sub()
+                               ProgettoNuovo()
+                               Dim Z As New ClsZona(CAV_ProgettoCor.CodiceProgetto, "NUOVA")
+                               Z.Cod_UM_PortataRicambio = "kgs"
+                               Dim A As New ClsAmbiente(CAV_ProgettoCor.CodiceProgetto, Z.CodiceZona, "NUOVO")
+                               A.TemperaturaPi = 26 : A.UmiditaRelativaPi = 50 : A.VolumeAmbiente = 300
+                               A.PotenzaSensibileP = 10 : A.PortataRicambioAriaP = 0.2 : A.PotenzaLatenteP(True) = 2
+                               Assert.True(A.SalvaAmbiente())
+                               Assert.True(Z.CalcolaTotali())
+                               Assert.Equal(0.2F, Z.PortataRicambio)
+                           End Sub)
+        Assert.Empty(Msg)
+    End Sub
+
 End Class

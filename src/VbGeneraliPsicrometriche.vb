@@ -611,9 +611,9 @@ Module VbGeneraliPsicrometriche
             _CavPortateAria.C_PortataTotale.CodicePunto = _C_PortateAria.C_PortataTotale.CodicePunto
             _CavPortateAria.C_PortataTotale.Valore_Massico = _C_PortateAria.C_PortataTotale.Massica_Unitaria
         Else
-            If _CavPortateAria.C_PortataTotale.CodicePunto <> _CavPortateAria.C_PortataTotale.CodicePunto Then
+            If _CavPortateAria.C_PortataTotale.CodicePunto <> _C_PortateAria.C_PortataTotale.CodicePunto Then
                 _C_PortateAria.C_PortataTotale.Valore_Massico = _CavPortateAria.C_PortataTotale.Massica_Unitaria
-            ElseIf _CavPortateAria.C_PortataTotale.CodicePunto = _CavPortateAria.C_PortataTotale.CodicePunto Then
+            ElseIf _CavPortateAria.C_PortataTotale.CodicePunto = _C_PortateAria.C_PortataTotale.CodicePunto Then
                 _CavPortateAria.C_PortataTotale.Valore_Massico = _C_PortateAria.C_PortataTotale.Massica_Unitaria
             End If
 

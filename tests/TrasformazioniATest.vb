@@ -281,4 +281,19 @@ Public Class TrasformazioniATest
         Assert.Empty(Msg)
     End Sub
 
+    ''' <summary>
+    ''' Portate collegate: se la portata totale iniziale è già di un altro punto, la corrente ne prende il valore e
+    ''' l'iniziale resta com'è.
+    ''' </summary>
+    <Fact>
+    Public Sub PortataTotaleGiaDiUnAltroPunto()
+        AvviaProgramma()
+        Dim Corrente As New ClsPortateAria_Trasformazioni, Iniziale As New ClsPortateAria_Trasformazioni
+        Corrente.C_PortataTotale.CodicePunto = "P1" : Corrente.C_PortataTotale.Valore_Massico = 1.5
+        Iniziale.C_PortataTotale.CodicePunto = "P2" : Iniziale.C_PortataTotale.Valore_Massico = 0.8
+        Abak_CollegaPunti(Corrente, Iniziale)
+        Assert.Equal(0.8F, Corrente.C_PortataTotale.Massica_Unitaria)
+        Assert.Equal(0.8F, Iniziale.C_PortataTotale.Massica_Unitaria)
+    End Sub
+
 End Class

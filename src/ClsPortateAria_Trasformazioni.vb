@@ -279,11 +279,11 @@ Public Class ClsPortateAria_Trasformazioni
         Catch ex As Exception
 
         End Try
-        If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DatiPortata.Dat") Then
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\DatiPortata.Dat")
-        End If
 
         Try
+            If My.Computer.FileSystem.FileExists(Application.StartupPath & "\DatiPortata.Dat") Then
+                My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\DatiPortata.Dat")
+            End If
             Using sw As New System.IO.StreamWriter(Application.StartupPath & "\DatiPortata.Dat", True)
                 sw.WriteLine(C_PortataRicambio.CodicePunto)
                 sw.WriteLine(C_PortataRicambio.Valore_Massico(True))
@@ -296,7 +296,10 @@ Public Class ClsPortateAria_Trasformazioni
         Catch ex As Exception
             ' A partly written file is removed so the next read does not load incomplete data. The
             ' startup folder may need administrator rights, hence the warning.
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\DatiPortata.Dat")
+            Try
+                My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\DatiPortata.Dat")
+            Catch
+            End Try
             If Not (My.User.IsInRole(ApplicationServices.BuiltInRole.Administrator)) Then
                 MessageBox.Show("Per il salvataggio in uscita è necessario eseguire  il programma come amministratore", "ATTENZIONE", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If

@@ -296,4 +296,18 @@ Public Class TrasformazioniATest
         Assert.Equal(0.8F, Iniziale.C_PortataTotale.Massica_Unitaria)
     End Sub
 
+    ''' <summary>Salva le portate collegate dove il file non si può creare (c'è una cartella col suo nome): non riesce, senza errori.</summary>
+    <Fact>
+    Public Sub PortateNonSalvateSenzaErrori()
+        AvviaProgramma()
+        Dim Cartella = Application.StartupPath & "\DatiPortata.Dat"
+        IO.Directory.CreateDirectory(Cartella)
+        Try
+            Dim Esito = True
+            Messaggi(Sub() Esito = CAV_PortateAria_Trasformazioni.SalvaDatiPortata())
+            Assert.False(Esito)
+        Finally
+            IO.Directory.Delete(Cartella)
+        End Try
+    End Sub
 End Class

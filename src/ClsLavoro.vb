@@ -243,9 +243,9 @@ Public Class ClsLavoro
         End Get
         Set(ByVal value As String)
 
-            ' Values of eight or more characters leave the code unchanged. The table is still
+            ' Values longer than eight characters leave the code unchanged. The table is still
             ' written with the current code when EffettuaSalvataggio is True.
-            If value.Length < 8 Then
+            If value.Length <= 8 Then
                 _CodiceLavoro = value
             End If
             If EffettuaSalvataggio Then
@@ -824,9 +824,9 @@ Public Class ClsLavoro
     Friend Sub CambiaCodiceLavoro(ByVal _NuovoCodice As String, Optional ByVal _VecchioCodice As String = "NUOVO")
 
 
-        ' The row takes the code held in _CodiceLavoro. Points and lines each keep their own copy
+        ' The job and its row take the new code. Points and lines each keep their own copy
         ' of the job code, so each is set separately; _VecchioCodice is not read.
-        Me.AggiornaLavoroIntabella(_CodiceLavoro, "CodiceLavoro")
+        Me.CodiceLavoro(True) = _NuovoCodice
         Me.PuntoEST.CodiceLavoro(True) = _NuovoCodice
         Me.PuntoINT.CodiceLavoro(True) = _NuovoCodice
         Me.C_RettaEsercizio.CodiceLavoro(True) = _NuovoCodice

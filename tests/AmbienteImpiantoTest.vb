@@ -234,4 +234,35 @@ Public Class AmbienteImpiantoTest
             Programma.Forms.FrmTrattamentiLavoro_Scelta.Dispose()
         End Try
     End Sub
+
+    ''' <summary>Un codice di otto caratteri, come quelli generati ("LAV" e il numero del giorno), va al lavoro e alla sua riga.</summary>
+    <Fact>
+    Public Sub LavoroCodiceDiOttoCaratteri()
+        AvviaProgramma()
+        CancellaLavoroDataSetCor("NUOVO")
+        Dim L As New ClsLavoro("NUOVO")
+        Try
+            L.CodiceLavoro(True) = "LAV45000"
+            Assert.Equal("LAV45000", L.CodiceLavoro)
+            Assert.Equal("LAV45000", BdsLavoroCor.Current("CodiceLavoro"))
+        Finally
+            CancellaLavoroDataSetCor("NUOVO") : CancellaLavoroDataSetCor("LAV45000")
+        End Try
+    End Sub
+
+    ''' <summary>Cambiato il codice, il lavoro e la sua riga hanno quello nuovo, come i suoi punti.</summary>
+    <Fact>
+    Public Sub LavoroCambiaCodice()
+        AvviaProgramma()
+        CancellaLavoroDataSetCor("NUOVO")
+        Dim L As New ClsLavoro("NUOVO")
+        Try
+            L.CambiaCodiceLavoro("LAV45001")
+            Assert.Equal("LAV45001", L.PuntoINT.CodiceLavoro(True))
+            Assert.Equal("LAV45001", L.CodiceLavoro)
+            Assert.Equal("LAV45001", BdsLavoroCor.Current("CodiceLavoro"))
+        Finally
+            CancellaLavoroDataSetCor("NUOVO") : CancellaLavoroDataSetCor("LAV45001")
+        End Try
+    End Sub
 End Class

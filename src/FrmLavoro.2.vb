@@ -79,8 +79,8 @@ Partial Public Class FrmLavoro
 
     'Dati in intestazione nella pagina dei dati durante il calcolo
     EtiCodiceLavoro_TracciaBreve.DataBindings.Add("Text", BdsLavoroCor, "CodLav_TracciaBreve")
-    EtiCodicePuntoE.DataBindings.Add("Text", BdsLavoroCor, "CodicePuntoInterno")
-    EtiCodicePuntoI.DataBindings.Add("Text", BdsLavoroCor, "CodicePuntoEsterno")
+    EtiCodicePuntoE.DataBindings.Add("Text", BdsLavoroCor, "CodicePuntoEsterno")
+    EtiCodicePuntoI.DataBindings.Add("Text", BdsLavoroCor, "CodicePuntoInterno")
 
     Exit Sub
 EH:
@@ -196,9 +196,10 @@ EH:
           C_LavoroCor = Nothing
           C_LavoroCor = New ClsLavoro("NUOVO")
           CodiceLavoro = C_LavoroCor.CodiceLavoro(True)
+        Else
+          Exit Sub
         End If
 
-        ' Runs for Yes, No and Cancel alike. Only Yes replaces the job.
         Me.CmbDatiIngresso.SelectedIndex = 0
         AggiornaCaselleTesto(True)
 

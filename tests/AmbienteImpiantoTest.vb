@@ -265,4 +265,50 @@ Public Class AmbienteImpiantoTest
             CancellaLavoroDataSetCor("NUOVO") : CancellaLavoroDataSetCor("LAV45001")
         End Try
     End Sub
+
+    ''' <summary>Nel quadro Lavoro l'etichetta del punto interno mostra il codice del punto interno, quella dell'esterno l'esterno.</summary>
+    <Fact>
+    Public Sub LavoroEtichetteDeiPunti()
+        AvviaProgramma()
+        Risponditore.Start()
+        Dim F As New FrmLavoro
+        Try
+            F.Show() : Application.DoEvents()
+            BdsLavoroCor.Current("CodicePuntoInterno") = "PI"
+            BdsLavoroCor.Current("CodicePuntoEsterno") = "PE"
+            BdsLavoroCor.EndEdit()
+            ' Le etichette rileggono la riga: qui non lo fanno da sé dopo EndEdit.
+            F.EtiCodicePuntoI.DataBindings(0).ReadValue() : F.EtiCodicePuntoE.DataBindings(0).ReadValue()
+            Assert.Equal("PI", F.EtiCodicePuntoI.Text)
+            Assert.Equal("PE", F.EtiCodicePuntoE.Text)
+        Finally
+            F.Close() : Application.DoEvents()
+            Risponditore.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>Nuovo, annullato nel messaggio, lascia il lavoro, i dati d'ingresso scelti e il pulsante Nuovo come sono.</summary>
+    <Fact>
+    Public Sub LavoroNuovoAnnullato()
+        AvviaProgramma()
+        Messaggi.Clear()
+        Risponditore.Start()
+        Dim F As New FrmLavoro
+        Try
+            F.Show() : Application.DoEvents()
+            Scegli(F, 2)
+            Clic(F, "CmdSalva")
+            Dim L = Campo(F, "C_LavoroCor")
+            Clic(F, "CmdNuovo")
+            Assert.Contains("Creo un nuovo Calcolo-Impianto?", Messaggi)
+            Assert.Same(L, Campo(F, "C_LavoroCor"))
+            Assert.Equal(2, F.CmbDatiIngresso.SelectedIndex)
+            Assert.True(Ctl(F, "CmdNuovo").Enabled)
+        Finally
+            Dim Codice As String = CType(Campo(F, "C_LavoroCor"), ClsLavoro).CodiceLavoro
+            F.Close() : Application.DoEvents()
+            CancellaLavoroDataSetCor(Codice)
+            Risponditore.Stop()
+        End Try
+    End Sub
 End Class

@@ -171,9 +171,9 @@ DatiNuovoLavoro:
             Return _CodiceLavoro
         End Get
         Set(value As String)
-            ' Only codes shorter than 8 characters are stored. The save below writes the current
+            ' Only codes of up to 8 characters are stored. The save below writes the current
             ' _CodiceLavoro either way.
-            If value.Length < 8 Then
+            If value.Length <= 8 Then
                 _CodiceLavoro = value
             End If
             If EffettuaSalvataggio Then
@@ -577,7 +577,7 @@ DatiNuovoLavoro:
     End Function
 
     Friend Sub CambiaCodiceLavoro(ByVal _NuovoCodice As String, Optional ByVal _VecchioCodice As String = "NUOVO")
-        AggiornaLavoroIntabella(_CodiceLavoro, "CodiceLavoro")
+        Me.CodiceLavoro(True) = _NuovoCodice
 
 
         Try

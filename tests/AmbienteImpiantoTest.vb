@@ -250,7 +250,7 @@ Public Class AmbienteImpiantoTest
         End Try
     End Sub
 
-    ''' <summary>Cambiato il codice, il lavoro e la sua riga hanno quello nuovo, come i suoi punti.</summary>
+    ''' <summary>Cambiato il codice, il lavoro (anche quello di Ambiente - Impianto) e la sua riga hanno quello nuovo, come i suoi punti.</summary>
     <Fact>
     Public Sub LavoroCambiaCodice()
         AvviaProgramma()
@@ -261,8 +261,14 @@ Public Class AmbienteImpiantoTest
             Assert.Equal("LAV45001", L.PuntoINT.CodiceLavoro(True))
             Assert.Equal("LAV45001", L.CodiceLavoro)
             Assert.Equal("LAV45001", BdsLavoroCor.Current("CodiceLavoro"))
+            Dim A As ClsAmbiente_Impianto = Nothing
+            Assert.Empty(Aiuti.Messaggi(Sub()
+                                      A = New ClsAmbiente_Impianto("NUOVO")
+                                      A.CambiaCodiceLavoro("LAV45002")
+                                  End Sub))
+            Assert.Equal("LAV45002", A.CodiceLavoro)
         Finally
-            CancellaLavoroDataSetCor("NUOVO") : CancellaLavoroDataSetCor("LAV45001")
+            CancellaLavoroDataSetCor("NUOVO") : CancellaLavoroDataSetCor("LAV45001") : CancellaLavoroDataSetCor("LAV45002")
         End Try
     End Sub
 

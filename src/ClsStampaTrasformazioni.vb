@@ -375,10 +375,11 @@ Public Class ClsStampaTrasformazioni : Inherits ClsStampa_DatiGenerali
     '***************************************************************************
     Private Sub StampaTrasformazioneCor_StampaPagina(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         ' These Static counters work the same way as in the treatment-points handler. IndiceCor is
-        ' shared by the tables printed on the first page after the mixing one, because each body
-        ' routine advances it ByRef.
+        ' the row cursor of the non-mixing table and IndicePunti that of the points table; each
+        ' body routine advances its own ByRef.
         Static NumPagCor As Integer = 1
         Static IndiceCor As Integer = 0
+        Static IndicePunti As Integer = 0
         Try
 
             StampaTabella.DefaultPageSettings = DocumentoCampione.DefaultPageSettings
@@ -401,6 +402,10 @@ Public Class ClsStampaTrasformazioni : Inherits ClsStampa_DatiGenerali
             'Ciclo Pagine:
             '*******************************************************************************
             Dim vista1 As New DataView(TabellaStampa)
+            ' Every table page counts and prints only the rows that are not mixing ones; those are
+            ' all in the mixing table of page 1.
+            vista1.RowFilter = "CodiceTipoTrasformazione not like 'MISC'"
+            NumRecord = vista1.Count
             ' Body rows run from 16 Altezza9 below PosiYIn down to 20 units above PosiYFin on
             ' every table page. The page number sits just inside that bottom edge.
             Dim YIN As Integer = FoglioStampa.PosiYIn + Altezza9 * 16
@@ -461,10 +466,9 @@ Public Class ClsStampaTrasformazioni : Inherits ClsStampa_DatiGenerali
                         ' CreaTabellaPUnti has to run first.
                         CreaTabellaPUnti()
                         CaricaDatiTabellaPunti()
-                        ' IndiceCor is reused as the row cursor of the points table. 75 is the x
-                        ' offset, and -1 discards the final y.
-                        IndiceCor = 0
-                        StampaTrasformazioneCor_StampaPunti(_TabellaPuntiStampa, IndiceCor, YIN, YFIN, e, -1, 75)
+                        ' Points that do not fit go on to the next pages. 75 is the x offset, and
+                        ' -1 discards the final y.
+                        StampaTrasformazioneCor_StampaPunti(_TabellaPuntiStampa, IndicePunti, YIN, YFIN, e, -1, 75)
                     End If
 
                     ' Table pages get the footer, but the chart page does not.
@@ -491,9 +495,10 @@ Public Class ClsStampaTrasformazioni : Inherits ClsStampa_DatiGenerali
                     StampaInizioReportPaginaSucc(TestoIntestazione, "", e)
 
                     Try
-                        ' Both optional arguments are -1. The final y is not needed here, and a
+                        ' Once every row is printed, the page goes on with the points table. For the
+                        ' rows both optional arguments are -1. The final y is not needed here, and a
                         ' negative converted x offset centres the table.
-                        If StampaTrasformazioneCor_StampaCorpo(TabellaStampa, IndiceCor, YIN, YFIN, e, -1, -1) = False Then
+                        If If(IndiceCor >= NumRecord, StampaTrasformazioneCor_StampaPunti(_TabellaPuntiStampa, IndicePunti, YIN, YFIN, e, -1, 75), StampaTrasformazioneCor_StampaCorpo(vista1.ToTable, IndiceCor, YIN, YFIN, e, -1, -1)) = False Then
                             ' The footer is still printed before leaving. Returning leaves
                             ' HasMorePages False, so the job ends.
                             StampaNotaBene(e)
@@ -548,14 +553,15 @@ Public Class ClsStampaTrasformazioni : Inherits ClsStampa_DatiGenerali
 
             End If
 
-            ' Page 10000 marks the chart page, which always comes last. Finishing it ends the job
-            ' and resets both Static counters, so the next print starts again from page 1 and row
-            ' 0.
+            ' Page 10000 marks the chart page, which always comes last, after every row and point.
+            ' Finishing it ends the job and resets the Static counters, so the next print starts
+            ' again from page 1 and row 0.
             If IndiceCor >= NumRecord And NumPagCor = 10000 Then    ' Istogramma
                 e.HasMorePages = False
                 NumPagCor = 1
                 IndiceCor = 0
-            ElseIf IndiceCor >= NumRecord And NumPagCor < 10000 Then
+                IndicePunti = 0
+            ElseIf IndiceCor >= NumRecord And IndicePunti >= _TabellaPuntiStampa.Rows.Count And NumPagCor < 10000 Then
                 NumPagCor = 10000
                 e.HasMorePages = True
             Else

@@ -135,6 +135,54 @@ Public Class StampaTest
         IO.File.Delete(File)
     End Sub
 
+    ''' <summary>
+    ''' Stampe > Trasformazioni with a mixing and three other transformations, each with its own
+    ''' three points: the points that do not fit on page 1 go on to page 2, then the diagram page
+    ''' ends the job.
+    ''' </summary>
+    <Fact>
+    Public Sub TrasformazioniConMescolamentoPuntiSullaPaginaSeguente()
+        AvviaProgramma()
+        Dim Trasformazioni = DsCalcoli.TrasformazioneCor
+        Try
+            For t = 1 To 4
+                For k = 1 To 3 : AggiungePunto(DsCalcoli.PuntiTrattamentoCor, "Q8" & t & k) : Next
+                AggiungeTrasformazione("Q8T" & t, If(t = 1, "MISC", "RITC"), "Q8" & t & 1, "Q8" & t & 2, "Q8" & t & 3)
+            Next
+            Dim Stampa As New ClsStampaTrasformazioni
+            Stampa.FlagStampaDiretta = True
+            Stampa.TabellaPunti = DsCalcoli.PuntiTrattamentoCor
+            Stampa.TabellaDati = New DataView(Trasformazioni, "CodiceTrasformazione LIKE 'Q8T*'", "", DataViewRowState.CurrentRows).ToTable
+            Dim Anteprima As New AnteprimaLimitata
+            Stampa.Stampa_Documento.PrintController = Anteprima
+            Stampa.Nometabella = "TrasformazioneCor"
+            Assert.True(Stampa.StampaEffettuata, "pagine senza fine")
+            Dim Pagine = Anteprima.GetPreviewPageInfo()
+            Assert.Equal(3, Pagine.Length)
+            Assert.True(Linee(Pagine(1).Image) > 10, "punti non sulla pagina 2")
+        Finally
+            For t = 1 To 4
+                If Trasformazioni.Rows.Find("Q8T" & t) IsNot Nothing Then Trasformazioni.Rows.Remove(Trasformazioni.Rows.Find("Q8T" & t))
+                For k = 1 To 3
+                    Dim Riga = DsCalcoli.PuntiTrattamentoCor.Rows.Find("Q8" & t & k)
+                    If Riga IsNot Nothing Then DsCalcoli.PuntiTrattamentoCor.Rows.Remove(Riga)
+                Next
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A preview that stops a job running past 20 pages.
+    ''' </summary>
+    Private Class AnteprimaLimitata : Inherits PreviewPrintController
+        Private Contate As Integer
+        Public Overrides Function OnStartPage(ByVal Documento As PrintDocument, ByVal e As PrintPageEventArgs) As Graphics
+            Contate += 1
+            If Contate > 20 Then Throw New InvalidOperationException("pagine senza fine")
+            Return MyBase.OnStartPage(Documento, e)
+        End Function
+    End Class
+
     Private Shared Function Stampa_PuntiTrattamentoCorInAnteprima(ByVal Punti As DataTable) As PreviewPageInfo()
         Dim Stampa As New ClsStampaTrasformazioni
         Stampa.FlagStampaDiretta = True
@@ -199,6 +247,25 @@ Friend Module Modali
                     Dim C = Copia.GetPixel(x, y)
                     If C.A > 0 AndAlso (C.R < 230 OrElse C.G < 230 OrElse C.B < 230) Then Conta += 1
                 Next
+            Next
+        End Using
+        Return Conta
+    End Function
+
+    ''' <summary>
+    ''' Dark horizontal lines of 300 pixels or more (the borders of table rows).
+    ''' </summary>
+    Friend Function Linee(ByVal Immagine As Image) As Integer
+        Dim Conta As Integer = 0, Prima As Boolean = False
+        Using Copia As New Bitmap(Immagine)
+            For y As Integer = 0 To Copia.Height - 1
+                Dim Scuri As Integer = 0
+                For x As Integer = 0 To Copia.Width - 1 Step 2
+                    Dim C = Copia.GetPixel(x, y)
+                    If C.A > 0 AndAlso C.R < 100 AndAlso C.G < 100 AndAlso C.B < 100 Then Scuri += 1
+                Next
+                If Scuri >= 150 AndAlso Not Prima Then Conta += 1
+                Prima = Scuri >= 150
             Next
         End Using
         Return Conta

@@ -89,12 +89,15 @@ Public Class ClsStampa
 
     Public Function StampaCorpoReport(ByRef e As PrintPageEventArgs) As Boolean
         Dim i As Integer
+        Dim Riga As VbStampaFunzioni.TipoDatiStampa = DatiStampa
 
-        ' Always forty calls with the same DatiStampa and page arguments, whatever RighePerPagina
-        ' holds.
-        For i = 1 To 40
-            VbStampaFunzioni.StampaTestoCor(DatiStampa, e)
+        ' One row for each of RigaIniziale to RigaFinale, at most RighePerPagina of them, each one
+        ' AltezzaRiga below the one before. False as soon as a row fails to print.
+        For i = RigaIniziale To Math.Min(RigaFinale, RigaIniziale + RighePerPagina - 1)
+            If Not VbStampaFunzioni.StampaTestoCor(Riga, e) Then Return False
+            Riga.PosiY += Riga.AltezzaRiga
         Next
+        Return True
     End Function
 
     Friend Sub cmdPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)

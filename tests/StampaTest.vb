@@ -183,6 +183,25 @@ Public Class StampaTest
         End Function
     End Class
 
+    ''' <summary>
+    ''' ClsStampa.StampaCorpoReport prints the rows from RigaIniziale to RigaFinale, at most
+    ''' RighePerPagina of them, one under the other, and reports success.
+    ''' </summary>
+    <Fact>
+    Public Sub StampaCorpoReportStampaLeRigheChieste()
+        Dim Report As New ClsStampa With {.RigaIniziale = 1, .RigaFinale = 10, .RighePerPagina = 3}
+        With Report.DatiStampa
+            .Testo = "Riga" : .Font = SystemFonts.DefaultFont : .Coloretesto = Brushes.Black : .PennaRettangolo = Pens.Black
+            .DisegnaRettangolo = True : .RapportoAltezzaRiga = 2 : .PosiX = 100 : .PosiY = 100 : .Larghezza = 400 : .LarghezzaF = 400
+        End With
+        Dim Stampato As Boolean
+        Dim Documento As New PrintDocument
+        AddHandler Documento.PrintPage, Sub(s, e) Stampato = Report.StampaCorpoReport(e)
+        Dim Pagina = Pagine(Documento)(0).Image
+        Assert.True(Stampato)
+        Assert.Equal(4, Linee(Pagina))
+    End Sub
+
     Private Shared Function Stampa_PuntiTrattamentoCorInAnteprima(ByVal Punti As DataTable) As PreviewPageInfo()
         Dim Stampa As New ClsStampaTrasformazioni
         Stampa.FlagStampaDiretta = True

@@ -475,7 +475,7 @@ Public Class ClsRettaAmbiente
         ' T1 but not over 100.
         If t1 < -15 Then t1 = -15
         If x2 < hr1 Then
-            t1 = Punto1.T + 20
+            t1 = _Punto1.T + 20
             If t1 > 100 Then t1 = 100
         End If
 
@@ -486,15 +486,15 @@ Public Class ClsRettaAmbiente
         ' do loop
         Do
             ' Calcola il Titolo di mescolanza mediante il Fattore termico
-            Dim tl = ((schw - 1) * (hA1 - hA2) + (Hvs + cpv * Punto1.T) * _Punto1.x) / (Hvs + cpv * Punto1.T)
+            Dim tl = ((schw - 1) * (hA1 - hA2) + (Hvs + cpv * _Punto1.T) * _Punto1.x) / (Hvs + cpv * _Punto1.T)
             pn.Titolo(True) = tl * 1000
             hA2 = pn.h
-            tm = ((schw - 1) * (hA1 - hA2) + (Hvs + cpv * Punto1.T) * _Punto1.x) / (Hvs + cpv * Punto1.T)
+            tm = ((schw - 1) * (hA1 - hA2) + (Hvs + cpv * _Punto1.T) * _Punto1.x) / (Hvs + cpv * _Punto1.T)
             conta = conta + 1
             ' This is the only way out of the loop: two successive titles must agree within 0.01
             ' g/kg. Their mean becomes the title of point 2.
             If 1000 * System.Math.Abs(tm - tl) < 0.01 Then
-                Punto2.TitoloCalcolato(True) = 1000 * (tm + tl) / 2
+                _Punto2.TitoloCalcolato(True) = 1000 * (tm + tl) / 2
                 Exit Do
             End If
         Loop
@@ -541,7 +541,7 @@ Public Class ClsRettaAmbiente
         tm = _Punto1.T - 20
 
         schw = _PotenzaSensibile
-        Portata1 = Punto1.Portata.Massica_Unitaria
+        Portata1 = _Punto1.Portata.Massica_Unitaria
         pn = New ClsPuntoDiagramma
         pn.Etichetta(True) = "NOMEM"
         pn.UmiditaRelativa(True) = x2 * 100
@@ -569,7 +569,7 @@ Public Class ClsRettaAmbiente
             ' Stops when successive enthalpies differ by less than 0.001. After 101 passes without
             ' that, the method returns False.
             If Math.Abs(h1 - h2) < 0.001 Then
-                Punto2.h = (h1 + h2) / 2 ' Questa è la differenza importante
+                _Punto2.h = (h1 + h2) / 2 ' Questa è la differenza importante
                 Exit Do
             End If
             If conta > 100 Then Return False

@@ -211,7 +211,7 @@ Public Class ClsRettaEsercizio
         'ambiente sia un poco pioù caldo della uscita 
         If UR2 < UR1 Then
             ' Room drier than the inlet: guess a room 20 °C warmer, capped at 100 °C.
-            TA = Punto1.T + 20
+            TA = _Punto1.T + 20
             If TA > 100 Then TA = 100
         End If
 
@@ -223,7 +223,7 @@ Public Class ClsRettaEsercizio
         Do
             ' From room thermal factor P = sensible/total: latent = (1 - P)(h1 - h2) = (x1 -
             ' x2)(Hvs + cpv T1), solved for the outlet humidity ratio x2 in kg/kg.
-            Hz2 = ((P - 1) * (h1 - h2) + (Hvs + cpv * Punto1.T) * _Punto1.x) / (Hvs + cpv * Punto1.T)
+            Hz2 = ((P - 1) * (h1 - h2) + (Hvs + cpv * _Punto1.T) * _Punto1.x) / (Hvs + cpv * _Punto1.T)
 
             ' Titolo is in g/kg, hence the factor 1000; with relative humidity fixed, the humidity
             ' ratio fixes the point and its enthalpy.
@@ -233,14 +233,14 @@ Public Class ClsRettaEsercizio
 
             ' Same formula with the enthalpy of the point built from the previous estimate; the
             ' loop stops when two successive estimates agree.
-            T2 = ((P - 1) * (h1 - h2) + (Hvs + cpv * Punto1.T) * _Punto1.x) / (Hvs + cpv * Punto1.T)
+            T2 = ((P - 1) * (h1 - h2) + (Hvs + cpv * _Punto1.T) * _Punto1.x) / (Hvs + cpv * _Punto1.T)
 
             numiterazioni += 1
 
             ' Tolerance of 0.01 g/kg between the two estimates.
             If 1000 * Abs(T2 - Hz2) < 0.01 Then
 
-                Punto2.TitoloCalcolato(True) = 1000 * (T2 + Hz2) / 2
+                _Punto2.TitoloCalcolato(True) = 1000 * (T2 + Hz2) / 2
                 Exit Do
             End If
 
@@ -290,7 +290,7 @@ Public Class ClsRettaEsercizio
         UR2 = _Punto2.UmiditaRelativa(True) / 100
         TA = _Punto1.T - 20
         Ps = _PotenzaSensibile
-        Dim PortataUnitaria As Single = Punto1.Portata.Massica_Unitaria
+        Dim PortataUnitaria As Single = _Punto1.Portata.Massica_Unitaria
 
         'trattamento del nuovo punto
         Dim nuovoPunto As New ClsPuntoDiagramma
@@ -326,7 +326,7 @@ Public Class ClsRettaEsercizio
             ' Converged when two successive enthalpies differ by less than 0.001 kJ/kg; after 100
             ' iterations it gives up with False.
             If Abs(H2ret - H2_Ret2) < 0.001 Then
-                Punto2.h = (H2ret + H2_Ret2) / 2.0!
+                _Punto2.h = (H2ret + H2_Ret2) / 2.0!
                 Exit Do
             Else
                 If numiterazioni > 100 Then Return False

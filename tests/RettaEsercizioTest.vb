@@ -175,4 +175,32 @@ Public Class RettaEsercizioTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Punto 2 da UR2 (60 %) e fattore termico (0.8) con punti che non sono quelli della retta (vuoti
+    ''' nell'esercizio): il titolo va al punto passato, uguale a quello trovato coi punti della retta ambiente,
+    ''' e i punti della retta restano com'erano.
+    ''' </summary>
+    <Fact>
+    Public Sub FattoreTermicoNeiPuntiPassati()
+        AvviaProgramma()
+        Try
+            Dim A As New ClsRettaAmbiente("NUOVA", "NESSUNO_"), E As New ClsRettaEsercizio("NUOVA", "NESSUNO_")
+            Dim P1 As New ClsPuntoDiagramma, P2 As New ClsPuntoDiagramma, P3 As New ClsPuntoDiagramma
+            P1.Etichetta(True) = "NOMEM" : P2.Etichetta(True) = "NOMEM"
+            P1.Temperatura(False) = 26 : P1.UmiditaRelativa(True) = 50 : P2.UmiditaRelativa(True) = 60
+            A.Punto1.Temperatura(False) = 26 : A.Punto1.UmiditaRelativa(True) = 50 : A.Punto2.UmiditaRelativa(True) = 60
+            Assert.True(A.TrovaPuntidaFattoreTermicoAmbiente(A.Punto1, A.Punto2, A.Punto3, 0.8!))
+            Dim X2 = A.Punto2.TitoloCalcolato(False)
+            For Each C As ClsTrasformazioneBase In {A, E}
+                P2.TitoloCalcolato(False) = -2000 : C.Punto2.TitoloCalcolato(False) = -2000
+                Dim Calcolo = Threading.Tasks.Task.Run(Function() If(C Is A, A.TrovaPuntidaFattoreTermicoAmbiente(P1, P2, P3, 0.8!), E.TrovaPuntidaFattoreTermicoAmbiente(P1, P2, P3, 0.8!)))
+                Assert.True(Calcolo.Wait(10000) AndAlso Calcolo.Result)
+                Vicino(X2, P2.TitoloCalcolato(False), 0.01, "x2")
+                Assert.Equal(-2000, C.Punto2.TitoloCalcolato(False))
+            Next
+        Finally
+            CancellaTrasformazioneDatasetCor("")
+        End Try
+    End Sub
+
 End Class

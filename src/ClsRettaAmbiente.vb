@@ -300,7 +300,7 @@ Public Class ClsRettaAmbiente
                                     AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                                     Return False
                                 End If
-                                Dim Dx = Punto2.Portata.Massica_Unitaria * (TitoloP2(False) / 1000 - Punto1.x)
+                                Dim Dx = Punto2.Portata.Massica_Unitaria * (Punto1.x - TitoloP2(False) / 1000)
                                 C_Dati_Potenze.PotenzaLatente(False) = Dx * Hvs
                                 If C_Dati_Potenze.PotTot > ValoreErrato Then
 

@@ -421,7 +421,6 @@ Public Class ClsProgetto
             Return True
         End If
         Dim aRowZona As DataRow = DsProgettoCor.Tables("Zone").Rows.Find(CodiceZonaCorrente)
-        Me.CodiceZonaCorrente = CodiceZonaCorrente
         Me.ZonaCor.LeggeZonaCorrente(CodiceZonaCorrente)
 
         Return True

@@ -645,7 +645,7 @@ Public Class ClsLavoro
                 Me.PuntoINT.Portata.Valore_Massico(True) = _PortNoRicir
 
                 'Calcolo Numeri di ricircolo
-                Me.NumRiciOra = _VolumeAria / Me._VolAmb
+                If Me._VolAmb > ValoreErrato Then Me.NumRiciOra = _VolumeAria / Me._VolAmb
 
                 ' Aggiorna Retta Miscela
                 Me.C_Miscela.Ck_PortateInPercentuale(True) = False
@@ -716,7 +716,7 @@ Public Class ClsLavoro
             _VolumeAria = 3600 * Me.C_RettaAmbiente.Punto2.Portata.Massica_Unitaria * Me.C_RettaAmbiente.Punto2.vs
             ' Room volume derived from air changes. For example, 3672 per hour at 12 changes gives
             ' 306.
-            Me.VolAmb = _VolumeAria / Me._NumRiciOra
+            Me.VolAmb = _VolumeAria / Me.NumRiciOra
         End If
 
         ' Aggiorna il Ricircolo.

@@ -317,4 +317,23 @@ Public Class AmbienteImpiantoTest
             Risponditore.Stop()
         End Try
     End Sub
+
+    ''' <summary>Portata totale e di ricambio senza volume dell'ambiente né ricircoli: nessuno dei due viene dal valore mancante.</summary>
+    <Fact>
+    Public Sub LavoroSenzaVolumeAmbiente()
+        AvviaProgramma()
+        CancellaLavoroDataSetCor("NUOVO")
+        Dim L As New ClsLavoro("NUOVO")
+        Try
+            L.TemperaturaPi(False) = 24 : L.UmiditaRelativaPi(True) = 50
+            L.TemperaturaPe(False) = 32 : L.UmiditaRelativaPe(True) = 45
+            L.PotenzaSensibileP(False) = 9 : L.PotenzaLatenteP(False) = 2
+            L.PortataAriaP(False) = 1.2 : L.PortataRicambioAriaP(False) = 0.3
+            Assert.True(L.CalcolaLavoro(), L.DatoErrore)
+            Assert.Equal(CSng(L.ValoreErrato), L.NumRiciOra)
+            Assert.Equal(CSng(L.ValoreErrato), L.VolAmb)
+        Finally
+            CancellaLavoroDataSetCor("NUOVO")
+        End Try
+    End Sub
 End Class

@@ -778,15 +778,16 @@ Errore:
 #Region "Verifica Controlli SElezionati"
     ''' <summary>
     ''' Air flow and supply temperature cannot both be given, and air change percentage and air
-    ''' change flow cannot both be given. Only the first conflict found is reported. This function
+    ''' change flow cannot both be given together with air flow or supply temperature (the two alone
+    ''' give the total flow). Only the first conflict found is reported. This function
     ''' sets the message text but not its visibility; the caller decides whether to show it.
     ''' </summary>
     Private Function VerificaControlliSelezionati() As Boolean
         If CkPortataAria.Checked = True And CkTemperaturaIm.Checked = True Then
             EtiErrore.Text = "Impossiblie selezionare contemporanemanete Portata Aria e Temperatura Immissione"
             Return False
-        ElseIf CkPercentualeRicambiOrario.Checked = True And CkPortataRicambioAria.Checked = True Then
-            EtiErrore.Text = "Impossiblie selezionare contemporanemanete Portata Aria Ricambio e Percentuale Aria di Ricambio"
+        ElseIf CkPercentualeRicambiOrario.Checked = True And CkPortataRicambioAria.Checked = True And (CkPortataAria.Checked = True Or CkTemperaturaIm.Checked = True) Then
+            EtiErrore.Text = "Impossiblie selezionare contemporanemanete Portata Aria Ricambio, Percentuale Aria di Ricambio e Portata Aria o Temperatura Immissione"
             Return False
         Else
             Return True

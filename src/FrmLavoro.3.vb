@@ -314,8 +314,11 @@ Partial Public Class FrmLavoro
     End Sub
 
     ''' <summary>
-    ''' Rejects two pairs of options that cannot be chosen together. The first conflict found sets
-    ''' the message and returns False. When neither pair conflicts, EtiErrore is left empty.
+    ''' Rejects two combinations of options that cannot be chosen together: air flow with supply
+    ''' temperature, and exchange flow with exchange percentage when air flow or supply temperature
+    ''' already fixes the total (the two alone give the total, as in CkEPoRicPerc and CkE004). The
+    ''' first conflict found sets the message and returns False. When neither conflicts, EtiErrore
+    ''' is left empty.
     ''' </summary>
     Private Function VerificaControlliSelezionati() As Boolean
         EtiErrore.Text = ""
@@ -323,8 +326,8 @@ Partial Public Class FrmLavoro
             EtiErrore.Text = "Impossiblie selezionare contemporanemanete Portata Aria e Temperatura Immissione"
             Return False
         End If
-        If CkPercentualeRicambiOrario.Checked And CkPortataRicambioAria.Checked Then
-            EtiErrore.Text = "Impossiblie selezionare contemporanemanete Portata Aria Ricambio e Percentuale Aria di Ricambio"
+        If CkPercentualeRicambiOrario.Checked And CkPortataRicambioAria.Checked And (CkPortataAria.Checked Or CkTemperaturaIm.Checked) Then
+            EtiErrore.Text = "Impossiblie selezionare contemporanemanete Portata Aria Ricambio, Percentuale Aria di Ricambio e Portata Aria o Temperatura Immissione"
             Return False
         End If
         Return True

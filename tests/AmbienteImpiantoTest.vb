@@ -318,6 +318,38 @@ Public Class AmbienteImpiantoTest
         End Try
     End Sub
 
+    ''' <summary>Estate con portata e percentuale di ricambio, e con ricircoli, portata e percentuale di ricambio: nessun conflitto fra le scelte.</summary>
+    <Fact>
+    Public Sub LavoroRicambioEPercentualeSenzaConflitto()
+        AvviaProgramma()
+        Risponditore.Start()
+        Dim F As New FrmLavoro
+        Try
+            F.Show() : Application.DoEvents()
+            Scegli(F, 3)
+            Assert.Equal("", F.EtiErrore.Text)
+            Scegli(F, 4)
+            Assert.Equal("", F.EtiErrore.Text)
+        Finally
+            F.Close() : Application.DoEvents()
+            Risponditore.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>Dal menu, ricircoli, percentuale e portata di ricambio: dato il volume al posto dei ricircoli, nessun conflitto segnalato.</summary>
+    <Fact>
+    Public Sub VolumeAlPostoDeiRicircoliSenzaConflitto()
+        Dim F = Apre(4)
+        Try
+            Dim N = CType(Ctl(F, "CkNumeriRicircolo"), CheckBox), V = CType(Ctl(F, "CkVolumeAmbiente"), CheckBox)
+            N.Focus() : N.Checked = False : Application.DoEvents()
+            V.Focus() : V.Checked = True : Application.DoEvents()
+            Assert.False(F.EtiErrore.Visible, F.EtiErrore.Text)
+        Finally
+            Chiude(F)
+        End Try
+    End Sub
+
     ''' <summary>Portata totale e di ricambio senza volume dell'ambiente né ricircoli: nessuno dei due viene dal valore mancante.</summary>
     <Fact>
     Public Sub LavoroSenzaVolumeAmbiente()

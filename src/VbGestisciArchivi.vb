@@ -843,13 +843,16 @@ Module VbGestisciArchivi
                 MsgBox("Codice Lavoro Non creato", MsgBoxStyle.Critical, "Attenzione")
                 Exit Sub
             End If
+            ' CreaCodiceLavoro writes the new code into the job, not into its argument.
+            CodiceNuovo = ClasseLavoroCorrente.CodiceLavoro
         End If
 
         Dim CodiceLavoroPrecedente As String = ClasseLavoroCorrente.CodiceLavoro
 
-        ClasseLavoroCorrente.CambiaCodiceLavoro(CodiceLavoroPrecedente, _CodiceLavoro)
+        ClasseLavoroCorrente.CambiaCodiceLavoro(CodiceNuovo, CodiceLavoroPrecedente)
+        _CodiceLavoro = CodiceNuovo
 
-        MdiInizio.BarraStato.Panels("Codice_Lavoro").Text = CodiceLavoroPrecedente
+        MdiInizio.BarraStato.Panels("Codice_Lavoro").Text = CodiceNuovo
 
     End Sub
 
@@ -860,13 +863,16 @@ Module VbGestisciArchivi
                 MsgBox("Codice Lavoro Non creato", MsgBoxStyle.Critical, "Attenzione")
                 Exit Sub
             End If
+            ' CreaCodiceLavoro writes the new code into the job, not into its argument.
+            CodiceNuovo = ClasseLavoroCorrente.CodiceLavoro
         End If
 
         Dim CodiceLavoroPrecedente As String = ClasseLavoroCorrente.CodiceLavoro
 
-        ClasseLavoroCorrente.CambiaCodiceLavoro(CodiceLavoroPrecedente, _CodiceLavoro)
+        ClasseLavoroCorrente.CambiaCodiceLavoro(CodiceNuovo, CodiceLavoroPrecedente)
+        _CodiceLavoro = CodiceNuovo
 
-        MdiInizio.BarraStato.Panels("Codice_Lavoro").Text = CodiceLavoroPrecedente
+        MdiInizio.BarraStato.Panels("Codice_Lavoro").Text = CodiceNuovo
 
     End Sub
 

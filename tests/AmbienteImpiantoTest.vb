@@ -368,4 +368,25 @@ Public Class AmbienteImpiantoTest
             CancellaLavoroDataSetCor("NUOVO")
         End Try
     End Sub
+
+    ''' <summary>Il lavoro nuovo salvato due volte tiene il codice creato al primo salvataggio, che la barra di stato mostra.</summary>
+    <Fact>
+    Public Sub LavoroNuovoSalvatoDueVolte()
+        AvviaProgramma()
+        Risponditore.Start()
+        Dim F As New FrmLavoro
+        Try
+            F.Show() : Application.DoEvents()
+            Clic(F, "CmdSalva")
+            Dim L As ClsLavoro = CType(Campo(F, "C_LavoroCor"), ClsLavoro), Codice As String = L.CodiceLavoro
+            Clic(F, "CmdSalva")
+            Assert.Equal(Codice, L.CodiceLavoro)
+            Assert.Equal(Codice, Programma.Forms.MdiInizio.BarraStato.Panels("Codice_Lavoro").Text)
+        Finally
+            Dim Codice As String = CType(Campo(F, "C_LavoroCor"), ClsLavoro).CodiceLavoro
+            F.Close() : Application.DoEvents()
+            CancellaLavoroDataSetCor(Codice)
+            Risponditore.Stop()
+        End Try
+    End Sub
 End Class

@@ -147,9 +147,9 @@ Public Class ClsProgetto
         Try
             Dim aRow As DataRow
 
-            ' Only this exact code creates a new row. Any other code must already exist in
-            ' TabProgetti, otherwise the method returns False.
-            If CodiceProgetto = "PRO0NUOVO" Then  '' Nuovo Progetto
+            ' Only the new project's code PROA0000, set by the constructor, creates a new row. Any
+            ' other code must already exist in Progetti, otherwise the method returns False.
+            If CodiceProgetto = "PROA0000" Then  '' Nuovo Progetto
                 aRow = DsArchivi.Tables("Progetti").NewRow
                 If CreaCodiceProgetto(CodiceProgetto) = True Then    ''Aggiunta nuova riga 
                     aRow("CodiceProgetto") = CodiceProgetto
@@ -160,7 +160,7 @@ Public Class ClsProgetto
             Else
                 Dim aFindRow As DataRow
 
-                aFindRow = TabProgetti.Rows.Find(CodiceProgetto)
+                aFindRow = DsArchivi.Tables("Progetti").Rows.Find(CodiceProgetto)
                 If Not aFindRow Is Nothing Then
                     aRow = aFindRow
                 Else
@@ -185,7 +185,8 @@ Public Class ClsProgetto
             If UREsternaEstate > ValoreErrato Then aRow("UREsternaEstate") = UREsternaEstate
             If UREsternaInverno > ValoreErrato Then aRow("UREsternaInverno") = UREsternaInverno
 
-            DsArchivi.Tables("Progetti").Rows.Add(aRow)
+            ' A row found in the table is already there: only the new one is added.
+            If aRow.RowState = DataRowState.Detached Then DsArchivi.Tables("Progetti").Rows.Add(aRow)
 
             Return True
 

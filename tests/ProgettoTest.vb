@@ -291,4 +291,25 @@ Public Class ProgettoTest
         End Try
     End Sub
 
+    ''' <summary>Nell'archivio dei progetti il progetto nuovo (codice PROA0000) è aggiunto col codice creato;
+    ''' salvato ancora, la sua riga è aggiornata.</summary>
+    <Fact>
+    Public Sub ProgettoNuovoSalvatoDueVolteNellArchivio()
+        AvviaProgramma()
+        Dim P As New ClsProgetto("NUOVO"), Tab As New DataTable("Progetti")
+        For Each C In {"CodiceProgetto", "DescrizioneBreve", "CodiceDescEstesa", "Committente", "Progettista", "Localita", "Quota", "ZonaClimatica", "DataCreazione", "TemperaturaEsternaEstate", "TemperaturaEsternaInverno", "UREsternaEstate", "UREsternaInverno"}
+            Tab.Columns.Add(C)
+        Next
+        Tab.PrimaryKey = {Tab.Columns(0)}
+        P.DsArchivi = New DataSet : P.DsArchivi.Tables.Add(Tab)
+        Assert.Empty(Messaggi(Sub()
+                                  Assert.True(P.ABakSalvaProgetto())
+                                  P.Committente = "Rossi"
+                                  Assert.True(P.ABakSalvaProgetto())
+                              End Sub))
+        Assert.Matches("^PROA\d+$", P.CodiceProgetto)
+        Assert.Equal("Rossi", Tab.Rows.Find(P.CodiceProgetto)("Committente"))
+        Assert.Equal(1, Tab.Rows.Count)
+    End Sub
+
 End Class

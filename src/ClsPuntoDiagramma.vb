@@ -842,6 +842,8 @@ Public Class ClsPuntoDiagramma
                     NomeStr = "00" & NomeStr
                 End If
                 Dim NomePunto As String = UCase(Etichettapred & NomeStr)
+                ' Codes have 4 characters: once the number no longer fits, no code is left.
+                If NomePunto.Length > 4 Then Exit For
                 If Not ControllaMemorizzazionePunto(NomePunto) Then
                     CodicePunto() = NomePunto
                     Return True

@@ -447,4 +447,22 @@ Public Class ModelliTest
             DsCalcoli.PuntiTrattamentoCor.AcceptChanges()
         End Try
     End Sub
+
+    ''' <summary>Un'etichetta predefinita di tre caratteri dà nove codici (ABC1-ABC9): per il decimo punto
+    ''' CreaCodice non trova un codice di quattro caratteri e lo dice.</summary>
+    <Fact>
+    Public Sub DecimoPuntoConEtichettaDiTreCaratteri()
+        AvviaProgramma()
+        Try
+            Dim Pt As ClsPuntoDiagramma = Nothing
+            For I = 1 To 10
+                Pt = New ClsPuntoDiagramma() : Pt.EtichettaPredefinita = "ABC"
+            Next
+            Assert.NotNull(DsCalcoli.PuntiTrattamentoCor.Rows.Find("ABC9"))
+            Assert.False(Pt.CreaCodice())
+        Finally
+            For Each R As DataRow In DsCalcoli.PuntiTrattamentoCor.Select("EtichettaPredefinita = 'ABC'") : R.Delete() : Next
+            DsCalcoli.PuntiTrattamentoCor.AcceptChanges()
+        End Try
+    End Sub
 End Class

@@ -468,36 +468,35 @@ Module VbGeneraliPsicrometriche
         'CODICE DA SKETCH e USTILIZZZATO PER I PUNTI MODIFICATI MA NON QUELLI COLEGATI
         '
         Select Case _CodiceTipo
-            ' Only the MISC type is handled; any other code leaves the slots unchanged. Both point
-            ' blocks below work on the total slot, and Punto1 is checked first. If Punto1 fills an
-            ' empty slot, Punto2 then finds it taken.
+            ' Only the MISC type is handled; any other code leaves the slots unchanged. Punto1 works
+            ' on the total slot and Punto2 on the fresh-air slot; a slot holds the point's own code.
             Case "MISC"
                 'Punto Totale
                 'controllo il punto totale
                 If _Punto1.Bloccato Then
                     If _CavPortateAria.C_PortataTotale.CodicePunto = "" Then
-                        _CavPortateAria.C_PortataTotale.CodicePunto = _Punto1.CodicePuntoCollegato
+                        _CavPortateAria.C_PortataTotale.CodicePunto = _Punto1.CodicePunto
                     ElseIf _CavPortateAria.C_PortataTotale.CodicePunto <> _Punto1.CodicePunto Then
                         MsgBox("Errore nel collegamento", MsgBoxStyle.Critical, "Attenzione")
                     End If
                 Else
                     ' A point that is no longer bound frees the slot only if the slot still holds
-                    ' its own linked code.
-                    If _CavPortateAria.C_PortataTotale.CodicePunto = _Punto1.CodicePuntoCollegato Then
+                    ' its own code.
+                    If _CavPortateAria.C_PortataTotale.CodicePunto = _Punto1.CodicePunto Then
                         _CavPortateAria.C_PortataTotale.CodicePunto = ""
                     End If
                 End If
 
                 ' punto Ricambio
                 If _Punto2.Bloccato Then
-                    If _CavPortateAria.C_PortataTotale.CodicePunto = "" Then
-                        _CavPortateAria.C_PortataTotale.CodicePunto = _Punto2.CodicePuntoCollegato
-                    ElseIf _CavPortateAria.C_PortataTotale.CodicePunto <> _Punto2.CodicePunto Then
+                    If _CavPortateAria.C_PortataRicambio.CodicePunto = "" Then
+                        _CavPortateAria.C_PortataRicambio.CodicePunto = _Punto2.CodicePunto
+                    ElseIf _CavPortateAria.C_PortataRicambio.CodicePunto <> _Punto2.CodicePunto Then
                         MsgBox("Errore nel collegamento", MsgBoxStyle.Critical, "Attenzione")
                     End If
                 Else
-                    If _CavPortateAria.C_PortataTotale.CodicePunto = _Punto2.CodicePuntoCollegato Then
-                        _CavPortateAria.C_PortataTotale.CodicePunto = ""
+                    If _CavPortateAria.C_PortataRicambio.CodicePunto = _Punto2.CodicePunto Then
+                        _CavPortateAria.C_PortataRicambio.CodicePunto = ""
                     End If
                 End If
 

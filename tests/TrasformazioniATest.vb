@@ -310,4 +310,38 @@ Public Class TrasformazioniATest
             IO.Directory.Delete(Cartella)
         End Try
     End Sub
+
+    ' Punto della miscela con il suo codice, collegato (e quindi bloccato) al punto Collegato, che esiste solo per il collegamento.
+    Private Function PuntoMiscela(Codice As String, Collegato As String) As ClsPuntoDiagramma
+        Dim P As New ClsPuntoDiagramma, R = DsCalcoli.PuntiTrattamentoCor.NewRow
+        R("CodicePunto") = Collegato : R("CodiceLavoro") = "NESSUNO_" : R("Etichetta") = "X"
+        DsCalcoli.PuntiTrattamentoCor.Rows.Add(R)
+        P.CodicePunto(False) = Codice : P.CodicePuntoCollegato = Collegato
+        R.Delete()
+        Return P
+    End Function
+
+    ''' <summary>Miscela con il punto 1 collegato, aggiornata due volte: la portata totale tiene il codice del punto, senza errori.</summary>
+    <Fact>
+    Public Sub PuntoCollegatoAggiornatoDueVolte()
+        AvviaProgramma()
+        Dim Cav As New ClsPortateAria_Trasformazioni, P1 = PuntoMiscela("X801", "X901"), P2 As New ClsPuntoDiagramma
+        Dim Msg = Messaggi(Sub()
+                               AbakAggiornaPuntiCollegati(Cav, P1, P2, Nothing, "MISC")
+                               AbakAggiornaPuntiCollegati(Cav, P1, P2, Nothing, "MISC")
+                           End Sub)
+        Assert.Empty(Msg)
+        Assert.Equal("X801", Cav.C_PortataTotale.CodicePunto)
+    End Sub
+
+    ''' <summary>Miscela con i punti 1 e 2 collegati: il punto 2 va nella portata di ricambio, senza errori.</summary>
+    <Fact>
+    Public Sub Punto2CollegatoAllaPortataDiRicambio()
+        AvviaProgramma()
+        Dim Cav As New ClsPortateAria_Trasformazioni
+        Dim Msg = Messaggi(Sub() AbakAggiornaPuntiCollegati(Cav, PuntoMiscela("X801", "X901"), PuntoMiscela("X802", "X902"), Nothing, "MISC"))
+        Assert.Empty(Msg)
+        Assert.Equal("X801", Cav.C_PortataTotale.CodicePunto)
+        Assert.Equal("X802", Cav.C_PortataRicambio.CodicePunto)
+    End Sub
 End Class

@@ -187,9 +187,9 @@ Errore: ShowError()
                     BdsTrasformazioniCor.RemoveCurrent()
                     C_Umidifica = Nothing
                     If BdsTrasformazioniCor.Count = 0 Then
-                        C_Umidifica = New ClsUmidifica_conAcquaLiquida("Dopo Cancellazione", "")
-                        CodiceTras = BdsTrasformazioniCor.Current("CodiceTRasformazione")
-                        C_Umidifica.CodiceTrasformazione = CodiceTras
+                        C_Umidifica = New ClsUmidifica_conAcquaLiquida("NUOVA", "")
+                        BdsTrasformazioniCor.AddNew()
+                        CodiceTras = C_Umidifica.CodiceTrasformazione
                     Else : CodiceTras = BdsTrasformazioniCor.Current("CodiceTRasformazione")
                         C_Umidifica = New ClsUmidifica_conAcquaLiquida(CodiceTras, "")
                         C_Umidifica.CalcolaTrasformazione()

@@ -122,9 +122,9 @@ Partial Public Class FrmUmidifica_conIniezioneVapore
                     BdsTrasformazioniCor.RemoveCurrent()
                     C_Umidifica = Nothing
                     If BdsTrasformazioniCor.Count = 0 Then
-                        C_Umidifica = New ClsUmidifica_conIniezioneVapore("Dopo Cancellazione", "")
-                        CodiceTras = BdsTrasformazioniCor.Current("CodiceTRasformazione")
-                        C_Umidifica.CodiceTrasformazione = CodiceTras
+                        C_Umidifica = New ClsUmidifica_conIniezioneVapore("NUOVA", "")
+                        BdsTrasformazioniCor.AddNew()
+                        CodiceTras = C_Umidifica.CodiceTrasformazione
                     Else
                         CodiceTras = BdsTrasformazioniCor.Current("CodiceTRasformazione")
                         C_Umidifica = New ClsUmidifica_conIniezioneVapore(CodiceTras, "")

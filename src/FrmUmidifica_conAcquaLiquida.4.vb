@@ -337,7 +337,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
                 CkPortataAcquaIniettata.CheckState = CheckState.Unchecked
                 CkRendimentoUmidificazione.CheckState = CheckState.Unchecked
             Case "CkP2_PoI"
-                CkPortata1.CheckState = CheckState.Checked
+                If CkBloccatoPunto1.Checked = False Then CkPortata1.CheckState = CheckState.Checked
                 CkTemperatura2.CheckState = CheckState.Checked
                 CkUR2.CheckState = CheckState.Checked
                 CkTitolo2.CheckState = CheckState.Unchecked
@@ -392,7 +392,7 @@ Partial Public Class FrmUmidifica_conAcquaLiquida
                 CkPortataAcquaIniettata.CheckState = CheckState.Unchecked
                 CkRendimentoUmidificazione.CheckState = CheckState.Unchecked
             Case Else
-                CkPortata1.CheckState = CheckState.Checked
+                If CkBloccatoPunto1.Checked = False Then CkPortata1.CheckState = CheckState.Checked
                 CkTemperatura2.CheckState = CheckState.Unchecked
                 CkTitolo2.CheckState = CheckState.Unchecked
                 CkUR2.CheckState = CheckState.Unchecked

@@ -128,4 +128,21 @@ Public Class AcquaLiquidaTest
             CancellaTrasformazioneDatasetCor("")
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Punto 1 bloccato: scelti i dati d'ingresso, la portata d'aria resta quella del punto collegato
+    ''' e la sua casella resta nascosta.
+    ''' </summary>
+    <Fact>
+    Public Sub Punto1BloccatoSenzaCasellaPortata()
+        Dim F = Apre()
+        Try
+            F.CkBloccatoPunto1.Focus() : F.CkBloccatoPunto1.Checked = True
+            Scegli(F, 1)
+            Assert.False(Ctl(F, "TxtPortata1").Visible)
+        Finally
+            F.CkBloccatoPunto1.Focus() : F.CkBloccatoPunto1.Checked = False
+            Chiude(F)
+        End Try
+    End Sub
 End Class

@@ -247,7 +247,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
         ' keeps the current visibility.
         Select Case C_Umidifica.CK_Dati_Calcolo(True)
             Case "CkPoA_PA"
-                TxtPortata1.Visible = True
+                TxtPortata1.Visible = Not CkBloccatoPunto1.Checked
                 TxtTemperatura2.Visible = False
                 TxtUR2.Visible = False
                 TxtTitolo2.Visible = False
@@ -255,7 +255,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                 TxtPortataAcqua.Visible = False
                 TxtRendimentoUmidificazione.Visible = False
             Case "CkT2_PA"
-                TxtPortata1.Visible = True
+                TxtPortata1.Visible = Not CkBloccatoPunto1.Checked
                 TxtTemperatura2.Visible = True
                 TxtUR2.Visible = False
                 TxtTitolo2.Visible = False
@@ -263,7 +263,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                 TxtPortataAcqua.Visible = False
                 TxtRendimentoUmidificazione.Visible = False
             Case "CkU2_PA"
-                TxtPortata1.Visible = True
+                TxtPortata1.Visible = Not CkBloccatoPunto1.Checked
                 TxtTemperatura2.Visible = False
                 TxtUR2.Visible = True
                 TxtTitolo2.Visible = False
@@ -271,7 +271,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                 TxtPortataAcqua.Visible = False
                 TxtRendimentoUmidificazione.Visible = False
             Case "CkX2_PA"
-                TxtPortata1.Visible = True
+                TxtPortata1.Visible = Not CkBloccatoPunto1.Checked
                 TxtTemperatura2.Visible = False
                 TxtUR2.Visible = False
                 TxtTitolo2.Visible = True

@@ -282,8 +282,9 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
 
     ''' <summary>
     ''' The codes match those loaded by CaricaDati_Calcolo. Each one leaves the air flow box checked
-    ''' plus at most one outlet quantity. "CkP1_PA" and any unknown code fall to Case Else, which
-    ''' leaves only the flow checked.
+    ''' (left alone while point 1 is locked: the linked point gives the flow) plus at most one
+    ''' outlet quantity. "CkP1_PA" and any unknown code fall to Case Else, which leaves only the
+    ''' flow checked.
     ''' </summary>
     Private Sub AggiornaVibilitaTesti(ByRef Codice As String)
 
@@ -291,21 +292,21 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
         ' reruns VerificaControlliSelezionati, so only the final state of the case counts.
         Select Case Codice
             Case "CkT2_PA"
-                Me.CkPortata1.Checked = True
+                If Not CkBloccatoPunto1.Checked Then Me.CkPortata1.Checked = True
                 Me.CkTemperatura2.Checked = True
                 Me.CkUR2.Checked = False
                 Me.CkTitolo2.Checked = False
                 Me.CkPortataAcqua.Checked = False
                 Me.CkRendimentoUmidificazione.Checked = False
             Case "CkU2_PA"
-                Me.CkPortata1.Checked = True
+                If Not CkBloccatoPunto1.Checked Then Me.CkPortata1.Checked = True
                 Me.CkTemperatura2.Checked = False
                 Me.CkUR2.Checked = True
                 Me.CkTitolo2.Checked = False
                 Me.CkPortataAcqua.Checked = False
                 Me.CkRendimentoUmidificazione.Checked = False
             Case "CkX2_PA"
-                Me.CkPortata1.Checked = True
+                If Not CkBloccatoPunto1.Checked Then Me.CkPortata1.Checked = True
                 Me.CkTemperatura2.Checked = False
                 Me.CkUR2.Checked = False
                 Me.CkTitolo2.Checked = True
@@ -313,7 +314,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                 Me.CkRendimentoUmidificazione.Checked = False
 
             Case "CkRU_PA"
-                Me.CkPortata1.Checked = True
+                If Not CkBloccatoPunto1.Checked Then Me.CkPortata1.Checked = True
                 Me.CkTemperatura2.Checked = False
                 Me.CkUR2.Checked = False
                 Me.CkTitolo2.Checked = False
@@ -321,7 +322,7 @@ Partial Public Class frmUmidificaSaturazioneAdiabatica
                 Me.CkRendimentoUmidificazione.Checked = True
 
             Case Else
-                Me.CkPortata1.Checked = True
+                If Not CkBloccatoPunto1.Checked Then Me.CkPortata1.Checked = True
                 Me.CkTemperatura2.Checked = False
                 Me.CkUR2.Checked = False
                 Me.CkTitolo2.Checked = False

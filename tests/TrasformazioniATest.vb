@@ -344,4 +344,21 @@ Public Class TrasformazioniATest
         Assert.Equal("X801", Cav.C_PortataTotale.CodicePunto)
         Assert.Equal("X802", Cav.C_PortataRicambio.CodicePunto)
     End Sub
+
+    ''' <summary>
+    ''' Saturazione adiabatica col punto 1 bloccato: scelti i dati d'ingresso, la portata d'aria resta
+    ''' quella del punto collegato e la sua casella resta nascosta.
+    ''' </summary>
+    <Fact>
+    Public Sub SaturazioneAdiabaticaPunto1BloccatoSenzaCasellaPortata()
+        Dim F = Apre(Of frmUmidificaSaturazioneAdiabatica)(Programma.Forms.MdiInizio.MnuUmidificaSaturazioneAdiabatica)
+        Try
+            F.CkBloccatoPunto1.Focus() : F.CkBloccatoPunto1.Checked = True
+            Sceglie(F.CmbDatiIngresso, "Temp. T2, Portata Aria")
+            Assert.False(F.TxtPortata1.Visible)
+        Finally
+            F.CkBloccatoPunto1.Focus() : F.CkBloccatoPunto1.Checked = False
+            Lascia(F)
+        End Try
+    End Sub
 End Class

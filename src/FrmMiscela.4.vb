@@ -266,8 +266,8 @@ Partial Public Class FrmMiscela
                 Ricalcola()
             Case "CmdNuovo"
                 Dim rtn As MsgBoxResult
-                ' Yes creates a new record, No resets the current one, Cancel keeps the data. In
-                ' all three cases the points are filtered again, the input combo goes back to 0
+                ' Yes creates a new record, No resets the current one, Cancel leaves the form as it
+                ' is. For Yes and No the points are filtered again, the input combo goes back to 0
                 ' and the form recalculates.
                 rtn = MsgBox("Creo una nuova trasformazione?", MsgBoxStyle.YesNoCancel, "Attenzione")
                 ' Pending edits are committed whatever the answer.
@@ -281,6 +281,7 @@ Partial Public Class FrmMiscela
                     'Azzero la trasformazione
                     C_Miscela.Azzera(True)
                 End If
+                If rtn = MsgBoxResult.Cancel Then Exit Sub
                 Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
                 CmbDatiIngresso.SelectedIndex = 0
                 AggiornaCaselleTesto(True)

@@ -155,4 +155,15 @@ Public Class MiscelaTest
         C.Punto2.Bloccato(True) = False
         Chiude(F)
     End Sub
+
+    ''' <summary>Nuova con Annulla: i dati d'ingresso scelti restano.</summary>
+    <Fact>
+    Public Sub NuovaAnnullata_LasciaIDatiDIngresso()
+        Dim F = Apre()
+        Sceglie(F, "CkP2_PM")
+        Risposta = "Cancel"
+        Premi(F, "CmdNuovo")
+        Assert.Equal("CkP2_PM", F.CmbDatiIngresso.SelectedValue)
+        Chiude(F)
+    End Sub
 End Class

@@ -170,8 +170,8 @@ Partial Public Class FrmRaffConDeumidificazione
                     C_RaffConDeumidificazione = Nothing
 
                     ' Yes creates a fresh object with the code "NUOVA". No keeps the current code
-                    ' and only resets its values with Azzera(True). Cancel changes neither, but
-                    ' the grid filter, mode and text boxes below are still refreshed.
+                    ' and only resets its values with Azzera(True). Cancel changes neither and
+                    ' leaves the form as it is.
                     C_RaffConDeumidificazione = New ClsRaffConDeumidificazione("NUOVA", "NESSUNO_")
 
                     CodiceTras = C_RaffConDeumidificazione.CodiceTrasformazione
@@ -203,6 +203,7 @@ Partial Public Class FrmRaffConDeumidificazione
                     C_RaffConDeumidificazione.Azzera(True)
 
                 End If
+                If risposta = MsgBoxResult.Cancel Then Exit Sub
 
                 Filtra_DvPuntiTrattamentoCor(CodiceTras, "CodiceTrasformazione")
 

@@ -244,6 +244,29 @@ Public Class TrasformazioniATest
     End Sub
 
     ''' <summary>
+    ''' Raffreddamento con deumidificazione salvato, Punto 2, Portata: Nuovo con Annulla lascia la modalità e i dati.
+    ''' </summary>
+    <Fact>
+    Public Sub RaffreddamentoConDeumidificazioneNuovoAnnullato()
+        Dim F = Apre(Of FrmRaffConDeumidificazione)(Programma.Forms.MdiInizio.MnuRaffreddaeDeumidifica)
+        Try
+            Sceglie(F.CmbDatiIngresso, "Punto 2, Portata")
+            Scrive(F, "TxtEtichetta1", "A") : Scrive(F, "TxtEtichetta2", "B")
+            Scrive(F, "TxtTemperatura1", "30") : Scrive(F, "TxtUR1", "50")
+            Sceglie(F.CmbUnitaMisura, "kg/h") : Scrive(F, "TxtPortata1", "3600")
+            Scrive(F, "TxtTemperatura2", "14") : Scrive(F, "TxtUR2", "90")
+            Clic(F, "CmdSalva")
+            Risposta = "Cancel"
+            Clicca(F, "CmdNuovo")
+            Assert.Equal("Punto 2, Portata", F.CmbDatiIngresso.Text)
+            Assert.Equal({"3600", "14", "90"}, {F.TxtPortata1.Text, F.TxtTemperatura2.Text, F.TxtUR2.Text})
+        Finally
+            Risposta = "Yes"
+            Lascia(F)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Umidità relativa costante da 28 °C a 27.6 °C, meno di un passo del diagramma: la curva va
     ''' dal punto 1 al punto 2 senza punti più freddi del punto 2.
     ''' </summary>

@@ -438,7 +438,7 @@ Public Class ClsRaffConDeumidificazione
                         If FatByPass > ValoreErrato Then
                             Dim fb As Single = FatByPass / 100
 
-                            If Punto2.T > ValoreErrato Or Punto2.x > ValoreErrato Or Punto2.UR > ValoreErrato Then
+                            If Punto1.T > ValoreErrato Or Punto1.x > ValoreErrato Or Punto1.UR > ValoreErrato Then
                                 If Not TrovaPuntiIncognitiDaFattoreByPass(Punto2, Punto1, Punto3, FatByPass) Then
                                     DatoErrore = "Il punto 1 non è stato trovato"
                                     AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
@@ -458,10 +458,10 @@ Public Class ClsRaffConDeumidificazione
                                     AggiungiDatoErrore(DatoErrore, "Calcola Trasformazione") : Return False
                                 End If
 
-                                Punto2.Titolo() = (Punto1.x * c1 + Punto3.x * c2) * 1000
-                                Punto2.Entalpia(True) = Punto1.h * c1 + Punto3.h * c2
-                                If Not Punto2.CalcoloEffettuato Then
-                                    DatoErrore = _DatoErrore & "Errore nel calcolo del punto 2"
+                                Punto1.Titolo() = (Punto2.x - Punto3.x * c2) / c1 * 1000
+                                Punto1.Entalpia(True) = (Punto2.h - Punto3.h * c2) / c1
+                                If Not Punto1.CalcoloEffettuato Then
+                                    DatoErrore = _DatoErrore & "Errore nel calcolo del punto 1"
                                     AggiungiDatoErrore(DatoErrore, "Calcola Trasformazione") : Return False
                                 End If
 
@@ -474,8 +474,8 @@ Public Class ClsRaffConDeumidificazione
                                     Return False
                                 End If
 
-                                Dim c1 As Single = Punto1.h - PotTot / Punto1.Portata.Massica_Unitaria
-                                Punto3.Entalpia() = (c1 - fb * Punto1.h) / (1 - fb)
+                                Dim c1 As Single = Punto2.h + PotTot / Punto1.Portata.Massica_Unitaria
+                                Punto3.Entalpia() = (Punto2.h - fb * c1) / (1 - fb)
 
                                 Punto3.UmiditaRelativa(True) = 100 '
                                 Punto3.Etichetta(True) = "TS"
@@ -485,14 +485,14 @@ Public Class ClsRaffConDeumidificazione
                                     AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                                     Return False
                                 End If
-                                If Punto3.T > Punto1.T Then
-                                    DatoErrore = _DatoErrore & "La temperatura del punto di saturazione è superiore a quella del punto 1"
+                                If Punto3.T > Punto2.T Then
+                                    DatoErrore = _DatoErrore & "La temperatura del punto di saturazione è superiore a quella del punto 2"
                                     AggiungiDatoErrore(DatoErrore, _DatoErrore_Routine)
                                     Return False
                                 End If
 
-                                Punto2.Entalpia() = c1
-                                Punto2.Titolo(True) = (Punto3.x + fb * (Punto1.x - Punto3.x)) * 1000 '
+                                Punto1.Entalpia() = c1
+                                Punto1.Titolo(True) = (Punto3.x + (Punto2.x - Punto3.x) / fb) * 1000 '
 
                             ElseIf PotTerBat > ValoreErrato And Punto1.Portata.Massica_Unitaria > ValoreErrato Then
                                 AvvisaCalcoloNonImplementato()

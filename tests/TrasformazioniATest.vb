@@ -267,6 +267,27 @@ Public Class TrasformazioniATest
     End Sub
 
     ''' <summary>
+    ''' Raffreddamento con deumidificazione dal punto 2 (12 °C, 95 %), by-pass 20 % e batteria a 9 °C: il
+    ''' punto 1 è quello che con la batteria dà il punto 2 (x2 = 0.2 x1 + 0.8 xTS, lo stesso per h).
+    ''' </summary>
+    <Fact>
+    Public Sub RaffreddamentoConDeumidificazionePunto1DalPunto2()
+        AvviaProgramma()
+        Try
+            Dim C As New ClsRaffConDeumidificazione("NUOVA", "NESSUNO_")
+            C.Punto2.Etichetta(True) = "B"
+            C.TemperaturaP2(False) = 12 : C.UmiditaRelativaP2(False) = 95
+            C.FattoreByPass = 20 : C.TemperaturaBatteria = 9
+            Assert.True(C.CalcolaTrasformazione(), C.DatoErrore)
+            Vicino(12, C.Punto2.T, 0.01)
+            Vicino(0.2 * C.Punto1.x + 0.8 * C.Punto3.x, C.Punto2.x, 0.00001)
+            Vicino(0.2 * C.Punto1.h + 0.8 * C.Punto3.h, C.Punto2.h, 0.01)
+        Finally
+            CancellaTrasformazioneDatasetCor("")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Umidità relativa costante da 28 °C a 27.6 °C, meno di un passo del diagramma: la curva va
     ''' dal punto 1 al punto 2 senza punti più freddi del punto 2.
     ''' </summary>

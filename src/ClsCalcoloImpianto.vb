@@ -236,7 +236,7 @@ Public Class ClsCalcoloImpianto
             C_Umidifica_SaturazioneAdiabatica = New ClsUmidifica_SaturazioneAdiabatica("NUOVA", CodiceImpianto)
             C_Umidifica_SaturazioneAdiabatica.Punto1.CodicePuntoCollegato = PuntoIniziale.CodicePuntoCollegato
             C_Umidifica_SaturazioneAdiabatica.Punto2.CodicePuntoCollegato = C_RaffConDeumidificazione.Punto1.CodicePunto
-            If C_Umidifica_SaturazioneAdiabatica.RicalcolaTrasformazione() Then VbGestisciArchivi.SalvaTrasformazione(C_Umidifica_SaturazioneAdiabatica.CodiceTrasformazione, C_Umidifica_SaturazioneAdiabatica)
+            If C_Umidifica_SaturazioneAdiabatica.RicalcolaTrasformazione() Then VbGestisciArchivi.SalvaTrasformazione(C_Umidifica_SaturazioneAdiabatica.CodiceTrasformazione, C_Umidifica_SaturazioneAdiabatica) Else MsgBox("Saturazione Adiabatica non calcolata - Cambiare dato Batteria", MsgBoxStyle.Critical, "Attenzione")
 
         Catch ex As Exception
             VBFunzioniGenerali.MostraErrore(ex, "Raffredda con deumidificazione - Riscalda Titolo Costante ", "Calcolo Impianto")
@@ -278,7 +278,7 @@ Public Class ClsCalcoloImpianto
             C_Umidifica_SaturazioneAdiabatica = New ClsUmidifica_SaturazioneAdiabatica("NUOVA", CodiceImpianto)
             C_Umidifica_SaturazioneAdiabatica.Punto1.CodicePuntoCollegato = C_RaffConDeumidificazione.Punto2.CodicePunto
             C_Umidifica_SaturazioneAdiabatica.Punto2.CodicePuntoCollegato = PuntoFinale.CodicePuntoCollegato
-            If C_Umidifica_SaturazioneAdiabatica.RicalcolaTrasformazione() Then VbGestisciArchivi.SalvaTrasformazione(C_Umidifica_SaturazioneAdiabatica.CodiceTrasformazione, C_Umidifica_SaturazioneAdiabatica)
+            If C_Umidifica_SaturazioneAdiabatica.RicalcolaTrasformazione() Then VbGestisciArchivi.SalvaTrasformazione(C_Umidifica_SaturazioneAdiabatica.CodiceTrasformazione, C_Umidifica_SaturazioneAdiabatica) Else MsgBox("Saturazione Adiabatica non calcolata - Cambiare dato Batteria", MsgBoxStyle.Critical, "Attenzione")
 
         Catch ex As Exception
             VBFunzioniGenerali.MostraErrore(ex, "Raffredda con deumidificazione - Riscalda Titolo Costante ", "Calcolo Impianto")

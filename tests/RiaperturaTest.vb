@@ -297,4 +297,42 @@ Public Class RiaperturaTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Trattamenti - UTA con saturazione adiabatica e raffreddamento (by-pass 10 %, batteria a 8 °C), nei due
+    ''' ordini: la batteria è calcolata e salvata (prima della saturazione il suo punto 1 viene dal punto 2); la
+    ''' saturazione, che con questi dati non ha la stessa entalpia ai due capi, lo dice.
+    ''' </summary>
+    <Fact>
+    Public Sub SaturazioneERaffreddamentoUTAConByPassETemperaturaBatteria()
+        AvviaProgramma()
+        For Each SaturazionePrima In {True, False}
+            Risponditore.Start()
+            ZonaConAmbiente()
+            Dim Lavoro = CAV_ProgettoCor.CodiceProgetto
+            Errori.Clear()
+            Try
+                Modale(Of FrmTrattamentiLavoro_Scelta)(Sub() Programma.Forms.MdiInizio.mnuTrattamenti_UTA.PerformClick(),
+                    Sub(D)
+                        If SaturazionePrima Then D.OpzUmdifica_Saturazione_Adiabatica.PerformClick() : Clic(D, "CmdAggiunge")
+                        D.OpzRaffreddamento_Deumidificazione.PerformClick()
+                        Modale(Of FrmDatiBatteria)(Sub() Clic(D, "CmdAggiunge"),
+                                                   Sub(B)
+                                                       Scrive(B, "TxtFattoreByPass", "10") : Scrive(B, "TxtTemperaturaBat", "8")
+                                                       Clic(B, "CmdOK")
+                                                   End Sub)
+                        If Not SaturazionePrima Then D.OpzUmdifica_Saturazione_Adiabatica.PerformClick() : Clic(D, "CmdAggiunge")
+                        Scrive(D, "TxtTemperaturaIm", "16")
+                        Clic(D, "CmdChiudi")
+                    End Sub)
+                Dim Ra = DsCalcoli.TrasformazioneCor.Select("CodiceLavoro = '" & Lavoro & "' and CodiceTipoTrasformazione = 'RADE'").Single
+                Assert.NotEqual("NUOVA", Ra("CodiceTrasformazione"))
+                Assert.Equal({"Saturazione Adiabatica non calcolata - Cambiare dato Batteria"}, Errori.Distinct)
+            Finally
+                Risponditore.Stop()
+                CancellaTrasformazioneLavororCor(Lavoro)
+                CAV_PortateAria_Trasformazioni = New ClsPortateAria_Trasformazioni
+            End Try
+        Next
+    End Sub
+
 End Class

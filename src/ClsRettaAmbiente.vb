@@ -281,10 +281,10 @@ Public Class ClsRettaAmbiente
                                 ' L'umidita relativa  e la decifra dalla Entalpia 
                             ElseIf UmiditaRelativaP2(False) > 0 Then
 
-                                ' trova l'entalpia mediante la potenza Latente
+                                ' trova il titolo mediante la potenza Latente, Pl = m (x1 - x2)(Hvs + cpv T1)
                                 If C_Dati_Potenze.PotLat > ValoreErrato Then
-                                    Dim Dx = C_Dati_Potenze.PotLat / Punto2.Portata.Massica_Unitaria
-                                    Punto2.Entalpia(True) = Hvs * (Punto1.x - Dx)
+                                    Dim Dx = C_Dati_Potenze.PotLat / (Punto2.Portata.Massica_Unitaria * (Hvs + cpv * Punto1.T))
+                                    Punto2.TitoloCalcolato(True) = 1000 * (Punto1.x - Dx)
 
                                 ElseIf C_Dati_Potenze.PotSens > ValoreErrato Then
                                     ' trova le proprietà da potenza sensibile 

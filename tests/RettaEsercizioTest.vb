@@ -203,4 +203,28 @@ Public Class RettaEsercizioTest
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Retta carichi ambiente con portata (1 kg/s), UR2 (50 %) e potenza latente (3 kW), scelte fra le
+    ''' caselle: il punto 2 ha UR 50 % e il titolo per cui Pl = m (x1 - x2) r, con r preso a t1.
+    ''' </summary>
+    <Fact>
+    Public Sub RettaAmbientePortataUR2Latente()
+        Inizia()
+        Dim M = Programma.Forms.MdiInizio
+        Try
+            M.MnuRettaAmbiente.PerformClick() : Attendi()
+            Dim F = Quadro()
+            Scegli(F, 5)
+            CType(Ctl(F, "CkPotenzaSensibile"), CheckBox).Checked = False : CType(Ctl(F, "CkPortata2"), CheckBox).Checked = True
+            Digita(F, "TxtTemperatura1", "26") : Digita(F, "TxtUR1", "50")
+            Digita(F, "TxtPortata2", "1") : Digita(F, "TxtUR2", "50") : Digita(F, "TxtPotenzaLatente", "3")
+            Dim C = Classe(Of ClsRettaAmbiente)(CType(F, Form), "C_RettaAmbiente"), P2 = C.Punto2
+            Assert.True(C.CalcoloEffettuato, M.EtiMessaggio.Text)
+            Vicino(Xdi(P2.T, 50), P2.x, 0.0001, "x2")
+            Vicino(3, (Xdi(26, 50) - P2.x) * (2501 + 1.86 * 26), 0.05, "Pl")
+        Finally
+            Finisci()
+        End Try
+    End Sub
+
 End Class

@@ -452,6 +452,11 @@ Public Class ClsStampaTrasformazioni : Inherits ClsStampa_DatiGenerali
                     ' From here on NumRecord counts the filtered rows, and that count feeds the
                     ' page-end test below.
                     NumRecord = TabStampa.Rows.Count
+                    ' CaricaDatiTabellaPunti writes into _TabellaPuntiStampa, so CreaTabellaPUnti
+                    ' has to run first. The points are loaded here, on page 1, also when the rows go
+                    ' on to the next pages, which print the points after the last row.
+                    CreaTabellaPUnti()
+                    CaricaDatiTabellaPunti()
                     ' IndiceRiga receives the y after the last printed row through the ByRef
                     ' _PosiyCor parameter.
                     If StampaTrasformazioneCor_StampaCorpo(TabStampa, IndiceCor, YIN, YFIN, e, IndiceRiga, 20) = False Then
@@ -462,10 +467,6 @@ Public Class ClsStampaTrasformazioni : Inherits ClsStampa_DatiGenerali
                     ' been printed. It starts two Altezza9 below the last row.
                     If IndiceCor >= NumRecord Then
                         YIN = IndiceRiga + 2 * Altezza9
-                        ' CaricaDatiTabellaPunti writes into _TabellaPuntiStampa, so
-                        ' CreaTabellaPUnti has to run first.
-                        CreaTabellaPUnti()
-                        CaricaDatiTabellaPunti()
                         ' Points that do not fit go on to the next pages. 75 is the x offset, and
                         ' -1 discards the final y.
                         StampaTrasformazioneCor_StampaPunti(_TabellaPuntiStampa, IndicePunti, YIN, YFIN, e, -1, 75)

@@ -172,6 +172,32 @@ Public Class StampaTest
     End Sub
 
     ''' <summary>
+    ''' Stampe > Trasformazioni with 20 transformations, more than page 1 holds, each with its own
+    ''' three points: after the rows go on to page 2, the 60 points follow before the diagram page.
+    ''' </summary>
+    <Fact>
+    Public Sub TrasformazioniSuPiuPaginePoiIPunti()
+        AvviaProgramma()
+        Dim Trasformazioni = DsCalcoli.TrasformazioneCor
+        Try
+            For t = 10 To 29
+                For k = 1 To 3 : AggiungePunto(DsCalcoli.PuntiTrattamentoCor, "Q" & t & k) : Next
+                AggiungeTrasformazione("QT" & t, "RITC", "Q" & t & 1, "Q" & t & 2, "Q" & t & 3)
+            Next
+            Dim Stampa As New ClsStampaTrasformazioni With {.FlagStampaDiretta = True, .TabellaPunti = DsCalcoli.PuntiTrattamentoCor}
+            Stampa.TabellaDati = New DataView(Trasformazioni, "CodiceTrasformazione LIKE 'QT*'", "", DataViewRowState.CurrentRows).ToTable
+            Dim Anteprima As New AnteprimaLimitata
+            Stampa.Stampa_Documento.PrintController = Anteprima
+            Stampa.Nometabella = "TrasformazioneCor"
+            Assert.True(Stampa.StampaEffettuata, "pagine senza fine")
+            Assert.True(Anteprima.GetPreviewPageInfo().Sum(Function(P) Linee(P.Image)) > 20 + 60, "punti non stampati")
+        Finally
+            For Each Riga In Trasformazioni.Select("CodiceTrasformazione LIKE 'QT*'") : Trasformazioni.Rows.Remove(Riga) : Next
+            For Each Riga In DsCalcoli.PuntiTrattamentoCor.Select("CodicePunto LIKE 'Q1*' OR CodicePunto LIKE 'Q2*'") : DsCalcoli.PuntiTrattamentoCor.Rows.Remove(Riga) : Next
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A preview that stops a job running past 20 pages.
     ''' </summary>
     Private Class AnteprimaLimitata : Inherits PreviewPrintController

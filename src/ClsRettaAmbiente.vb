@@ -541,14 +541,14 @@ Public Class ClsRettaAmbiente
         tm = _Punto1.T - 20
 
         schw = _PotenzaSensibile
-        Portata1 = _Punto1.Portata.Massica_Unitaria
+        Portata1 = _Punto2.Portata.Massica_Unitaria
         pn = New ClsPuntoDiagramma
         pn.Etichetta(True) = "NOMEM"
         pn.UmiditaRelativa(True) = x2 * 100
         DeltahA = 0
         deltaHA_new = schw + DeltahA
-        ' The starting guess uses the sensible power alone. Point 1's flow is the divisor here and
-        ' in the loop, so it must be set and nonzero.
+        ' The starting guess uses the sensible power alone. Point 2's flow, the given one, is the
+        ' divisor here and in the loop, so it must be set and nonzero.
         h1 = hA1 + deltaHA_new / Portata1
         pn.Entalpia(True) = h1
 
@@ -569,7 +569,7 @@ Public Class ClsRettaAmbiente
             ' Stops when successive enthalpies differ by less than 0.001. After 101 passes without
             ' that, the method returns False.
             If Math.Abs(h1 - h2) < 0.001 Then
-                _Punto2.h = (h1 + h2) / 2 ' Questa è la differenza importante
+                _Punto2.Entalpia(True) = (h1 + h2) / 2 ' Questa è la differenza importante
                 Exit Do
             End If
             If conta > 100 Then Return False

@@ -290,7 +290,7 @@ Public Class ClsRettaEsercizio
         UR2 = _Punto2.UmiditaRelativa(True) / 100
         TA = _Punto1.T - 20
         Ps = _PotenzaSensibile
-        Dim PortataUnitaria As Single = _Punto1.Portata.Massica_Unitaria
+        Dim PortataUnitaria As Single = _Punto2.Portata.Massica_Unitaria
 
         'trattamento del nuovo punto
         Dim nuovoPunto As New ClsPuntoDiagramma
@@ -326,7 +326,7 @@ Public Class ClsRettaEsercizio
             ' Converged when two successive enthalpies differ by less than 0.001 kJ/kg; after 100
             ' iterations it gives up with False.
             If Abs(H2ret - H2_Ret2) < 0.001 Then
-                _Punto2.h = (H2ret + H2_Ret2) / 2.0!
+                _Punto2.Entalpia(True) = (H2ret + H2_Ret2) / 2.0!
                 Exit Do
             Else
                 If numiterazioni > 100 Then Return False

@@ -204,6 +204,28 @@ Public Class RettaEsercizioTest
     End Sub
 
     ''' <summary>
+    ''' Punto 2 da UR2 (80 %) e potenza sensibile (10 kW), con la portata (1 kg/s) data al punto 2 come
+    ''' nei rami che la chiamano, nelle due rette: il punto ricalcolato rispetta Ps = m cp (t1 - t2).
+    ''' </summary>
+    <Fact>
+    Public Sub PotenzaSensibileConLaPortataDelPunto2()
+        AvviaProgramma()
+        Try
+            Dim A As New ClsRettaAmbiente("NUOVA", "NESSUNO_"), E As New ClsRettaEsercizio("NUOVA", "NESSUNO_")
+            For Each Esercizio In {False, True}
+                Dim P1 As New ClsPuntoDiagramma, P2 As New ClsPuntoDiagramma, P3 As New ClsPuntoDiagramma
+                P1.Etichetta(True) = "NOMEM" : P2.Etichetta(True) = "NOMEM"
+                P1.Temperatura(False) = 26 : P1.UmiditaRelativa(True) = 50 : P2.UmiditaRelativa(True) = 80 : P2.Portata.Valore_Massico(True) = 1
+                Assert.True(If(Esercizio, E.TrovaPuntidaPotenzaSensibile(P1, P2, P3, 10), A.TrovaPuntidaPotenzaSensibile(P1, P2, P3, 10)))
+                Assert.True(P2.RicalcolaValoriPunto(), "punto 2")
+                Vicino(10, (26 - P2.T) * (1.006 + 1.86 * P2.x), 0.05, "Ps")
+            Next
+        Finally
+            CancellaTrasformazioneDatasetCor("")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Retta carichi ambiente con portata (1 kg/s), UR2 (50 %) e potenza latente (3 kW), scelte fra le
     ''' caselle: il punto 2 ha UR 50 % e il titolo per cui Pl = m (x1 - x2) r, con r preso a t1.
     ''' </summary>

@@ -112,17 +112,24 @@ Public Class FrmPuntiAmbienti
         ' ignored here.
         If sender.focused = False Then Exit Sub
 
+        ' A text that is not a number, such as an empty box or a lone sign while typing, leaves the
+        ' value as not given (ValoreErrato), so the point is not calculated until a number is typed.
+        Dim Valore As Single = ValoreErrato
+        Try
+            Valore = Single.Parse(sender.Text)
+        Catch ex As FormatException
+        End Try
         ' The dispatch goes by control Name, so renaming a text box in the designer silently drops
         ' its case.
         Select Case sender.name
             Case "TxtT_Bs_Est"
-                PuntoCorEST.Temperatura(False) = Single.Parse(sender.Text)
+                PuntoCorEST.Temperatura(False) = Valore
             Case "TxtT_Bs_Int"
-                PuntoCorINT.Temperatura(False) = Single.Parse(sender.Text)
+                PuntoCorINT.Temperatura(False) = Valore
             Case "Txt_UR100_Est"
-                PuntoCorEST.UmiditaRelativa(False) = Single.Parse(sender.Text)
+                PuntoCorEST.UmiditaRelativa(False) = Valore
             Case "Txt_UR100_Int"
-                PuntoCorINT.UmiditaRelativa(False) = Single.Parse(sender.Text)
+                PuntoCorINT.UmiditaRelativa(False) = Valore
         End Select
         CalcolaValori()
     End Sub

@@ -331,7 +331,7 @@ Errore:
     ''' match a Case toggle a label. Each Try block is independent, so a failure while toggling the
     ''' label does not skip the reset below.
     ''' </summary>
-    Private Sub CambiaVisibilità_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNumeriRicircolo.VisibleChanged, TxtTemperaturaIm.VisibleChanged, TxtPercentualeRicambiOrario.VisibleChanged, TxtVolumeAmbiente.VisibleChanged, TxtPortataAria.VisibleChanged
+    Private Sub CambiaVisibilità_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtNumeriRicircolo.VisibleChanged, TxtTemperaturaIm.VisibleChanged, TxtPercentualeRicambiOrario.VisibleChanged, TxtVolumeAmbiente.VisibleChanged, TxtPortataAria.VisibleChanged, TxtPortataRicambioAria.VisibleChanged
         Try
             Select Case sender.name
                 Case Is = "TxtPortataAria"
@@ -340,9 +340,9 @@ Errore:
                     EtiTemperaturaIm.Visible = Not sender.visible
                 Case Is = "TxtVolumeAmbiente"
                     EtiVolumeAmbiente.Visible = Not sender.visible
-                Case Is = "TxtRicambioOrario"
+                Case Is = "TxtPercentualeRicambiOrario"
                     EtiPercentualeRicambiOrario.Visible = Not sender.visible
-                Case Is = "TxtPercentualeRicircolo"
+                Case Is = "TxtNumeriRicircolo"
                     EtiNumeriRicircolo.Visible = Not sender.visible
                 Case Is = "TxtPortataRicambioAria"
                     EtiPortataRicambioAria.Visible = Not sender.visible

@@ -199,6 +199,34 @@ Public Class AmbienteImpiantoTest
         End Try
     End Sub
 
+    ''' <summary>Ricircoli, percentuale e portata di ricambio: le caselle mostrate prendono il posto delle etichette dei risultati.</summary>
+    <Fact>
+    Public Sub CaselleAlPostoDelleEtichette()
+        Dim F = Apre(4)
+        Try
+            Assert.True(F.TxtNumeriRicircolo.Visible And F.TxtPercentualeRicambiOrario.Visible And F.TxtPortataRicambioAria.Visible)
+            Assert.False(F.EtiNumeriRicircolo.Visible Or F.EtiPercentualeRicambiOrario.Visible Or F.EtiPortataRicambioAria.Visible)
+        Finally
+            Chiude(F)
+        End Try
+    End Sub
+
+    ''' <summary>Punti Ambienti: la temperatura cancellata o il solo segno non sono un dato (il punto non si calcola), -5 sì.</summary>
+    <Fact>
+    Public Sub PuntiAmbientiCasellaVuotaOSegno()
+        AvviaProgramma()
+        Dim PA = Programma.Forms.FrmPuntiAmbienti
+        PA.Show() : Application.DoEvents()
+        Try
+            Dim P = Classe(Of ClsPuntoDiagramma)(PA, "PuntoCorINT")
+            Scrive(PA, "TxtT_Bs_Int", "") : Assert.False(P.CalcoloEffettuato)
+            Scrive(PA, "TxtT_Bs_Int", "-") : Assert.False(P.CalcoloEffettuato)
+            Scrive(PA, "TxtT_Bs_Int", "-5") : Assert.True(P.CalcoloEffettuato)
+        Finally
+            PA.Close()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Con il solo punto esterno memorizzato (Punti Ambienti, Salva EST), Trattamenti - UTA dice che
     ''' manca il punto interno e riapre Punti Ambienti.

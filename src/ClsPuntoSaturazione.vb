@@ -233,6 +233,7 @@ Public Class ClsPuntoSaturazione
             Dim Punto1 As New ClsPuntoDiagramma With {
                 .EtichettaPredefinita = "NOMEM"
             }
+            Punto1.Quota(False) = _Quota
             Punto1.Etichetta(True) = "C1"
             Punto1.UmiditaRelativa(False) = 100
             Punto1.Entalpia(True) = _h2
@@ -344,9 +345,9 @@ Public Class ClsPuntoSaturazione
             Dim _TolTitolo As Single = 0.00001
             Do
                 ' Vapour partial pressure from the humidity ratio, inverting x = 0.622·p/(P − p).
-                ' P is fixed at 101325 Pa, not _PressAtm, so Quota has no effect on this step.
-                ' Example: x = 0.010 gives p = 1013.25/0.632 ≈ 1603 Pa.
-                Dim _PressioneSat As Single = _x_sup * 101325 / (0.622 + _x_sup)
+                ' P is _PressAtm, the pressure at this object's Quota.
+                ' Example: x = 0.010 at 101325 Pa gives p = 1013.25/0.632 ≈ 1603 Pa.
+                Dim _PressioneSat As Single = _x_sup * _PressAtm / (0.622 + _x_sup)
                 Dim T_Sat As Single = CalcolaTempPressioneSaturazione_Tab(_PressioneSat, 9)
                 Dim h_sat = EntalpiaAria(T_Sat, _x_sup, 9)
                 ' Humidity on the process line at the saturation enthalpy just found. Feeding it
@@ -504,7 +505,7 @@ Public Class ClsPuntoSaturazione
                 Dim DeltaMax As Single = 0.00001
                 Dim x_Sup = _X2
                 Do
-                    Dim P_Sup As Single = x_Sup * 101325 / (0.622 + x_Sup)
+                    Dim P_Sup As Single = x_Sup * _PressAtm / (0.622 + x_Sup)
                     Dim T_Sat As Single = CalcolaTempPressioneSaturazione_Tab(P_Sup, 9)
                     Dim h_sat = EntalpiaAria(T_Sat, x_Sup, 9)
                     ' Humidity on the line at the saturation enthalpy of the previous humidity; it
@@ -550,6 +551,7 @@ Public Class ClsPuntoSaturazione
                 Dim Punto1 As New ClsPuntoDiagramma With {
                     .EtichettaPredefinita = "NOMEM"
                 }
+                Punto1.Quota(False) = _Quota
                 Punto1.Etichetta(True) = "C1"
                 Punto1.UmiditaRelativa(False) = 100
                 ' Each pass takes the trial point's enthalpy and finds the humidity on the process
@@ -581,6 +583,7 @@ Public Class ClsPuntoSaturazione
                     Dim Punto2 As New ClsPuntoDiagramma With {
                         .EtichettaPredefinita = "NOMEM"
                     }
+                    Punto2.Quota(False) = _Quota
                     Punto2.Etichetta(True) = "C2"
                     Punto2.Titolo(False) = _X_Inf * 1000
                     Punto2.Entalpia(True) = hsat
@@ -723,6 +726,7 @@ Public Class ClsPuntoSaturazione
         Dim Punto1 As New ClsPuntoDiagramma With {
             .EtichettaPredefinita = "NOMEM"
         }
+        Punto1.Quota(False) = _Quota
         Punto1.Etichetta(True) = "C1"
         Punto1.UmiditaRelativa(False) = 100
         Punto1.Temperatura(True) = _Punto2.t_Ru
@@ -755,6 +759,7 @@ Public Class ClsPuntoSaturazione
             Dim Punto2 As New ClsPuntoDiagramma With {
                 .EtichettaPredefinita = "NOMEM"
             }
+            Punto2.Quota(False) = _Quota
             Punto2.Etichetta(True) = "C2"
             Punto2.Titolo(False) = _X_Inf * 1000
             Punto2.Entalpia(True) = hsat
@@ -834,7 +839,7 @@ Public Class ClsPuntoSaturazione
         ' (0.010, 40) give a slope of 2000 and an intercept of 20 kJ/kg.
         Dim PendenzaAlfa = (_Punto2.h - _Punto1.h) / (_Punto2.x - _Punto1.x)
         Dim ProcAlfa = _Punto1.h - (PendenzaAlfa * _Punto1.x)
-        Dim P0 As Single = 101325
+        Dim P0 As Single = _PressAtm
         Dim PcpAsec As Single = 1.006 * P0
         Dim PCpA As Single = cpa
         Dim PCpVsec As Single = 1.16625

@@ -226,6 +226,29 @@ Public Class RettaEsercizioTest
     End Sub
 
     ''' <summary>
+    ''' Retta a 1500 m (82575 Pa) da 26 °C, 50 % a 16 °C, 80 % (h e x calano) e da 20 °C, 30 % a 22 °C,
+    ''' 60 % (crescono): il punto di saturazione ha UR 100 % e sta sulla retta dei due punti.
+    ''' </summary>
+    <Fact>
+    Public Sub PuntoSaturazioneInQuota()
+        AvviaProgramma()
+        Try
+            For Each D In {({26, 50, 16, 80}), ({20, 30, 22, 60})}
+                Dim E As New ClsRettaEsercizio("NUOVA", "NESSUNO_")
+                E.Quota = 1500
+                Dim P1 = E.Punto1, P2 = E.Punto2, P3 = E.Punto3
+                P1.Temperatura(False) = D(0) : P1.UmiditaRelativa(True) = D(1)
+                P2.Temperatura(False) = D(2) : P2.UmiditaRelativa(True) = D(3)
+                Assert.True(E.C_PuntoSaturazione.TrovaPunto(P1, P2, P3), D(2) & ": TS")
+                Vicino(100, P3.UR100, 0.1, D(2) & ": UR3")
+                Vicino(P1.x + (P3.h - P1.h) * (P2.x - P1.x) / (P2.h - P1.h), P3.x, 0.0001, D(2) & ": x3 sulla retta")
+            Next
+        Finally
+            CancellaTrasformazioneDatasetCor("")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Retta carichi ambiente con portata (1 kg/s), UR2 (50 %) e potenza latente (3 kW), scelte fra le
     ''' caselle: il punto 2 ha UR 50 % e il titolo per cui Pl = m (x1 - x2) r, con r preso a t1.
     ''' </summary>

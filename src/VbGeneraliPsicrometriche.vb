@@ -547,7 +547,7 @@ Module VbGeneraliPsicrometriche
                 If _CavPortateAria.C_PortataRicircolo.CodicePunto = _Punto1.CodicePunto Then
                     _CavPortateAria.C_PortataRicircolo.Valore_Massico = _CavPortateAria.ValoreErrato
                 Else
-                    If _CavPortateAria.C_PortataRicircolo.Valore_Massico > _CavPortateAria.ValoreErrato Then _Punto2.Portata.Valore_Massico = _CavPortateAria.Rici
+                    If _CavPortateAria.C_PortataRicircolo.Valore_Massico > _CavPortateAria.ValoreErrato Then _Punto1.Portata.Valore_Massico = _CavPortateAria.Rici
                 End If
             Case Else
                 'Punto Totale
@@ -705,7 +705,7 @@ Module VbGeneraliPsicrometriche
                 If _CavPortateAria.C_PortataRicircolo.CodicePunto = _Punto1.CodicePunto Then
                     _CavPortateAria.C_PortataRicircolo.Valore_Massico = _CavPortateAria.ValoreErrato
                 Else
-                    If _CavPortateAria.C_PortataRicircolo.Valore_Massico > _CavPortateAria.ValoreErrato Then _Punto2.Portata.Valore_Massico = _CavPortateAria.Rici
+                    If _CavPortateAria.C_PortataRicircolo.Valore_Massico > _CavPortateAria.ValoreErrato Then _Punto1.Portata.Valore_Massico = _CavPortateAria.Rici
                 End If
             Case Else
                 'Punto Totale
@@ -771,7 +771,7 @@ Module VbGeneraliPsicrometriche
                 If _CavPortateAria.C_PortataRicircolo.CodicePunto = _Punto1.CodicePunto Then
                     _CavPortateAria.C_PortataRicircolo.Valore_Massico = _CavPortateAria.ValoreErrato
                 Else
-                    If _CavPortateAria.C_PortataRicircolo.Valore_Massico > _CavPortateAria.ValoreErrato Then _Punto2.Portata.Valore_Massico = _CavPortateAria.Rici
+                    If _CavPortateAria.C_PortataRicircolo.Valore_Massico > _CavPortateAria.ValoreErrato Then _Punto1.Portata.Valore_Massico = _CavPortateAria.Rici
                 End If
             Case Else
                 'Punto Totale

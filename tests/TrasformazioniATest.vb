@@ -340,6 +340,27 @@ Public Class TrasformazioniATest
         Assert.Equal(0.8F, Iniziale.C_PortataTotale.Massica_Unitaria)
     End Sub
 
+    ''' <summary>
+    ''' Miscela con le portate di ricambio e di ricircolo di altri punti: il punto 2 prende quella di ricambio e
+    ''' il punto 1 quella di ricircolo, in ciascuna delle tre routine che le caricano.
+    ''' </summary>
+    <Fact>
+    Public Sub PortateDiRicambioERicircoloAiPunti()
+        AvviaProgramma()
+        Dim Routine As New List(Of Func(Of ClsPortateAria_Trasformazioni, ClsPuntoDiagramma, ClsPuntoDiagramma, ClsPuntoDiagramma, Boolean)) From {
+            Function(C, P1, P2, P3) AbakAggiornaPortateCav(C, P1, P2, P3, "MISC"),
+            Function(C, P1, P2, P3) Abak_AggiornaPortateCav(C, P1, P2, P3, "MISC"),
+            Function(C, P1, P2, P3) ABAK_CaricaValoriPortate(C, P1, P2, P3, "MISC")}
+        For Each Carica In Routine
+            Dim Cav As New ClsPortateAria_Trasformazioni, P1 As New ClsPuntoDiagramma, P2 As New ClsPuntoDiagramma
+            Cav.C_PortataRicambio.CodicePunto = "RA01" : Cav.C_PortataRicambio.Valore_Massico = 0.3
+            Cav.C_PortataRicircolo.CodicePunto = "RI01" : Cav.C_PortataRicircolo.Valore_Massico = 0.7
+            Assert.True(Carica(Cav, P1, P2, New ClsPuntoDiagramma))
+            Assert.Equal(0.7F, P1.Portata.Valore_Massico)
+            Assert.Equal(0.3F, P2.Portata.Valore_Massico)
+        Next
+    End Sub
+
     ''' <summary>Salva le portate collegate dove il file non si può creare (c'è una cartella col suo nome): non riesce, senza errori.</summary>
     <Fact>
     Public Sub PortateNonSalvateSenzaErrori()

@@ -25,7 +25,7 @@ Public Class FrmAmbiente_Impianto
 
         ' The columns are created before the table becomes the list's DataSource.
         CreaTabellaTrasformazioni(TabTrasformazioni)
-        LstTrasf_Multipla.ValueMember = "CodiceTipoTrasf_Multipla"
+        LstTrasf_Multipla.ValueMember = "CodiceTipoTrasformazione"
         LstTrasf_Multipla.DisplayMember = "Descrizione"
         LstTrasf_Multipla.DataSource = TabTrasformazioni
 

@@ -180,6 +180,8 @@ Errore:
                     C_LavoroCor = Nothing
                     C_LavoroCor = New ClsAmbiente_Impianto("Nuovo")
                     CodiceLavoro = C_LavoroCor.CodiceLavoro(True)
+                    C_LavoroCor.TabTrasformazioni = TabTrasformazioni
+                    VbAvvioPsicrometrico.DvPuntiCor.RowFilter = "CodiceLavoro = '" & CodiceLavoro & "'"
 
                     AggiornaCaselleTesto()
                     'Aggiorna combo dati conoscenda
@@ -215,6 +217,8 @@ Errore:
                     C_LavoroCor = Nothing
                     C_LavoroCor = New ClsAmbiente_Impianto("Nuovo")
                     CodiceLavoro = C_LavoroCor.CodiceLavoro(True)
+                    C_LavoroCor.TabTrasformazioni = TabTrasformazioni
+                    VbAvvioPsicrometrico.DvPuntiCor.RowFilter = "CodiceLavoro = '" & CodiceLavoro & "'"
                     'Aggiorna combo dati conoscenda
                     CmbDatiIngresso.SelectedIndex = 0
 

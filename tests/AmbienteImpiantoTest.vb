@@ -8,14 +8,17 @@ Imports DiagrammaPsicrometrico.VbAvvioPsicrometrico
 Public Class AmbienteImpiantoTest
 
 #Region "Come un utente"
-    ' I messaggi si chiudono col tasto OK (o l'ultimo) e restano in Messaggi.
+    ' I messaggi si chiudono col tasto Risposta (o l'ultimo) e restano in Messaggi.
     Private WithEvents Risponditore As New Timer With {.Interval = 150}
     Private ReadOnly Messaggi As New List(Of String)
+    Private Risposta As String = ""
 
     Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
         For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name.Contains("MessageBox")).ToList
             Messaggi.Add(CStr(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F)))
-            F.Controls.OfType(Of Button).Last.PerformClick()
+            Dim Tasti = F.Controls.OfType(Of Button)
+            Dim Tasto = If(Tasti.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Risposta), Tasti.Last)
+            Tasto.PerformClick()
         Next
     End Sub
 
@@ -179,6 +182,26 @@ Public Class AmbienteImpiantoTest
             Assert.True(Ctl(F, "CmdNuovo").Enabled)
         Finally
             VbGestisciArchivi.CancellaLavoroDataSetCor(F.C_LavoroCor.CodiceLavoro(True))
+            Chiude(F)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Dopo Salva, Nuovo con la risposta Sì, come l'apertura: il lavoro nuovo ha la tabella delle trasformazioni
+    ''' e la vista dei punti filtra sul suo codice, anche dopo che un altro quadro (una trasformazione nuova) l'ha filtrata.
+    ''' </summary>
+    <Fact>
+    Public Sub NuovoConfermatoComeLApertura()
+        Dim F = Apre(2)
+        Try
+            Premi(F, "CmdSalva") : Application.DoEvents()
+            Filtra_DvPuntiTrattamentoCor("NUOVA")
+            Risposta = "Yes"
+            Premi(F, "CmdNuovo") : Application.DoEvents()
+            Assert.Equal("Creo un nuovo Calcolo-Impianto?", Messaggi.Last)
+            Assert.Same(F.TabTrasformazioni, F.C_LavoroCor.TabTrasformazioni)
+            Assert.Equal("CodiceLavoro = '" & F.C_LavoroCor.CodiceLavoro & "'", DvPuntiCor.RowFilter)
+        Finally
             Chiude(F)
         End Try
     End Sub

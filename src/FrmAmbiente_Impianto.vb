@@ -568,6 +568,7 @@ Errore:
 
         C_LavoroCor = Nothing
         C_LavoroCor = New ClsAmbiente_Impianto("NUOVO")
+        C_LavoroCor.CK_Dati_Calcolo(False) = codiceCK
         CodiceLavoro = C_LavoroCor.CodiceLavoro(True)
 
         VbAvvioPsicrometrico.DvPuntiCor.RowFilter = Nothing

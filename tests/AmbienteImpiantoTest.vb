@@ -206,6 +206,20 @@ Public Class AmbienteImpiantoTest
         End Try
     End Sub
 
+    ''' <summary>Portata totale e di ricambio: Dati Prova premuto di nuovo riporta i dati di prova di questo modo (portata 2.7 kg/s).</summary>
+    <Fact>
+    Public Sub DatiProvaDueVolteNelModoScelto()
+        Dim F = Apre(2)
+        Try
+            Premi(F, "CmdDatiProva") : Application.DoEvents()
+            Premi(F, "CmdDatiProva") : Application.DoEvents()
+            Assert.Equal(F.CmbDatiIngresso.SelectedValue.ToString, F.C_LavoroCor.CK_Dati_Calcolo)
+            Assert.Equal("2.7", F.TxtPortataAria.Text)
+        Finally
+            Chiude(F)
+        End Try
+    End Sub
+
     ''' <summary>L'etichetta del punto interno mostra il codice del punto interno, quella dell'esterno il codice esterno.</summary>
     <Fact>
     Public Sub CodiciDeiPuntiNelleLoroEtichette()

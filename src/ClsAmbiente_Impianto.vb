@@ -637,7 +637,6 @@ DatiNuovoLavoro:
             RigaLavoro.Item("CodiceLavoro") = _CodiceLavoro
             RigaLavoro.Item("Descrizione") = Me.Descrizione
             RigaLavoro.Item("TracciaBreve") = TracciaBreve
-            RigaLavoro.Item("Descrizione") = "1234567890 1234567890 1234567890 1234567890 1234567890 "
             RigaLavoro.Item("DataCreazione") = Date.Now
             ' Adding a code already in the table fails on the primary key that Rows.Find relies
             ' on; the error is shown and False returned.

@@ -933,7 +933,6 @@ Public Class ClsLavoro
             BdsLavoroCor.Current("CodiceLavoro") = _CodiceLavoro
             BdsLavoroCor.Current("Descrizione") = Descrizione
             BdsLavoroCor.Current("TracciaBreve") = TracciaBreve
-            BdsLavoroCor.Current("Descrizione") = "1234567890 1234567890 1234567890 1234567890 1234567890 "
             BdsLavoroCor.Current("DataCreazione") = Date.Now()
 
 

@@ -337,6 +337,23 @@ Public Class AmbienteImpiantoTest
         End Try
     End Sub
 
+    ''' <summary>Un lavoro nuovo (anche quello di Ambiente - Impianto) scrive nella sua riga la propria descrizione.</summary>
+    <Fact>
+    Public Sub LavoroNuovoColLaSuaDescrizione()
+        AvviaProgramma()
+        CancellaLavoroDataSetCor("NUOVO")
+        Try
+            Dim L As New ClsLavoro("NUOVO")
+            Assert.Equal(L.Descrizione, CStr(DsCalcoli.LavoroCor.Rows.Find("NUOVO")("Descrizione")))
+            CancellaLavoroDataSetCor("NUOVO")
+            Dim A As ClsAmbiente_Impianto = Nothing
+            Assert.Empty(Aiuti.Messaggi(Sub() A = New ClsAmbiente_Impianto("NUOVO")))
+            Assert.Equal(A.Descrizione, CStr(DsCalcoli.LavoroCor.Rows.Find("NUOVO")("Descrizione")))
+        Finally
+            CancellaLavoroDataSetCor("NUOVO")
+        End Try
+    End Sub
+
     ''' <summary>Nel quadro Lavoro l'etichetta del punto interno mostra il codice del punto interno, quella dell'esterno l'esterno.</summary>
     <Fact>
     Public Sub LavoroEtichetteDeiPunti()

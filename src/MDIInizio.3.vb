@@ -170,13 +170,14 @@ Partial Public Class MdiInizio
     End Sub
     Private Sub CmdStampa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdStampa.Click
 
-        ' The current diagram code must match a TipoDiagramma row. result(0) is read with no
-        ' length check and outside the Try, so a code with no match raises before any dialog
-        ' opens.
+        ' The type name comes from the TipoDiagramma row of the current diagram code. A code with
+        ' no row (the type in use deleted in Crea Diagramma) leaves the name empty, and the
+        ' diagram on screen is printed all the same.
         Dim CodiceDiagramma As String = DatiLimitiDiagramma.CodiceDiagramma
         Dim stringa = "CodiceDiagramma Like '" & CodiceDiagramma & "'"
         Dim result() = DsMat.TipoDiagramma.Select(stringa)
-        Dim Tipo As String = result(0)("Tipo")
+        Dim Tipo As String = ""
+        If result.Length > 0 Then Tipo = result(0)("Tipo")
 
         Dim Stampante As New ClsPrintPreviewDialogSelectPrinter
         With StampaDocumento

@@ -42,6 +42,34 @@ Public Class StampaTest
     End Sub
 
     ''' <summary>
+    ''' Stampa after the diagram type in use was deleted in Crea Diagramma (the diagram stays on
+    ''' screen): the page setup and then the preview open, as for any other type.
+    ''' </summary>
+    <Fact>
+    Public Sub StampaDopoAverCancellatoIlTipoInUso()
+        AvviaProgramma()
+        Dim Prima As String = CodiceDiagramma
+        Programma.Forms.FrmDati.LstTipoDiagramma.SelectedValue = "01"
+        ' Cancella (BdnTipoDiagramma.RemoveCurrent) deletes the row of the type in use.
+        Dim Riga = DsMat.TipoDiagramma.Select("CodiceDiagramma = '01'")(0)
+        Riga.AcceptChanges()
+        Riga.Delete()
+        Dim Anteprima As Boolean
+        QuandoAperta(Function(F) F.Controls.Find("button_ok", True).Length > 0, Sub(F) Premi(F, "button_ok"))
+        QuandoAperta(Function(F) TypeOf F Is PrintPreviewDialog, Sub(F)
+                                                                    Anteprima = True
+                                                                    F.Close()
+                                                                End Sub)
+        Try
+            Premi(Programma.Forms.MdiInizio, "CmdStampa")
+            Assert.True(Anteprima, "anteprima non aperta")
+        Finally
+            Riga.RejectChanges()
+            Programma.Forms.FrmDati.LstTipoDiagramma.SelectedValue = Prima
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Stampe > Punti Trattamento Cor (also Punti In Memoria's Stampa): one page for a few points,
     ''' more pages for many. Stampe > Trasformazioni: the table page (transformations and their
     ''' points) and the diagram page. Both leave the sample page portrait.

@@ -281,6 +281,7 @@ Partial Public Class MdiInizio
 
         Dim RapportoB_H = DatiLimitiDiagramma.RapportoB_H
         Dim H0, B0 As Integer
+        Call New ClsGrafici().TrovaDimGrafico(BaseUtile, AltezzaUtile, RapportoB_H, B0, H0)
         If B0 < BaseUtile Then MargineSinistro = CInt((BaseUtile - B0) / 2)
 
         Dim tipistampa As New TipoDatiDiagramma

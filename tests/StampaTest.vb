@@ -70,6 +70,29 @@ Public Class StampaTest
     End Sub
 
     ''' <summary>
+    ''' MdiInizio's StampaGrafico draws the frame of the page from the left margin, as ClsGrafici's
+    ''' does when the diagram fills the width.
+    ''' </summary>
+    <Fact>
+    Public Sub StampaGraficoDiMdiInizioConLaCorniceAlMargine()
+        AvviaProgramma()
+        Dim M = Programma.Forms.MdiInizio
+        Dim Documento As PrintDocument = M.StampaDocumento
+        Dim Metodo = GetType(MdiInizio).GetMethod("StampaGrafico", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim Disegna As PrintPageEventHandler = Sub(s, e) Metodo.Invoke(M, {e.Graphics, "S"})
+        AddHandler Documento.PrintPage, Disegna
+        Dim Pagina As Bitmap
+        Try
+            Pagina = New Bitmap(Pagine(Documento)(0).Image)
+        Finally
+            RemoveHandler Documento.PrintPage, Disegna
+        End Try
+        Dim Margine As Integer = Documento.DefaultPageSettings.Margins.Left
+        Dim Cornice As Integer = Enumerable.Range(0, Pagina.Height).Count(Function(y) Pagina.GetPixel(Margine, y).ToArgb = Color.Blue.ToArgb)
+        Assert.True(Cornice > 500, "cornice non al margine sinistro")
+    End Sub
+
+    ''' <summary>
     ''' Stampe > Punti Trattamento Cor (also Punti In Memoria's Stampa): one page for a few points,
     ''' more pages for many. Stampe > Trasformazioni: the table page (transformations and their
     ''' points) and the diagram page. Both leave the sample page portrait.

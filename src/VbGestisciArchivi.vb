@@ -1005,8 +1005,8 @@ Module VbGestisciArchivi
         If TipoFile = "XML" Then
 
             Try
-                Dim NomeFileComplessivo As String = DirectoryattuAlmenteInUso & "\" & DataArchiviazione
-                DsMat.TipoDiagramma.WriteXml("DatiDiagramma")
+                Dim NomeFileComplessivo As String = IO.Path.Combine(DirectoryattuAlmenteInUso, DataArchiviazione)
+                DsMat.TipoDiagramma.WriteXml(NomeFileComplessivo)
 
             Catch ex As Exception
                 MostraErrore(ex, "Salva in XML", "")

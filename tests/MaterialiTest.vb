@@ -142,6 +142,33 @@ Public Class MaterialiTest
     End Sub
 
     <Fact>
+    Public Sub SalvaTipoDiagrammaScriveNellaCartellaSceltaColNomeDatato()
+        AvviaProgramma()
+        ' Grafico -> FrmScegliDiagramma, Salva: the folder picked in the tree, then OK; the types go
+        ' into the file named in the dialog, DatiDiagramma and the day's number.
+        Dim Cartella As String = IO.Directory.CreateDirectory(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "MaterialiTest_Tipi")).FullName
+        Dim NomeFile As String = IO.Path.Combine(Cartella, "DatiDiagramma" & Today.ToOADate)
+        QuandoAperta(Function(F) F.Controls.OfType(Of TreeView).Any,
+                     Sub(F)
+                         Dim Albero = F.Controls.OfType(Of TreeView).First
+                         Albero.GetType.GetProperty("SelectedPath", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).SetValue(Albero, Cartella)
+                         F.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
+                     End Sub)
+        Dim S = Programma.Forms.FrmScegliDiagramma
+        S.Show()
+        Try
+            Premi(S, "CmdSalva")
+            Assert.True(IO.File.Exists(NomeFile), "non salvato in " & NomeFile)
+            Dim Letto As New DtsMateriali
+            Letto.ReadXml(NomeFile)
+            Assert.Equal(DsMat.TipoDiagramma.Rows.Count, Letto.TipoDiagramma.Rows.Count)
+        Finally
+            S.Close()
+            IO.Directory.Delete(Cartella, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub QuadriPressioniSaturazioneEDatiVaporSaturoMostranoLeTabelle()
         AvviaProgramma()
         Dim P = Programma.Forms.FrmTabellaPresSat

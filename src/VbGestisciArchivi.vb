@@ -1026,7 +1026,9 @@ Module VbGestisciArchivi
         ' The file name has no folder, so it is read from the current working directory.
         Dim letturaXml As XmlReader = XmlReader.Create("DatiDiagramma", settingsXml)
 
-        DsMat.PvSatFornita.ReadXml(letturaXml)
+        ' I tipi letti sostituiscono quelli in memoria: il codice è unico nella tabella.
+        DsMat.TipoDiagramma.Clear()
+        DsMat.TipoDiagramma.ReadXml(letturaXml)
 
 
     End Sub

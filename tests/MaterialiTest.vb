@@ -169,6 +169,28 @@ Public Class MaterialiTest
     End Sub
 
     <Fact>
+    Public Sub LeggeTipoDiagrammaRiportaIlTipoSalvato()
+        AvviaProgramma()
+        ' The file LeggeTipoDiagramma reads: the types as the table writes them; type "06" then goes.
+        Dim Prima As String = CodiceDiagramma
+        Dim Riga = DsMat.TipoDiagramma.Select("CodiceDiagramma = '06'")(0)
+        Dim Valori = Riga.ItemArray, Salvati = DsMat.TipoDiagramma.Rows.Count
+        DsMat.TipoDiagramma.WriteXml("DatiDiagramma")
+        DsMat.TipoDiagramma.Rows.Remove(Riga)
+        Try
+            LeggeTipoDiagramma()
+            Dim Letta = DsMat.TipoDiagramma.Select("CodiceDiagramma = '06'")
+            Assert.Single(Letta)
+            Assert.Equal(Valori, Letta(0).ItemArray)
+            Assert.Equal(Salvati, DsMat.TipoDiagramma.Rows.Count)
+        Finally
+            If DsMat.TipoDiagramma.Select("CodiceDiagramma = '06'").Length = 0 Then DsMat.TipoDiagramma.Rows.Add(Valori)
+            IO.File.Delete("DatiDiagramma")
+            Programma.Forms.FrmDati.LstTipoDiagramma.SelectedValue = Prima
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub QuadriPressioniSaturazioneEDatiVaporSaturoMostranoLeTabelle()
         AvviaProgramma()
         Dim P = Programma.Forms.FrmTabellaPresSat

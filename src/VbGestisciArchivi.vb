@@ -1026,7 +1026,7 @@ Module VbGestisciArchivi
         ' The file name has no folder, so it is read from the current working directory.
         Dim letturaXml As XmlReader = XmlReader.Create("DatiDiagramma", settingsXml)
 
-        ' I tipi letti sostituiscono quelli in memoria: il codice è unico nella tabella.
+        ' The types read replace those in memory: the diagram code is unique in the table.
         DsMat.TipoDiagramma.Clear()
         DsMat.TipoDiagramma.ReadXml(letturaXml)
 
